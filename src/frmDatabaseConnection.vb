@@ -41,7 +41,7 @@ Public Class frmDatabaseConnection
 
         Dim dt As DataSet
         Try
-            If (clsAppconfigSettings.ReadSetting("ValtatiaGenericConnectionString") Is Nothing) Then
+            If (clsAppconfigSettings.ReadSetting("ExistcoGenericConnectionString") Is Nothing) Then
                 Return False
             End If
             dt = clsDatabaseFunctions.CompanyTypeGetDataset("Default", False)
@@ -154,7 +154,7 @@ Public Class frmDatabaseConnection
             strBuild = "Data Source=" & strData & ";Initial Catalog=" & strCat & ";Persist Security Info=True;User ID=" & strUser & ";Password=" & strPass
             ApplicationVariables.g_strConnectionString = strBuild
             '' save setting value
-            clsAppconfigSettings.WriteSetting("ValtatiaGenericConnectionString", strBuild)
+            clsAppconfigSettings.WriteSetting("ExistcoGenericConnectionString", strBuild)
             clsGeneralMethods.BackUpConfig(ApplicationVariables.g_strApplicationFolderName)
             Me.DialogResult = DialogResult.Yes
         Catch ex As Exception

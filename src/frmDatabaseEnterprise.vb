@@ -105,7 +105,7 @@ Public Class frmDatabaseEnterprise
             Dim strMsg As String = ""
             If CreateDatabaseForEnterprise(strMsg, strServer, strDBName, strUser, strPass) = True Then
                 If RunCreateScriptsForSingleEnterprise(strMsg, strConnString) = True Then
-                    clsAppconfigSettings.WriteSetting("ValtatiaGenericConnectionString", strConnString)
+                    clsAppconfigSettings.WriteSetting("ExistcoGenericConnectionString", strConnString)
 
                     ' Setting DialogResult closes the form when it is shown modally.
                     Me.DialogResult = Windows.Forms.DialogResult.Yes

@@ -44,7 +44,7 @@ Partial Class frmDepartmentView
         Dim Appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Me.dg = New Infragistics.Win.UltraWinGrid.UltraGrid
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer
-        Me.gridNav = New ValtatiaQuote.ucGridNavigation
+        Me.gridNav = New ucGridNavigation
         Me.UltraGroupBox1 = New Infragistics.Win.Misc.UltraGroupBox
         Me.txtDepartmentName = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.txtDepartmentCode = New Infragistics.Win.UltraWinEditors.UltraTextEditor
@@ -52,7 +52,7 @@ Partial Class frmDepartmentView
         Me.UltraLabel1 = New Infragistics.Win.Misc.UltraLabel
         Me.btnSearch = New Infragistics.Win.Misc.UltraButton
         Me.UltraExplorerBar1 = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-        Me.uspGrid = New ValtatiaQuote.UgSelectionPreserve(Me.components)
+        Me.uspGrid = New UgSelectionPreserve(Me.components)
         CType(Me.dg, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SplitContainer1.Panel1.SuspendLayout()
         Me.SplitContainer1.Panel2.SuspendLayout()
@@ -283,6 +283,6 @@ Partial Class frmDepartmentView
     Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents btnSearch As Infragistics.Win.Misc.UltraButton
     Friend WithEvents txtDepartmentName As Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Friend WithEvents gridNav As ValtatiaQuote.ucGridNavigation
-    Friend WithEvents uspGrid As ValtatiaQuote.UgSelectionPreserve
+    Friend WithEvents gridNav As ucGridNavigation
+    Friend WithEvents uspGrid As UgSelectionPreserve
 End Class

@@ -45,8 +45,8 @@ Partial Class frmItemTypeView
         Me.dg = New Infragistics.Win.UltraWinGrid.UltraGrid
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer
         Me.UltraExplorerBar1 = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-        Me.uspGrid = New ValtatiaQuoteBusinessFramework.UgSelectionPreserve(Me.components)
-        Me.UcGridNavigation1 = New ValtatiaQuoteBusinessFramework.ucGridNavigation
+        Me.uspGrid = New UgSelectionPreserve(Me.components)
+        Me.UcGridNavigation1 = New ucGridNavigation
         CType(Me.dg, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SplitContainer1.Panel1.SuspendLayout()
         Me.SplitContainer1.Panel2.SuspendLayout()
@@ -207,6 +207,6 @@ Partial Class frmItemTypeView
     Friend WithEvents dg As Infragistics.Win.UltraWinGrid.UltraGrid
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
     Friend WithEvents UltraExplorerBar1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-    Friend WithEvents uspGrid As ValtatiaQuoteBusinessFramework.UgSelectionPreserve
-    Friend WithEvents UcGridNavigation1 As ValtatiaQuoteBusinessFramework.ucGridNavigation
+    Friend WithEvents uspGrid As UgSelectionPreserve
+    Friend WithEvents UcGridNavigation1 As ucGridNavigation
 End Class

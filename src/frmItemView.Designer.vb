@@ -66,7 +66,7 @@ Partial Class frmItemView
         Me.btnSearch = New Infragistics.Win.Misc.UltraButton
         Me.dg = New Infragistics.Win.UltraWinGrid.UltraGrid
         Me.uebItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
-        Me.uspGrid = New ValtatiaQuoteBusinessFramework.UgSelectionPreserve(Me.components)
+        Me.uspGrid = New UgSelectionPreserve(Me.components)
         Me.SplitContainer1.Panel1.SuspendLayout()
         Me.SplitContainer1.Panel2.SuspendLayout()
         Me.SplitContainer1.SuspendLayout()
@@ -375,5 +375,5 @@ Partial Class frmItemView
     Friend WithEvents btnSearch As Infragistics.Win.Misc.UltraButton
     Friend WithEvents txtItemCode As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents gridNav As ucGridNavigation
-    Friend WithEvents uspGrid As ValtatiaQuoteBusinessFramework.UgSelectionPreserve
+    Friend WithEvents uspGrid As UgSelectionPreserve
 End Class

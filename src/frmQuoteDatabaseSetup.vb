@@ -39,7 +39,7 @@ Public Class frmQuoteDatabaseSetup
                       "Password=<password>"
         ' Must match the string set above so the running session and the saved configuration
         ' agree.
-        clsAppconfigSettings.WriteSetting("ValtatiaGenericConnectionString", "Data Source=" & txtServerName.Text & ";" & _
+        clsAppconfigSettings.WriteSetting("ExistcoGenericConnectionString", "Data Source=" & txtServerName.Text & ";" & _
               "Initial Catalog=CyrofenQuotationSystem;" & _
                     "Persist Security Info=False;" & _
                     "User ID=sa;" & _

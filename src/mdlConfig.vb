@@ -76,7 +76,7 @@ Module mdlConfig
          'Now we get list of keys with their values 
          Dim iter2 As XPathNodeIterator = current.SelectDescendants(XPathNodeType.Element, False)
          While iter2.MoveNext()
-            If iter2.Current.GetAttribute("key", "").Equals("ValtatiaGenericConnectionString") Then
+            If iter2.Current.GetAttribute("key", "").Equals("ExistcoGenericConnectionString") Then
                strValue = iter2.Current.GetAttribute("value", "")
                Exit While
             End If

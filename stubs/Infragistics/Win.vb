@@ -1,0 +1,237 @@
+' Stand-in for the Infragistics WinForms controls: Infragistics.Win core types (Appearance,
+' shared enums, ValueListItem), written over standard WinForms for this program only.
+Imports System.ComponentModel
+
+Namespace Infragistics.Win
+
+    Public Enum DefaultableBoolean
+        [Default] = 0
+        [True] = 1
+        [False] = 2
+    End Enum
+
+    Public Enum UIElementBorderStyle
+        [Default] = 0
+        None = 1
+        NotSet = 2
+        Dotted = 3
+        Dashed = 4
+        Solid = 5
+        Inset = 6
+        Raised = 7
+        InsetSoft = 8
+        RaisedSoft = 9
+        Rounded1 = 10
+        Rounded1Etched = 11
+        Rounded2 = 12
+        Rounded3 = 13
+        Rounded4 = 14
+    End Enum
+
+    Public Enum GradientStyle
+        [Default] = 0
+        None = 1
+        Vertical = 2
+        Horizontal = 3
+    End Enum
+
+    Public Enum GradientAlignment
+        [Default] = 0
+        Element = 1
+        Client = 2
+        Form = 3
+    End Enum
+
+    Public Enum TextTrimming
+        [Default] = 0
+        None = 1
+        Character = 2
+        Word = 3
+        EllipsisCharacter = 4
+        EllipsisWord = 5
+    End Enum
+
+    Public Enum HeaderStyle
+        [Default] = 0
+        Standard = 1
+        WindowsXPCommand = 2
+        XPThemed = 3
+    End Enum
+
+    Public Enum EmbeddableElementDisplayStyle
+        [Default] = 0
+        Standard = 1
+    End Enum
+
+    Public Enum HAlign
+        [Default] = 0
+        Left = 1
+        Center = 2
+        Right = 3
+    End Enum
+
+    Public Enum UIElementButtonStyle
+        [Default] = 0
+        Standard = 1
+        VistaToolbarButton = 2
+    End Enum
+
+    Public Enum ImageBackgroundStyle
+        [Default] = 0
+        Centered = 1
+        Stretched = 2
+        Tiled = 3
+    End Enum
+
+    Public Enum Alpha
+        [Default] = 0
+        Opaque = 1
+        Transparent = 2
+    End Enum
+
+    ''' <summary>Bag of appearance settings. Owners read what they can map to WinForms.</summary>
+    Public Class Appearance
+        Friend Event Changed As EventHandler
+
+        Private m_backColor As Color = Color.Empty
+        Private m_foreColor As Color = Color.Empty
+        Private m_textHAlign As HAlign = HAlign.Default
+        Private m_image As Object
+        Private m_imageBackground As Image
+
+        Public Property BackColor As Color
+            Get
+                Return m_backColor
+            End Get
+            Set(value As Color)
+                m_backColor = value
+                OnChanged()
+            End Set
+        End Property
+
+        Public Property ForeColor As Color
+            Get
+                Return m_foreColor
+            End Get
+            Set(value As Color)
+                m_foreColor = value
+                OnChanged()
+            End Set
+        End Property
+
+        Public Property BackColor2 As Color
+        Public Property BorderColor As Color
+        Public Property BackGradientStyle As GradientStyle
+        Public Property BackGradientAlignment As GradientAlignment
+        Public Property TextTrimming As TextTrimming
+        Public Property ImageBackgroundAlpha As Alpha
+        Public Property ImageBackgroundStyle As ImageBackgroundStyle
+
+        Public Property TextHAlign As HAlign
+            Get
+                Return m_textHAlign
+            End Get
+            Set(value As HAlign)
+                m_textHAlign = value
+                OnChanged()
+            End Set
+        End Property
+
+        Public Property TextHAlignAsString As String
+            Get
+                Return m_textHAlign.ToString()
+            End Get
+            Set(value As String)
+                Dim h As HAlign
+                If [Enum].TryParse(Of HAlign)(value, True, h) Then TextHAlign = h
+            End Set
+        End Property
+
+        ''' <summary>An Image, or anything the designer stored (resources give an Image).</summary>
+        Public Property Image As Object
+            Get
+                Return m_image
+            End Get
+            Set(value As Object)
+                m_image = value
+                OnChanged()
+            End Set
+        End Property
+
+        Public Property ImageBackground As Image
+            Get
+                Return m_imageBackground
+            End Get
+            Set(value As Image)
+                m_imageBackground = value
+                OnChanged()
+            End Set
+        End Property
+
+        Friend ReadOnly Property ImageAsImage As Image
+            Get
+                Return TryCast(m_image, Image)
+            End Get
+        End Property
+
+        Private Sub OnChanged()
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
+
+        Friend Shared Function ToContentAlignment(h As HAlign) As ContentAlignment
+            Select Case h
+                Case HAlign.Center : Return ContentAlignment.MiddleCenter
+                Case HAlign.Right : Return ContentAlignment.MiddleRight
+                Case Else : Return ContentAlignment.MiddleLeft
+            End Select
+        End Function
+    End Class
+
+    Public Class ValueListItem
+        Public Sub New()
+        End Sub
+
+        Public Sub New(dataValue As Object, displayText As String)
+            Me.DataValue = dataValue
+            Me.DisplayText = displayText
+        End Sub
+
+        Public Property DataValue As Object
+        Public Property DisplayText As String
+
+        Public Overrides Function ToString() As String
+            If DisplayText IsNot Nothing Then Return DisplayText
+            If DataValue Is Nothing Then Return ""
+            Return DataValue.ToString()
+        End Function
+    End Class
+
+    Public Class ValueListItemsCollection
+        Inherits System.Collections.ObjectModel.Collection(Of ValueListItem)
+
+        Friend Event Changed As EventHandler
+
+        Public Sub AddRange(items As ValueListItem())
+            For Each it In items
+                MyBase.Items.Add(it)
+            Next
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub InsertItem(index As Integer, item As ValueListItem)
+            MyBase.InsertItem(index, item)
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub RemoveItem(index As Integer)
+            MyBase.RemoveItem(index)
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
+    End Class
+
+End Namespace
