@@ -24,14 +24,15 @@ Public Class frmAttachmentEdit
 
         Dim adotemp As New DataSet
         ' get the details for this attachment
-        adotemp = clsDatabaseFunctions.AttachmentGetDataset(lngAttachmentID)
+        adotemp = clsDatabaseFunctions.AttachmentGetDataset(g_lngContactID)
+        Dim drAttachment() As DataRow = adotemp.Tables(0).Select("AttachmentID = " & lngAttachmentID)
 
         ' make sure we have data
-        If adotemp.Tables(0).Rows.Count > 0 Then
+        If drAttachment.Length > 0 Then
 
             ' populate the fields
-            txtFileName.Text = adotemp.Tables(0).Rows(0).Item("AttachmentFileName")
-            cmbType.Value = adotemp.Tables(0).Rows(0).Item("AttachmentTypeID")
+            txtFileName.Text = drAttachment(0).Item("AttachmentFileName")
+            cmbType.Value = drAttachment(0).Item("AttachmentTypeID")
         End If
         Exit Sub
     End Sub

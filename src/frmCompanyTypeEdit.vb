@@ -26,7 +26,7 @@ Public Class frmCompanyTypeEdit
     End Sub
 
     Private Function ValidateForm() As Boolean
-        Dim dsCompanyTypes As DataSet
+        Dim dsCompanyTypes As DataSet = clsDatabaseFunctions.CompanyTypeGetDataset(txtCompanyType.Text, True)
 
         Try
             ' Only null or empty text is rejected; a name of spaces passes.

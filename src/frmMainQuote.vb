@@ -232,7 +232,7 @@ Public Class frmMainQuote
             ElseIf strItemKey = "Configurations" Then
 
             ElseIf strItemKey = "Users" Then
-
+                Me.SetDisplayedForm(New frmUsersView)
             End If
         ElseIf strGroupKey = "Maintenance" Then
             strItemKey = uebiItem.Key
