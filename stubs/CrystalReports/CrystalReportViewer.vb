@@ -24,6 +24,8 @@ Namespace CrystalDecisions.Windows.Forms
                 .Font = New Font(FontFamily.GenericMonospace, 9.0!)
                 .BackColor = SystemColors.Window
                 .Dock = DockStyle.Fill
+                ' Not a tab stop, so the form's first focus doesn't select the whole text.
+                .TabStop = False
             End With
             Me.Controls.Add(m_txtReport)
         End Sub
@@ -56,6 +58,7 @@ Namespace CrystalDecisions.Windows.Forms
                 m_txtReport.Text = ""
             Else
                 m_txtReport.Lines = rptDocument.RenderLines().ToArray()
+                m_txtReport.Select(0, 0)
             End If
         End Sub
 

@@ -1,5 +1,5 @@
 ' Stand-in for the Outlook interop enumerations (Microsoft.Office.Interop.Outlook): the values the
-' program uses, with the real numbers.
+' program uses (and the defaults a new item has), with the real numbers.
 
 Namespace Microsoft.Office.Interop.Outlook
 
@@ -13,7 +13,6 @@ Namespace Microsoft.Office.Interop.Outlook
     End Enum
 
     Public Enum OlImportance
-        olImportanceLow = 0
         olImportanceNormal = 1
         olImportanceHigh = 2
     End Enum
