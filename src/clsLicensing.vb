@@ -171,7 +171,7 @@ Public Class clsLicensing
                 Case "IsTrial"
                     If CBool(strValue) Then blnIsTrial = True Else blnIsTrial = False
                 Case "ExpireDate"
-                    intDaysDiff = DateDiff(DateInterval.Day, Now(), strValue)
+                    intDaysDiff = DateDiff(DateInterval.Day, Now(), CDate(strValue))
             End Select
         Next
 

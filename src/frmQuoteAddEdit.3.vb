@@ -28,7 +28,7 @@ Partial Public Class frmQuoteAddEdit
         lblQuoteMsg.Visible = False
     End Sub
 
-    Private Sub txtSectionDesc_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtSectionDesc_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSectionDesc.ValueChanged
 
         HideStatus()
 
@@ -50,7 +50,7 @@ Partial Public Class frmQuoteAddEdit
     ''' Uses the same tab-to-group mapping as txtSectionDesc_ValueChanged. Keep all three handlers
     ''' in step.
     ''' </summary>
-    Private Sub dgItems_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgItems_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgItems.Click
         Dim currentTab As String = tabQuote.ActiveTab.Key
 
         If currentTab = "Items" Then
@@ -61,7 +61,7 @@ Partial Public Class frmQuoteAddEdit
 
     End Sub
 
-    Private Sub dgItems_AfterCellActivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgItems_AfterCellActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgItems.AfterCellActivate
 
         Dim currentTab As String = tabQuote.ActiveTab.Key
         If currentTab = "Items" Then
@@ -74,7 +74,7 @@ Partial Public Class frmQuoteAddEdit
 
 #End Region
 
-    Private Sub txtQuoteDescription_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtQuoteDescription_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtQuoteDescription.TextChanged
         HideStatus()
     End Sub
 
@@ -82,15 +82,15 @@ Partial Public Class frmQuoteAddEdit
     ''' Enter, GotFocus and MouseClick all select group 0, so these fields highlight the same panel
     ''' however focus arrives.
     ''' </summary>
-    Private Sub cmbEstConversionDate_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbEstConversionDate_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbEstConversionDate.Enter
         uebQuote.Groups(0).Selected = True
     End Sub
 
-    Private Sub chkQuoteIsVerbal_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkQuoteIsVerbal_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkQuoteIsVerbal.GotFocus
         uebQuote.Groups(0).Selected = True
     End Sub
 
-    Private Sub cmbEstConversionDate_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub cmbEstConversionDate_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmbEstConversionDate.MouseClick
         uebQuote.Groups(0).Selected = True
     End Sub
 

@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmQuoteAddEdit
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -1875,4 +1891,88 @@ Partial Class frmQuoteAddEdit
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblSubTotal As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtSectionCode As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents btnPrevSection As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtSectionDesc As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents btnSaveSection As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnDeleteSection As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnNextSection As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnAddSection As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblSectionStatus As System.Windows.Forms.Label
+    Friend WithEvents dgItems As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents dgFollowup As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents cmbTradingName As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents txtEmployeeLastName As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel12 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtCustomerLastName As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtFax As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPhone As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbCustomerFirstName As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents btnCustomer As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmbCustomer As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cmbEmployeeFirstName As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraLabel15 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtMessage As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtEmail As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel11 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbQuoteDate As Infragistics.Win.UltraWinSchedule.UltraCalendarCombo
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtQuoteNo As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbReferral As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraGroupBox3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraLabel27 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel26 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel25 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel14 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel13 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents tbSuccessPercentage As Infragistics.Win.UltraWinEditors.UltraTrackBar
+    Friend WithEvents lblEstConversionRateLabel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbActConversionDate As Infragistics.Win.UltraWinSchedule.UltraCalendarCombo
+    Friend WithEvents lblActConversionDateLabel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbEstConversionDate As Infragistics.Win.UltraWinSchedule.UltraCalendarCombo
+    Friend WithEvents lblExtConversionDateLabel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents btnStage As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnReferral As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnPayment As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents chkQuoteIsVerbal As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtGST As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel24 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtProfIndemnity As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel23 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtQuoteDescription As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel22 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtCurrencyVariation As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel21 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbPayment As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraLabel20 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtLostTo As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel19 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbStage As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraLabel18 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtEstimatedValue As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel17 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtFreight As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel16 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents uspItems As UgSelectionPreserve
+    Friend WithEvents uspFollowup As UgSelectionPreserve
 End Class

@@ -5,6 +5,37 @@ Imports ValtatiaQuoteBusinessFramework
 Partial Public Class frmQuoteAddEdit
     Inherits System.Windows.Forms.Form
 
+    'Section IDs in display order, and the position of the one shown
+    Private m_lstSectionIDList As New List(Of Long)
+    Private m_intCurrentSectionIndex As Integer = 0
+
+    'Logged-in user, the user's employee contact and that contact's company
+    Private m_lngUserID As Long
+    Private m_lngUserContactID As Long
+    Private m_lngUserCompanyID As Long
+
+    Private m_dblTaxPercentage As Double
+    Private m_strReportPDFPath As String
+    ' Set only while a copy with items waits for its first save; the listed sections are then
+    ' the source's and are copied to the new quote.
+    Private m_blnCopySections As Boolean
+
+    'Outlook
+    Private m_objOutlookApp As Microsoft.Office.Interop.Outlook.Application
+    Private m_miEmail As Microsoft.Office.Interop.Outlook.MailItem
+    Private m_blnOutlookNeedsClose As Boolean
+
+    'Employee details used in the e-mail signature
+    Private m_strEmployeeEmail As String
+    Private m_strEmployeePosition As String
+
+    Public Sub New()
+
+        ' This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+
     ''' <summary>
     ''' Sums the item totals of the current section and writes the sum back to the section, keeping
     ''' its existing description. m_intCurrentSectionIndex must be a valid index into
@@ -529,7 +560,7 @@ Partial Public Class frmQuoteAddEdit
     ''' <summary>
     ''' Every key named here must be a column of the items dataset, or the lookup throws.
     ''' </summary>
-    Private Sub dgItems_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs)
+    Private Sub dgItems_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles dgItems.InitializeLayout
 
         dgItems.DisplayLayout.BorderStyle = UIElementBorderStyle.Rounded4
 
@@ -560,7 +591,7 @@ Partial Public Class frmQuoteAddEdit
     ''' Tax is the unit price times the tax percentage over 100, times the quantity. For example,
     ''' 100 at 10% for 3 items gives 30.
     ''' </summary>
-    Private Sub dgItems_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs)
+    Private Sub dgItems_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles dgItems.InitializeRow
 
         e.Row.Cells("Tax Amount").Value = ((e.Row.Cells("QuoteItemPrice").Value * m_dblTaxPercentage) / 100) * e.Row.Cells("QuoteItemQty").Value
 
@@ -576,7 +607,7 @@ Partial Public Class frmQuoteAddEdit
 
     End Sub
 
-    Private Sub dgFollowup_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs)
+    Private Sub dgFollowup_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles dgFollowup.InitializeLayout
 
         dgFollowup.DisplayLayout.BorderStyle = UIElementBorderStyle.Rounded4
 
@@ -617,6 +648,342 @@ Partial Public Class frmQuoteAddEdit
         ' column must hold the ID.
         If dsTradingName.Tables(0).Rows.Count > 0 Then
             cmbTradingName.Value = dsTradingName.Tables(0).Rows(0).Item(0)
+        End If
+
+    End Sub
+
+    Private Sub frmQuoteAddEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Try
+            ' The logged-in user's employee contact is preselected, and that contact's company
+            ' supplies the trading names and the employee list.
+            m_lngUserID = g_lngLoggedInUserID
+            Dim dsUserContact As DataSet = clsDatabaseFunctions.QuoteUserContactGetDatasetByUserID(m_lngUserID)
+            If dsUserContact.Tables(0).Rows.Count > 0 Then
+                m_lngUserContactID = dsUserContact.Tables(0).Rows(0).Item("ContactID")
+                m_lngUserCompanyID = clsDatabaseFunctions.ContactGetDatasetByContactID(m_lngUserContactID).Tables(0).Rows(0).Item("CompanyID")
+            End If
+
+            ' A missing or non-numeric "GST" setting leaves the rate at 0, as in frmItemSelect.
+            System.Double.TryParse(clsDatabaseFunctions.ConfigurationGetValue("GST"), m_dblTaxPercentage)
+            cmbQuoteDate.Value = Now.Date
+
+            PopulateComboBoxes()
+            PopulateForm()
+
+            ' A copy is a new quote. A copy with items is saved at once, so the sections and items
+            ' shown from then on are the copy's own and not the source's.
+            If g_blnCopyQuote Or g_blnCopyQuoteWithItems Then
+                m_blnCopySections = g_blnCopyQuoteWithItems
+                If m_blnCopySections Then LoadSectionIDList()
+                g_lngQuoteID = 0
+                g_blnCopyQuote = False
+                g_blnCopyQuoteWithItems = False
+                If m_blnCopySections Then SaveQuote()
+            End If
+
+            PopulateItemsDisplay()
+            DisplaySectionCount()
+            DisplayQuoteTotal()
+
+        Catch ex As Exception
+            ExceptionHandler(ex)
+        End Try
+
+    End Sub
+
+    Private Sub uebQuote_ItemClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles uebQuote.ItemClick
+
+        Try
+            ' Dispatch is by item Key, because the item texts (Email, Edit, Delete, Cancel) repeat
+            ' across the groups.
+            Select Case e.Item.Key
+
+                Case "Save Quote"
+                    If SaveQuote() Then
+                        MsgBox("Quote Saved", MsgBoxStyle.OkOnly, "Saved Data")
+                    End If
+
+                Case "Preview Quote"
+                    ' The report reads the quote from the database, so it is saved first.
+                    If SaveQuote() Then
+                        g_strReportFileName = "rptQuotePreview.rpt"
+                        Dim frmReport As New frmCrystalReportViewer
+                        frmReport.ShowDialog()
+                    End If
+
+                Case "Email Quote"
+                    If SaveQuote() Then
+                        ' The PDF is written under the quote name into this folder, and attached
+                        ' from there.
+                        g_strQuoteName = "Quote No. " & txtQuoteNo.Text & " - " & cmbCustomer.Text
+                        m_strReportPDFPath = clsDatabaseFunctions.ConfigurationGetValue("Report PDF Path")
+                        If clsGeneralMethods.ExportQuoteReportToDisk() Then
+                            EmailQuote()
+                        End If
+                    End If
+
+                Case "Insert Item"
+                    ' Items are stored at once against the quote and the current section, so both
+                    ' are saved first.
+                    If SaveQuote() Then
+                        g_lngItemID = 0
+                        Dim frmSelect As New frmItemSelect
+                        frmSelect.ShowDialog()
+                        ' frmItemSelect leaves the chosen item in g_lngItemID, or 0 for none.
+                        If g_lngItemID <> 0 Then
+                            Dim frmItem As New frmQuoteItemEdit(g_lngItemID, 0, 0)
+                            frmItem.ShowDialog()
+                            RecalculateSectionTotal()
+                            PopulateItemsDisplay()
+                            DisplayQuoteTotal()
+                        End If
+                    End If
+
+                Case "Edit Item"
+                    If dgItems.ActiveRow Is Nothing Then
+                        MsgBox("Need to select a record to update.", MsgBoxStyle.OkCancel, "No Record Selected")
+                    Else
+                        dgItems_MouseDoubleClick(sender, Nothing)
+                    End If
+
+                Case "Delete Item"
+                    If dgItems.ActiveRow Is Nothing Then
+                        MsgBox("Need to select a record to delete.", MsgBoxStyle.OkCancel, "No Record Selected")
+                    ElseIf MsgBox("Are you sure you want to delete item?", MsgBoxStyle.OkCancel, "Delete Item") = MsgBoxResult.Ok Then
+                        clsDatabaseFunctions.QuoteItemDelete(dgItems.ActiveRow.Cells(0).Value)
+                        RecalculateSectionTotal()
+                        PopulateItemsDisplay()
+                        DisplayQuoteTotal()
+                    End If
+
+                Case "Email Followup"
+                    ' A follow-up belongs to a saved quote.
+                    If g_lngQuoteID = 0 AndAlso Not SaveQuote() Then Exit Sub
+                    If EmailFollowup() Then
+                        clsDatabaseFunctions.QuoteFollowupInsert(Now.ToShortDateString, Now.ToShortTimeString, "Followup e-mail to " & txtEmail.Text, g_strLoggedInUser, g_lngQuoteID)
+                        PopulateFollowupGrid(g_lngQuoteID)
+                    End If
+
+                Case "Phone Followup"
+                    If g_lngQuoteID = 0 AndAlso Not SaveQuote() Then Exit Sub
+                    ' With g_lngQuoteFollowupID at 0 the note form opens empty and updates nothing;
+                    ' the note typed there is stored here as a new follow-up.
+                    g_lngQuoteFollowupID = 0
+                    Dim frmFollowup As New frmQuoteFollowupEdit
+                    If frmFollowup.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                        clsDatabaseFunctions.QuoteFollowupInsert(Now.ToShortDateString, Now.ToShortTimeString, frmFollowup.txtQuoteFollowupNote.Text, g_strLoggedInUser, g_lngQuoteID)
+                        PopulateFollowupGrid(g_lngQuoteID)
+                    End If
+
+                Case "Edit Followup"
+                    If dgFollowup.ActiveRow Is Nothing Then
+                        MsgBox("Need to select record to update.", MsgBoxStyle.OkCancel, "No Record Selected")
+                    Else
+                        dgFollowup_MouseDoubleClick(sender, Nothing)
+                    End If
+
+                Case "Delete Followup"
+                    If dgFollowup.ActiveRow Is Nothing Then
+                        MsgBox("Need to select a record to delete.", MsgBoxStyle.OkCancel, "No Record Selected")
+                    ElseIf MsgBox("Are you sure you want to delete followup?", MsgBoxStyle.OkCancel, "Delete Followup") = MsgBoxResult.Ok Then
+                        clsDatabaseFunctions.QuoteFollowupDelete(dgFollowup.ActiveRow.Cells(0).Value)
+                        PopulateFollowupGrid(g_lngQuoteID)
+                    End If
+
+                Case "Cancel Quote", "Cancel Item", "Cancel Followup"
+                    Me.Close()
+
+            End Select
+
+        Catch ex As Exception
+            ExceptionHandler(ex)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Saves the quote and the section on screen. A quote with no ID (new or copied) is inserted
+    ''' and takes the new ID; any other is updated. With no section yet, the code and name on
+    ''' screen become the first one. Returns False when the quote could not be saved.
+    ''' </summary>
+    Private Function SaveQuote() As Boolean
+
+        Try
+            Dim blnSaved As Boolean
+
+            If g_lngQuoteID = 0 Then
+                g_lngQuoteID = CreateQuote()
+                blnSaved = g_lngQuoteID > 0
+                If blnSaved And m_blnCopySections Then CopyQuoteSections()
+            Else
+                blnSaved = clsDatabaseFunctions.QuoteUpdate( _
+                    g_lngQuoteID, _
+                    txtQuoteNo.Text, _
+                    CDate(cmbQuoteDate.Value).Date, _
+                    cmbEstConversionDate.Value, _
+                    (tbSuccessPercentage.Value * 25), _
+                    cmbActConversionDate.Value, _
+                    cmbCustomer.Value, _
+                    cmbCustomerFirstName.Value, _
+                    cmbTradingName.Value, _
+                    cmbEmployeeFirstName.Value, _
+                    txtMessage.Text, _
+                    txtFreight.Value, _
+                    txtProfIndemnity.Text, _
+                    txtQuoteDescription.Text, _
+                    txtCurrencyVariation.Text, _
+                    cmbPayment.Value, _
+                    cmbStage.Value, _
+                    txtGST.Value, _
+                    cmbReferral.Value, _
+                    txtLostTo.Text, _
+                    chkQuoteIsVerbal.Checked)
+            End If
+
+            If Not blnSaved Then
+                MsgBox("Error can not save quote", MsgBoxStyle.OkOnly, "Error Saved Data")
+                Return False
+            End If
+
+            If m_lstSectionIDList.Count = 0 Then
+                Dim lngSectionID As Long = CreateQuoteSection(txtSectionCode.Text, txtSectionDesc.Text, 0)
+                If lngSectionID > 0 Then m_lstSectionIDList.Add(lngSectionID)
+            Else
+                UpdateQuoteSection()
+            End If
+
+            PopulateItemsDisplay()
+            DisplaySectionCount()
+            Return True
+
+        Catch exExceptionObject As Exception
+            ExceptionHandler(exExceptionObject)
+            Return False
+        End Try
+
+    End Function
+
+    ''' <summary>
+    ''' Gives a copied quote its own copy of each listed section and of the items in it, and the
+    ''' list then holds the copies. The list position is added to each code, since codes made in
+    ''' the same second would otherwise match.
+    ''' </summary>
+    Private Sub CopyQuoteSections()
+
+        Dim lstCopyIDList As New List(Of Long)
+
+        For Each lngSectionID As Long In m_lstSectionIDList
+
+            Dim drSection As DataRow = clsDatabaseFunctions.QuoteSectionGetDatasetBySectionID(lngSectionID).Tables(0).Rows(0)
+            Dim lngCopyID As Long = CreateQuoteSection(GenerateSectionCode() & lstCopyIDList.Count, drSection("QuoteSectionDesc"), drSection("QuoteSectionSubTotal"))
+
+            For Each drItem As DataRow In clsDatabaseFunctions.QuoteItemGetDatasetBySectionID(lngSectionID).Tables(0).Rows
+                clsDatabaseFunctions.QuoteItemInsert(drItem("QuoteItemDescription"), drItem("QuoteItemPrice"), drItem("QuoteItemQty"), drItem("ItemID"), g_lngQuoteID, lngCopyID, drItem("LeadTimeID"))
+            Next
+
+            lstCopyIDList.Add(lngCopyID)
+
+        Next
+
+        m_lstSectionIDList = lstCopyIDList
+        m_blnCopySections = False
+
+    End Sub
+
+    ''' <summary>
+    ''' Shows the total of all the quote's items as the estimated value, and the tax on it at the
+    ''' configured rate as the total tax. Both read 0.00 until the quote is saved.
+    ''' </summary>
+    Private Sub DisplayQuoteTotal()
+
+        Dim decTotalAmount As Decimal = 0
+
+        If g_lngQuoteID > 0 Then
+            Dim dsItems As DataSet = clsDatabaseFunctions.QuoteItemGetByQuoteIDDataset(g_lngQuoteID)
+            For Each drCurrentRow As DataRow In dsItems.Tables(0).Rows
+                decTotalAmount += drCurrentRow.Item("QuoteItemTotalPrice")
+            Next
+        End If
+
+        txtEstimatedValue.Text = decTotalAmount.ToString("0.00")
+        txtGST.Text = (decTotalAmount * m_dblTaxPercentage / 100).ToString("0.00")
+
+    End Sub
+
+    ''' <summary>
+    ''' With no section yet, the code and name on screen become the first section; otherwise a new
+    ''' empty section is added after the others and shown.
+    ''' </summary>
+    Private Sub btnAddSection_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddSection.Click
+
+        Try
+            If m_lstSectionIDList.Count > 0 Then
+                txtSectionCode.Text = GenerateSectionCode()
+                txtSectionDesc.Text = ""
+            End If
+
+            Dim lngSectionID As Long = CreateQuoteSection(txtSectionCode.Text, txtSectionDesc.Text, 0)
+            If lngSectionID > 0 Then
+                m_lstSectionIDList.Add(lngSectionID)
+                m_intCurrentSectionIndex = m_lstSectionIDList.Count - 1
+            End If
+
+            PopulateItemsDisplay()
+            DisplaySectionCount()
+            txtSectionDesc.Focus()
+
+        Catch exExceptionObject As Exception
+            ExceptionHandler(exExceptionObject)
+        End Try
+
+    End Sub
+
+    Private Sub btnSaveSection_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveSection.Click
+
+        'Save the section name shown
+        UpdateQuoteSection()
+
+    End Sub
+
+    ''' <summary>
+    ''' Sections are not deleted in cascade, so the section's items are deleted first.
+    ''' </summary>
+    Private Sub btnDeleteSection_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteSection.Click
+
+        Try
+            If MsgBox("Are you sure you want to delete section and its items?", MsgBoxStyle.OkCancel, "Delete Section") = MsgBoxResult.Ok Then
+
+                Dim lngSectionID As Long = m_lstSectionIDList(m_intCurrentSectionIndex)
+
+                For Each drItem As DataRow In clsDatabaseFunctions.QuoteItemGetDatasetBySectionID(lngSectionID).Tables(0).Rows
+                    clsDatabaseFunctions.QuoteItemDelete(drItem("QuoteItemID"))
+                Next
+                clsDatabaseFunctions.QuoteSectionDelete(lngSectionID)
+
+                m_lstSectionIDList.RemoveAt(m_intCurrentSectionIndex)
+                m_intCurrentSectionIndex = Math.Max(0, m_intCurrentSectionIndex - 1)
+
+                PopulateItemsDisplay()
+                DisplaySectionCount()
+                DisplayQuoteTotal()
+
+            End If
+        Catch exExceptionObject As Exception
+            ExceptionHandler(exExceptionObject)
+        End Try
+
+    End Sub
+
+    Private Sub btnNextSection_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNextSection.Click, btnPrevSection.Click
+
+        'Step one section forward or back, staying within the list
+        Dim intNewIndex As Integer = m_intCurrentSectionIndex + If(sender Is btnNextSection, 1, -1)
+
+        If intNewIndex >= 0 And intNewIndex < m_lstSectionIDList.Count Then
+            m_intCurrentSectionIndex = intNewIndex
+            PopulateItemsDisplay()
+            DisplaySectionCount()
         End If
 
     End Sub

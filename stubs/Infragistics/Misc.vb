@@ -12,7 +12,7 @@ Namespace Infragistics.Win.Misc
 
         Public Property Appearance As Appearance
             Get
-                If m_appearance Is Nothing Then Appearance = New Appearance()
+                If m_appearance Is Nothing Then Me.Appearance = New Appearance()
                 Return m_appearance
             End Get
             Set(value As Appearance)
