@@ -17,4 +17,5 @@ if ! ip netns exec quoting bash -c 'exec 3<>/dev/tcp/127.0.0.1/1433' 2>/dev/null
   ip netns exec quoting setsid mono stubs/SqlServer/bin/Debug/net48/SqlServerStandIn.exe --data "$data" > "$data/server.log" 2>&1 &
   for i in $(seq 50); do ip netns exec quoting bash -c 'exec 3<>/dev/tcp/127.0.0.1/1433' 2>/dev/null && break; sleep 0.2; done
 fi
-MONO_IOMAP=all exec ip netns exec quoting mono src/bin/Debug/net48/App.exe
+cd src/bin/Debug/net48
+MONO_IOMAP=all exec ip netns exec quoting mono App.exe

@@ -714,9 +714,9 @@ Partial Public Class frmQuoteAddEdit
 
                 Case "Email Quote"
                     If SaveQuote() Then
-                        ' The PDF is written under the quote name into this folder, and attached
+                        ' The PDF is written to this folder under the quote number, and attached
                         ' from there.
-                        g_strQuoteName = "Quote No. " & txtQuoteNo.Text & " - " & cmbCustomer.Text
+                        g_strQuoteName = txtQuoteNo.Text
                         m_strReportPDFPath = clsDatabaseFunctions.ConfigurationGetValue("Report PDF Path")
                         If clsGeneralMethods.ExportQuoteReportToDisk() Then
                             EmailQuote()
