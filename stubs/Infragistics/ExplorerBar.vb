@@ -558,8 +558,15 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         End Sub
 
         Private Sub ArrangeButtons()
+            Dim total = 2
+            For Each c As Control In Controls
+                total += c.Height + If(TypeOf c.Tag Is UltraExplorerBarGroup, 2, 1)
+            Next
+            ' Leave room for the vertical scroll bar so no horizontal one appears.
+            Dim avail = Width - If(BorderStyle = BorderStyle.None, 0, 4)
+            If total > Height Then avail -= SystemInformation.VerticalScrollBarWidth
             Dim y = 2 + AutoScrollPosition.Y
-            Dim w = Math.Max(20, ClientSize.Width - 4)
+            Dim w = Math.Max(20, avail - 4)
             For Each c As Control In Controls
                 c.SetBounds(2, y, w, c.Height)
                 y += c.Height + If(TypeOf c.Tag Is UltraExplorerBarGroup, 2, 1)
