@@ -146,8 +146,8 @@ Module mdlStartUpCheckFirstTimeRun
     End Sub
 
     ''' <summary>
-    ''' Runs only the first script whose full path contains "1" against master. Returns False for an
-    ''' empty folder or an empty matching file. If no path contains "1", nothing runs and the result
+    ''' Runs only the first script whose file name contains "1" against master. Returns False for an
+    ''' empty folder or an empty matching file. If no file name contains "1", nothing runs and the result
     ''' stays True.
     ''' </summary>
     Public Function CreateDatabaseForSingle(ByRef ErrorMessage As String) As Boolean
@@ -162,8 +162,8 @@ Module mdlStartUpCheckFirstTimeRun
             Files = Directory.GetFiles(Application.StartupPath & "\SQL Scripts")
             If Files.Count > 0 Then
                 For f As Integer = 0 To Files.Count - 1
-                    ' Contains tests the whole path, so a "1" in a folder name matches every file.
-                    If Files(f).Contains("1") Then
+                    ' Only the file name is tested, so a "1" in a folder name does not match every file.
+                    If Path.GetFileName(Files(f)).Contains("1") Then
                         scripts = GetFileContents(Files(f))
                         If scripts.Length > 0 Then
                             ' Each GO becomes a line break and the file is sent as one command,
@@ -202,7 +202,7 @@ Module mdlStartUpCheckFirstTimeRun
             Files = Directory.GetFiles(Application.StartupPath & "\SQL Scripts")
             If Files.Count > 0 Then
                 For f As Integer = 0 To Files.Count - 1
-                    If Files(f).Contains("1") Then
+                    If Path.GetFileName(Files(f)).Contains("1") Then
                         scripts = GetFileContents(Files(f))
                         If scripts.Length > 0 Then
                             scripts = scripts.Replace("GO", vbCrLf)
