@@ -51,6 +51,8 @@ Public Class frmRestartScreen
         ' Restarts one tick after the label reads 0 seconds.
         If intProgress >= 101 Then
             Application.Restart()
+            ' The timer stays off once the restart is asked for, so no later tick starts another copy.
+            Exit Sub
         End If
 
         trm.Enabled = True

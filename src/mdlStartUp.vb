@@ -65,7 +65,7 @@ Module mdlStartUp
     ''' Unsaved work in the other copy is lost.
     ''' </summary>
     Private Sub KillProces()
-        Dim arProcess() As Process = Process.GetProcesses
+        Dim arProcess() As Process = Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName)
         Dim CurrentProcess As Process
         For Each CurrentProcess In arProcess
             If CurrentProcess.ProcessName = Process.GetCurrentProcess.ProcessName AndAlso CurrentProcess.Id <> Process.GetCurrentProcess.Id Then
