@@ -184,11 +184,11 @@ Public Class clsGeneralMethods
         Dim cmParams(1) As SqlParameter
         Dim dsResults As DataSet
 
-        ' Both bounds are sent as date-only strings. @PeriodTo compares as the start of the end
-        ' day, so quotes timestamped later that day are not matched.
+        ' @PeriodFrom is sent as a date-only string (the start of the first day); @PeriodTo keeps
+        ' its time, so quotes up to the end time the forms set (23:59:59) on the last day match.
         cmParams(0) = New SqlParameter("@PeriodFrom", dPeriodFrom.Date.ToString("yyyy-MM-dd"))
 
-        cmParams(1) = New SqlParameter("@PeriodTo", dPeriodTo.Date.ToString("yyyy-MM-dd"))
+        cmParams(1) = New SqlParameter("@PeriodTo", dPeriodTo.ToString("yyyy-MM-dd HH:mm:ss"))
 
         dsResults = SQLHelper.ExecuteDataSet(ApplicationVariables.g_strConnectionString, CommandType.Text, strSQL, cmParams)
 

@@ -58,6 +58,8 @@ Public Class frmItemTypeEdit
                 Else
                     ItemTypeUpdate(g_lngItemTypeID, Me.txtItemTypeName.Text)
                 End If
+                ' Save/Exit closes the dialog once saved, as the other edit forms do.
+                Me.DialogResult = Windows.Forms.DialogResult.OK
             End If
         Catch ex As Exception
             ExceptionHandler(ex)

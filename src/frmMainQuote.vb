@@ -157,7 +157,8 @@ Public Class frmMainQuote
         'Set the new form to m_frmDisplayedForm - the best place to do this ofcourse
         'is to wrap it in a property i.e Property DisplayedForm()...
         m_frmDisplayedForm = frmForm
-        m_frmDisplayedForm.MdiParent = Me
+        ' A child form (not MdiParent = Me): Mono refuses to put an MDI child into Panel2's Controls.
+        m_frmDisplayedForm.TopLevel = False
         ' The form is hosted inside Panel2, beside the explorer bar. The Resize, SizeChanged and
         ' SplitterMoved handlers keep it sized to that panel.
         m_frmDisplayedForm.Parent = scSplit.Panel2

@@ -501,6 +501,17 @@ Namespace Infragistics.Win.UltraWinGrid
             Public Sub New()
                 DoubleBuffered = True
             End Sub
+
+            ' A right click keeps the selected rows selected (as in the real grid and .NET's
+            ' DataGridView), so the context menu acts on them; Mono's would select only the clicked row.
+            Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+                Dim keep As New List(Of DataGridViewRow)
+                If e.Button = MouseButtons.Right Then keep.AddRange(SelectedRows.Cast(Of DataGridViewRow)())
+                MyBase.OnMouseDown(e)
+                For Each gr In keep
+                    gr.Selected = True
+                Next
+            End Sub
         End Class
     End Class
 
