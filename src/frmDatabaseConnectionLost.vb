@@ -251,6 +251,10 @@ Public Class frmDatabaseConnectionLost
             mdlLogging.ExceptionHandler(ex)
         End Try
     End Sub
+    Private Sub frmDatabaseConnectionLost_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        ' Otherwise the alert timer outlives the dialog, and its next tick invokes on a closed form.
+        If timerDatabaseLostAlert IsNot Nothing Then timerDatabaseLostAlert.Stop()
+    End Sub
     Private Sub btnMinimize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMinimize.Click
         Me.WindowState = FormWindowState.Minimized
     End Sub
