@@ -55,7 +55,8 @@ Friend Module ApplicationVariables
     Public g_strDBFilePath As String = ""
     Public g_strDBLogPath As String = ""
 
-    Public g_strSavePath As String = "C:\"
+    ' The root of the program's drive ("C:\" for a program on C:), which is "/" under Mono.
+    Public g_strSavePath As String = IO.Path.GetPathRoot(Application.StartupPath)
 
 #End Region
 

@@ -352,6 +352,7 @@ Public Class frmQuoteCompanyEdit
                                         Case MsgBoxResult.Yes
                                             Dim ID As Long = Me.dgAddresses.ActiveRow.Cells(0).Value
                                             clsDatabaseFunctions.AddressDelete(ID)
+                                            PopulateAddressGrid(g_lngCompanyID)
                                     End Select
                                 Else
                                     MsgBox("Need to select a record to delete.", MsgBoxStyle.OkCancel, "No Record Selected")

@@ -142,6 +142,8 @@ Public Class frmQuoteContactEdit
             cmbUsername.Visible = False
         End If
 
+        ' A new contact starts without a picture; PopulateForm sets it for an existing one.
+        g_abytContactPicture = Nothing
         ' The combos are bound before this call so the salutation, department and user IDs read
         ' from the contact can match their rows.
         Me.PopulateForm(g_lngCompanyID, g_lngContactID)
@@ -256,6 +258,8 @@ Public Class frmQuoteContactEdit
     End Sub
 
     Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click
+        ' 0 makes the dialog add; an ID left by an earlier Update would overwrite that attachment.
+        g_lngAttachmentID = 0
         Dim frmTemp As New frmAttachmentEdit
         frmTemp.ShowDialog()
 

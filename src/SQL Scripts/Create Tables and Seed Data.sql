@@ -450,6 +450,14 @@ IF NOT EXISTS (SELECT 1 FROM xSalutation WHERE SalutationName = 'Lord')
 INSERT INTO xSalutation (SalutationName) VALUES ('Lord')
 GO
 
+-- The Attachment Type page is hidden, so the contact form's attachment types come from here.
+IF NOT EXISTS (SELECT 1 FROM xAttachmentType WHERE AttachmentTypeDescription = 'Document')
+INSERT INTO xAttachmentType (AttachmentTypeDescription) VALUES ('Document')
+GO
+IF NOT EXISTS (SELECT 1 FROM xAttachmentType WHERE AttachmentTypeDescription = 'Picture')
+INSERT INTO xAttachmentType (AttachmentTypeDescription) VALUES ('Picture')
+GO
+
 IF NOT EXISTS (SELECT 1 FROM xStates WHERE StateName = 'W.A.')
 INSERT INTO xStates (StateName) VALUES ('W.A.')
 GO
