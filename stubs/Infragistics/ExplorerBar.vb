@@ -442,11 +442,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             End Set
         End Property
 
-        ''' <summary>Raises ItemClick as a user click on the item would.</summary>
-        Public Sub PerformItemClick(item As UltraExplorerBarItem)
-            RaiseEvent ItemClick(Me, New ItemEventArgs(item))
-        End Sub
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             m_initializing = True
         End Sub
@@ -594,12 +589,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             RaiseEvent ItemClick(Me, New ItemEventArgs(item))
         End Sub
 
-        ''' <summary>The button that shows an item (Nothing when hidden); for tests.</summary>
-        Public Function GetItemControl(item As UltraExplorerBarItem) As Control
-            Dim b As Button = Nothing
-            m_itemButtons.TryGetValue(item, b)
-            Return b
-        End Function
     End Class
 
 End Namespace

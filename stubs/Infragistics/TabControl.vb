@@ -333,12 +333,6 @@ Namespace Infragistics.Win.UltraWinTabControl
             e.Graphics.DrawRectangle(SystemPens.ControlDark, r)
         End Sub
 
-        ''' <summary>The button that shows a tab in the strip; for tests.</summary>
-        Public Function GetTabButton(tab As UltraTab) As Control
-            Dim b As Button = Nothing
-            m_tabButtons.TryGetValue(tab, b)
-            Return b
-        End Function
     End Class
 
 End Namespace

@@ -66,14 +66,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Return New MouseEventArgs(e.Button, e.Clicks, p.X, p.Y, e.Delta)
         End Function
 
-        ''' <summary>The DataGridView that shows the rows (for tests and diagnostics).</summary>
-        <Browsable(False)>
-        Public ReadOnly Property InnerGrid As DataGridView
-            Get
-                Return m_dgv
-            End Get
-        End Property
-
 #Region "Public API"
         <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property DisplayLayout As UltraGridLayout
