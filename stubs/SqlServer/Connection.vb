@@ -170,7 +170,6 @@ Public Class TdsConnection
                     r.Pos += 1 + r.Data(r.Pos) * 2
                     If r.Remaining > 0 AndAlso (r.B() And 1) <> 0 Then _db.BeginTran(w)
                 End If
-            Case 9 ' save point: accepted, not supported by nesting
             Case Else
                 w.Error(50000, 16, "Unsupported transaction manager request " & req & ".")
         End Select

@@ -1,8 +1,6 @@
 ' Stands in for SQL Server: databases as SQLite files, sessions, batch execution and result sets.
 Imports System.Globalization
 Imports System.IO
-Imports System.Text
-Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
 Public Class SqlFailure
@@ -94,16 +92,6 @@ Public Module Catalog
             End Using
         End SyncLock
     End Sub
-
-    Public Sub DropDb(name As String)
-        Dim actual = FindDb(name)
-        If actual Is Nothing Then Throw New SqlFailure(3701, "Cannot drop the database '" & name & "', because it does not exist or you do not have permission.")
-        If actual.Equals("master", StringComparison.OrdinalIgnoreCase) Then Throw New SqlFailure(3708, "Cannot drop the database 'master' because it is a system database.")
-        For Each suffix In {"", "-wal", "-shm", "-journal"}
-            Dim p = Path.Combine(DataDir, actual & ".sqlite" & suffix)
-            If File.Exists(p) Then File.Delete(p)
-        Next
-    End Sub
 End Module
 
 Partial Public Class DbSession
@@ -119,9 +107,6 @@ Partial Public Class DbSession
     Private _w As TdsWriter
     Private _inProc As Boolean
     Private _vars As Dictionary(Of String, Object)
-    Private _tryDepth As Integer
-    Private _lastError As SqlFailure
-    Private _returned As Boolean
 
     Public Function Open(db As String) As Boolean
         Dim actual = FindDb(db)
@@ -224,18 +209,15 @@ Partial Public Class DbSession
 
     ' ---- batches ----
     Public Sub ExecuteBatch(sql As String, prms As Dictionary(Of String, Object), w As TdsWriter, inProc As Boolean)
-        _w = w : _inProc = inProc : _vars = prms : _tryDepth = 0 : _lastError = Nothing
-        For Each batch In SplitGo(sql)
-            _returned = False
-            Dim stmts As List(Of Stmt)
-            Try
-                stmts = TSqlParser.Parse(batch)
-            Catch ex As Exception
-                Report(New SqlFailure(102, "Incorrect syntax: " & ex.Message))
-                Continue For
-            End Try
-            ExecList(stmts)
-        Next
+        _w = w : _inProc = inProc : _vars = prms
+        Dim stmts As List(Of Stmt)
+        Try
+            stmts = TSqlParser.Parse(sql)
+        Catch ex As Exception
+            Report(New SqlFailure(102, "Incorrect syntax: " & ex.Message))
+            Return
+        End Try
+        ExecList(stmts)
     End Sub
 
     Private ReadOnly Property DoneToken As Integer
@@ -249,19 +231,13 @@ Partial Public Class DbSession
     End Sub
 
     Private Sub Report(f As SqlFailure)
-        If _tryDepth > 0 Then Throw f
         Program.Log("error " & f.Number & ": " & f.Message)
-        If f.Cls <= 10 Then
-            _w.Info(f.Number, f.Message)
-        Else
-            _w.Error(f.Number, f.Cls, f.Message)
-            _w.Done(DoneToken, 3, 0, 0)
-        End If
+        _w.Error(f.Number, f.Cls, f.Message)
+        _w.Done(DoneToken, 3, 0, 0)
     End Sub
 
     Private Sub ExecList(list As List(Of Stmt))
         For Each s In list
-            If _returned Then Exit For
             ExecStmt(s)
         Next
     End Sub
@@ -282,51 +258,9 @@ Partial Public Class DbSession
     Private Sub ExecStmt(s As Stmt)
         Select Case s.Kind
             Case "IF"
-                Dim ok = False, failed = False
-                Guard(Sub()
-                          Try
-                              ok = EvalCond(s.Toks)
-                          Catch
-                              failed = True
-                              Throw
-                          End Try
-                      End Sub)
-                If Not failed Then ExecList(If(ok, s.Body, s.ElseBody))
-            Case "BLOCK"
-                ExecList(s.Body)
-            Case "TRY"
-                Dim caught As SqlFailure = Nothing
-                _tryDepth += 1
-                Try
-                    ExecList(s.Body)
-                Catch ex As SqlFailure
-                    caught = ex
-                Finally
-                    _tryDepth -= 1
-                End Try
-                If caught IsNot Nothing Then
-                    Dim prev = _lastError
-                    _lastError = caught
-                    ExecList(s.ElseBody)
-                    _lastError = prev
-                End If
-            Case "BEGINTRAN"
-                Guard(Sub()
-                          BeginTran(_w)
-                          DoneMore()
-                      End Sub)
-            Case "COMMIT"
-                Guard(Sub()
-                          If _tranCount = 0 Then Throw New SqlFailure(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.")
-                          CommitTran(_w)
-                          DoneMore()
-                      End Sub)
-            Case "ROLLBACK"
-                Guard(Sub()
-                          If _tranCount = 0 Then Throw New SqlFailure(3903, "The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.")
-                          RollbackTran(_w)
-                          DoneMore()
-                      End Sub)
+                Dim ok = False
+                Guard(Sub() ok = EvalCond(s.Toks))
+                If ok Then ExecList(s.Body)
             Case "SQL"
                 Guard(Sub() ExecSql(s.Toks))
         End Select
@@ -365,10 +299,6 @@ Partial Public Class DbSession
         Return CLng(RunScalar(sql, used)) = 1
     End Function
 
-    Private Function EvalExpr(toks As List(Of Token)) As Object
-        Dim used As List(Of String) = Nothing
-        Return RunScalar("SELECT " & Rewrite(toks, used), used)
-    End Function
 
     Private Function RunScalar(sql As String, used As List(Of String)) As Object
         Using cmd = Conn.CreateCommand()
@@ -406,77 +336,18 @@ Partial Public Class DbSession
             Case "USE"
                 UseDb(NameText(toks(1)))
             Case "SET"
-                SetStmt(toks)
-            Case "DECLARE"
-                DeclareStmt(toks)
-            Case "PRINT"
-                _w.Info(0, CStr(EvalExpr(toks.GetRange(1, toks.Count - 1))))
-            Case "GO", "CHECKPOINT", "DBCC", "GRANT", "DENY", "REVOKE", "SAVE", "WAITFOR"
-                DoneMore()
-            Case "RETURN"
-                _returned = True
-            Case "RAISERROR"
-                Dim args = SplitArgs(toks, 1)
-                Dim msg = If(args.Count > 0, Convert.ToString(EvalExpr(args(0))), "")
-                Dim sev = If(args.Count > 1, CInt(EvalExpr(args(1))), 16)
-                Throw New SqlFailure(50000, msg, sev)
-            Case "THROW"
-                If toks.Count = 1 Then
-                    If _lastError IsNot Nothing Then Throw _lastError
-                    Throw New SqlFailure(10704, "To rethrow an error, a THROW statement must be used inside a CATCH block.")
-                End If
-                Dim args = SplitArgs(toks, 0)
-                Throw New SqlFailure(CInt(EvalExpr(args(0).GetRange(1, args(0).Count - 1))), Convert.ToString(EvalExpr(args(1))))
-            Case "EXEC", "EXECUTE"
-                ExecProc(toks)
-            Case "CREATE"
-                Dim kind = second
-                If kind = "UNIQUE" OrElse kind = "CLUSTERED" OrElse kind = "NONCLUSTERED" Then kind = "INDEX"
-                Select Case kind
-                    Case "DATABASE"
-                        CreateDb(NameText(toks(2)))
-                        DoneMore()
-                    Case "TABLE"
-                        RunSql(RewriteCreateTable(toks), Nothing, "")
-                    Case "VIEW", "INDEX"
-                        Dim used As List(Of String) = Nothing
-                        RunSql(Rewrite(toks, used), used, "")
-                    Case Else
-                        DoneMore() ' procedures, functions, triggers, logins, users, schemas: accepted, not kept
-                End Select
-            Case "ALTER"
-                If second = "TABLE" Then AlterTable(toks) Else DoneMore()
-            Case "DROP"
-                If second = "DATABASE" Then
-                    Dim n = NameText(toks(2))
-                    If n.Equals(DatabaseName, StringComparison.OrdinalIgnoreCase) Then Throw New SqlFailure(3702, "Cannot drop database """ & n & """ because it is currently in use.")
-                    DropDb(n)
-                    DoneMore()
-                ElseIf second = "TABLE" OrElse second = "VIEW" OrElse second = "INDEX" OrElse second = "TRIGGER" Then
-                    Dim t = toks
-                    If second = "INDEX" Then
-                        Dim onAt = t.FindIndex(Function(x) x.U = "ON")
-                        If onAt > 0 Then t = t.GetRange(0, onAt)
-                    End If
-                    Dim used As List(Of String) = Nothing
-                    RunSql(Rewrite(t, used), used, "")
-                Else
-                    DoneMore()
-                End If
-            Case "TRUNCATE"
-                Dim used As List(Of String) = Nothing
-                Dim t As New List(Of Token) From {New Token(TokKind.Word, "DELETE"), New Token(TokKind.Word, "FROM")}
-                t.AddRange(toks.GetRange(2, toks.Count - 2))
-                RunSql(Rewrite(t, used), used, "")
+                If second = "NOCOUNT" AndAlso toks.Count > 2 Then _noCount = toks(2).U = "ON"
+                DoneMore() ' other SET options: accepted, nothing to do
             Case Else
-                Dim used As List(Of String) = Nothing
-                Dim t = toks
-                If lead = "INSERT" AndAlso second <> "INTO" Then
-                    t = New List(Of Token)(toks) : t.Insert(1, New Token(TokKind.Word, "INTO"))
-                ElseIf lead = "DELETE" AndAlso second <> "FROM" Then
-                    t = New List(Of Token)(toks) : t.Insert(1, New Token(TokKind.Word, "FROM"))
+                If lead = "CREATE" AndAlso second = "DATABASE" Then
+                    CreateDb(NameText(toks(2)))
+                    DoneMore()
+                ElseIf lead = "CREATE" AndAlso second = "TABLE" Then
+                    RunSql(RewriteCreateTable(toks), Nothing, "")
+                Else
+                    Dim used As List(Of String) = Nothing
+                    RunSql(Rewrite(toks, used), used, lead)
                 End If
-                RunSql(Rewrite(t, used), used, lead)
         End Select
     End Sub
 
@@ -497,32 +368,11 @@ Partial Public Class DbSession
         DoneMore()
     End Sub
 
-    Private Sub SetStmt(toks As List(Of Token))
-        If toks.Count > 1 AndAlso toks(1).U = "NOCOUNT" AndAlso toks.Count > 2 Then
-            _noCount = toks(2).U = "ON"
-        ElseIf toks.Count > 3 AndAlso toks(1).Kind = TokKind.Var AndAlso toks(2).IsOp("=") Then
-            _vars(toks(1).Text) = EvalExpr(toks.GetRange(3, toks.Count - 3))
-        End If
-        DoneMore()
-    End Sub
-
-    Private Sub DeclareStmt(toks As List(Of Token))
-        For Each part In SplitArgs(toks, 0, 1)
-            If part.Count = 0 OrElse part(0).Kind <> TokKind.Var Then Continue For
-            Dim eq = part.FindIndex(Function(x) x.IsOp("="))
-            _vars(part(0).Text) = If(eq > 0, EvalExpr(part.GetRange(eq + 1, part.Count - eq - 1)), DBNull.Value)
-        Next
-        DoneMore()
-    End Sub
-
-    ' Splits toks(start..) at top-level commas; when the token at start is "(", its content is split.
-    Private Shared Function SplitArgs(toks As List(Of Token), start As Integer, Optional skip As Integer = -1) As List(Of List(Of Token))
+    ' Splits the content of the parentheses at toks(open) at top-level commas.
+    Private Shared Function SplitArgs(toks As List(Of Token), open As Integer) As List(Of List(Of Token))
         Dim r As New List(Of List(Of Token))
-        Dim i = If(skip >= 0, skip, start)
-        Dim endAt = toks.Count
-        If skip < 0 AndAlso i < toks.Count AndAlso toks(i).IsOp("(") Then
-            endAt = MatchParen(toks, i) : i += 1
-        End If
+        Dim i = open + 1
+        Dim endAt = MatchParen(toks, open)
         Dim cur As New List(Of Token)
         Dim depth = 0
         While i < endAt
@@ -551,49 +401,6 @@ Partial Public Class DbSession
         Next
         Return toks.Count
     End Function
-
-    Private Sub ExecProc(toks As List(Of Token))
-        If toks.Count > 1 AndAlso toks(1).IsOp("(") Then
-            Dim inner = toks.GetRange(2, MatchParen(toks, 1) - 2)
-            RunNested(Convert.ToString(EvalExpr(inner)), _vars)
-            Return
-        End If
-        Dim nameParts As New List(Of String)
-        Dim i = 1
-        While i < toks.Count AndAlso (toks(i).IsName OrElse toks(i).IsOp("."))
-            If toks(i).IsName Then nameParts.Add(toks(i).Text)
-            i += 1
-        End While
-        Dim proc = If(nameParts.Count > 0, nameParts(nameParts.Count - 1).ToLowerInvariant(), "")
-        If proc = "sp_executesql" Then
-            Dim args = SplitArgs(toks, i, i)
-            Dim stmt = Convert.ToString(EvalExpr(args(0)))
-            Dim nv As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
-            For k = 2 To args.Count - 1
-                Dim a = args(k)
-                If a.Count > 2 AndAlso a(0).Kind = TokKind.Var AndAlso a(1).IsOp("=") Then
-                    nv(a(0).Text) = EvalExpr(a.GetRange(2, a.Count - 2))
-                End If
-            Next
-            If args.Count > 1 Then DeclareUnset(Convert.ToString(EvalExpr(args(1))), nv)
-            RunNested(stmt, nv)
-        ElseIf proc.StartsWith("sp_") Then
-            DoneMore()
-        Else
-            Throw New SqlFailure(2812, "Could not find stored procedure '" & String.Join(".", nameParts) & "'.")
-        End If
-    End Sub
-
-    Private Sub RunNested(sql As String, vars As Dictionary(Of String, Object))
-        Dim saved = _vars
-        _vars = vars
-        Try
-            ExecList(TSqlParser.Parse(sql))
-        Finally
-            _vars = saved
-            _returned = False
-        End Try
-    End Sub
 
     ' Runs one SQLite statement and writes its result set or row count.
     Private Sub RunSql(sql As String, used As List(Of String), lead As String)

@@ -35,9 +35,9 @@ Public Module Program
         While i < args.Length
             Select Case args(i).ToLowerInvariant()
                 Case "--port" : i += 1 : port = CInt(args(i))
-                Case "--browser-port", "--udp-port" : i += 1 : browserPort = CInt(args(i))
+                Case "--browser-port" : i += 1 : browserPort = CInt(args(i))
                 Case "--data" : i += 1 : data = args(i)
-                Case "--verbose", "-v" : Verbose = True
+                Case "--verbose" : Verbose = True
                 Case "--help", "-h"
                     Console.WriteLine("SqlServerStandIn [--port 1433] [--browser-port 1434 (0 = off)] [--data DIR] [--verbose]")
                     Return 0
@@ -76,30 +76,21 @@ Public Module Program
         Loop
     End Function
 
-    ' SSRP: CLNT_BCAST_EX/CLNT_UCAST_EX (2, 3), CLNT_UCAST_INST (4) and CLNT_UCAST_DAC (15); any instance maps to our port.
+    ' SSRP: CLNT_UCAST_INST (4), as SqlClient sends it for host\INSTANCE; any instance maps to our port.
     Private Sub Browser(udp As UdpClient)
         Do
             Try
                 Dim remote As New IPEndPoint(IPAddress.Any, 0)
                 Dim req = udp.Receive(remote)
-                If req.Length = 0 Then Continue Do
-                Dim resp As Byte() = Nothing
-                Select Case req(0)
-                    Case 2, 3, 4
-                        Dim inst = "MSSQLSERVER"
-                        If req(0) = 4 AndAlso req.Length > 1 Then
-                            inst = Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0))
-                        End If
-                        Dim s = "ServerName;" & Environment.MachineName & ";InstanceName;" & inst & ";IsClustered;No;Version;15.0.2000.5;tcp;" & _port & ";;"
-                        Dim b = Encoding.ASCII.GetBytes(s)
-                        resp = New Byte(b.Length + 2) {}
-                        resp(0) = 5 : resp(1) = CByte(b.Length And &HFF) : resp(2) = CByte(b.Length >> 8)
-                        Buffer.BlockCopy(b, 0, resp, 3, b.Length)
-                        Log("SSRP request for instance '" & inst & "' from " & remote.ToString())
-                    Case 15
-                        resp = {5, 6, 0, 1, CByte(_port And &HFF), CByte(_port >> 8)}
-                End Select
-                If resp IsNot Nothing Then udp.Send(resp, resp.Length, remote)
+                If req.Length < 2 OrElse req(0) <> 4 Then Continue Do
+                Dim inst = Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0))
+                Dim s = "ServerName;" & Environment.MachineName & ";InstanceName;" & inst & ";IsClustered;No;Version;15.0.2000.5;tcp;" & _port & ";;"
+                Dim b = Encoding.ASCII.GetBytes(s)
+                Dim resp = New Byte(b.Length + 2) {}
+                resp(0) = 5 : resp(1) = CByte(b.Length And &HFF) : resp(2) = CByte(b.Length >> 8)
+                Buffer.BlockCopy(b, 0, resp, 3, b.Length)
+                Log("SSRP request for instance '" & inst & "' from " & remote.ToString())
+                udp.Send(resp, resp.Length, remote)
             Catch ex As Exception
                 Log("browser: " & ex.Message)
             End Try

@@ -1,12 +1,9 @@
 ' Stands in for SQL Server: turns SQLite rows into TDS result sets with SQL Server column types.
 Imports System.Globalization
 Imports System.Text
-Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
 Partial Public Class DbSession
-    Private Shared ReadOnly DateRx As New Regex("^\d{4}-\d{2}-\d{2} \d{2}:\d{2}:\d{2}(\.\d{1,7})?$")
-
     Private Function WriteResult(r As SqliteDataReader) As Integer
         Dim n = r.FieldCount
         Dim decl(n - 1) As String
@@ -60,30 +57,27 @@ Partial Public Class DbSession
         If p >= 0 Then name = d.Substring(0, p).Trim() : args = d.Substring(p + 1).TrimEnd(")"c)
         Dim a = args.Split(","c)
         Select Case name
-            Case "int", "integer", "int4", "mediumint" : c.Kind = ColKind.Int
-            Case "bigint", "int8" : c.Kind = ColKind.BigInt
-            Case "smallint", "int2" : c.Kind = ColKind.SmallInt
-            Case "tinyint" : c.Kind = ColKind.TinyInt
-            Case "bit", "boolean", "bool" : c.Kind = ColKind.Bit
-            Case "datetime", "smalldatetime", "date", "datetime2", "datetimeoffset" : c.Kind = ColKind.DateTime
-            Case "money", "smallmoney" : c.Kind = ColKind.Money
-            Case "decimal", "numeric"
+            Case "int", "integer" : c.Kind = ColKind.Int
+            Case "bigint" : c.Kind = ColKind.BigInt
+            Case "smallint" : c.Kind = ColKind.SmallInt
+            Case "bit" : c.Kind = ColKind.Bit
+            Case "datetime" : c.Kind = ColKind.DateTime
+            Case "money" : c.Kind = ColKind.Money
+            Case "decimal"
                 c.Kind = ColKind.Dec
                 Dim pr = 18, sc = 0
                 If a.Length > 0 Then Integer.TryParse(a(0).Trim(), pr)
                 If a.Length > 1 Then Integer.TryParse(a(1).Trim(), sc)
                 c.Precision = CByte(Math.Max(1, Math.Min(38, pr))) : c.Scale = CByte(Math.Max(0, Math.Min(c.Precision, sc)))
-            Case "float", "real", "double", "double precision" : c.Kind = ColKind.Float
-            Case "nvarchar", "varchar", "nchar", "char", "sysname", "uniqueidentifier", "character", "varying character", "nvarchar2", "clob", "string"
+            Case "float" : c.Kind = ColKind.Float
+            Case "nvarchar"
                 c.Kind = ColKind.NVarChar
                 Dim len = 4000
                 If a.Length > 0 AndAlso a(0).Trim() <> "" AndAlso Integer.TryParse(a(0).Trim(), len) AndAlso len < 0 Then c.MaxLen = -1 Else c.MaxLen = Math.Min(8000, Math.Max(2, len * 2))
-                If name = "uniqueidentifier" Then c.MaxLen = 72
-            Case "ntext", "text", "xml" : c.Kind = ColKind.NVarChar : c.MaxLen = -1
-            Case "varbinary", "binary", "image", "blob", "rowversion", "timestamp"
+            Case "varbinary", "image"
                 c.Kind = ColKind.VarBinary
                 Dim len = 8000
-                If name = "image" OrElse name = "blob" Then len = -1 Else If a.Length > 0 AndAlso a(0).Trim() <> "" Then Integer.TryParse(a(0).Trim(), len)
+                If name = "image" Then len = -1 Else If a.Length > 0 AndAlso a(0).Trim() <> "" Then Integer.TryParse(a(0).Trim(), len)
                 c.MaxLen = If(len < 0, -1, Math.Min(8000, Math.Max(1, len)))
             Case Else
                 Return False
@@ -95,7 +89,7 @@ Partial Public Class DbSession
         Dim c As New ResultColumn With {.Name = name, .MaxLen = 8000}
         If Not KindOf(decl, c) Then
             ' expression: type from the values
-            Dim anyLong = False, anyDbl = False, anyStr = False, anyBlob = False, allDates = True, anyVal = False
+            Dim anyLong = False, anyDbl = False, anyStr = False, anyBlob = False, anyVal = False
             For Each row In rows
                 Dim v = row(i)
                 If TypeOf v Is DBNull Then Continue For
@@ -108,11 +102,10 @@ Partial Public Class DbSession
                     anyBlob = True
                 Else
                     anyStr = True
-                    If Not DateRx.IsMatch(Convert.ToString(v, CultureInfo.InvariantCulture)) Then allDates = False
                 End If
             Next
             If anyStr Then
-                c.Kind = If(allDates AndAlso Not anyLong AndAlso Not anyDbl AndAlso Not anyBlob, ColKind.DateTime, ColKind.NVarChar)
+                c.Kind = ColKind.NVarChar
             ElseIf anyBlob Then
                 c.Kind = ColKind.VarBinary
             ElseIf anyDbl Then
@@ -140,11 +133,11 @@ Partial Public Class DbSession
         If (c.Kind = ColKind.NVarChar OrElse c.Kind = ColKind.VarBinary) AndAlso c.MaxLen >= 0 AndAlso maxBytes > c.MaxLen Then
             c.MaxLen = If(maxBytes > 8000, -1, 8000)
         End If
-        If c.Kind = ColKind.SmallInt OrElse c.Kind = ColKind.TinyInt Then
+        If c.Kind = ColKind.SmallInt Then
             For Each row In rows
                 If TypeOf row(i) Is DBNull Then Continue For
                 Dim l = CLng(row(i))
-                If (c.Kind = ColKind.SmallInt AndAlso (l > Short.MaxValue OrElse l < Short.MinValue)) OrElse (c.Kind = ColKind.TinyInt AndAlso (l < 0 OrElse l > 255)) Then c.Kind = ColKind.Int
+                If l > Short.MaxValue OrElse l < Short.MinValue Then c.Kind = ColKind.Int
             Next
         End If
         Return c
@@ -155,7 +148,7 @@ Partial Public Class DbSession
         Dim inv = CultureInfo.InvariantCulture
         Try
             Select Case kind
-                Case ColKind.Int, ColKind.BigInt, ColKind.SmallInt, ColKind.TinyInt
+                Case ColKind.Int, ColKind.BigInt, ColKind.SmallInt
                     If TypeOf v Is Boolean Then Return If(CBool(v), 1L, 0L)
                     If TypeOf v Is String Then
                         Dim d As Double

@@ -7,7 +7,6 @@ Public Enum ColKind
     Int
     BigInt
     SmallInt
-    TinyInt
     Bit
     DateTime
     Money
@@ -181,7 +180,6 @@ Public Class TdsWriter
                 Case ColKind.Int : B(&H26) : B(4)
                 Case ColKind.BigInt : B(&H26) : B(8)
                 Case ColKind.SmallInt : B(&H26) : B(2)
-                Case ColKind.TinyInt : B(&H26) : B(1)
                 Case ColKind.Bit : B(&H68) : B(1)
                 Case ColKind.DateTime : B(&H6F) : B(8)
                 Case ColKind.Money : B(&H6E) : B(8)
@@ -206,8 +204,8 @@ Public Class TdsWriter
     Private Sub WriteValue(c As ResultColumn, v As Object)
         Dim isNull = v Is Nothing OrElse TypeOf v Is DBNull
         Select Case c.Kind
-            Case ColKind.Int, ColKind.BigInt, ColKind.SmallInt, ColKind.TinyInt
-                Dim len = If(c.Kind = ColKind.Int, 4, If(c.Kind = ColKind.BigInt, 8, If(c.Kind = ColKind.SmallInt, 2, 1)))
+            Case ColKind.Int, ColKind.BigInt, ColKind.SmallInt
+                Dim len = If(c.Kind = ColKind.Int, 4, If(c.Kind = ColKind.BigInt, 8, 2))
                 If isNull Then B(0) : Return
                 Dim l = CLng(v)
                 B(len)
