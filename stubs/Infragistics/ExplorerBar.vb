@@ -261,7 +261,7 @@ Namespace Infragistics.Win.UltraWinExplorerBar
     End Class
 
     Public Class UltraExplorerBarItemsCollection
-        Inherits System.Collections.ObjectModel.Collection(Of UltraExplorerBarItem)
+        Inherits KeyedItemsCollection(Of UltraExplorerBarItem)
 
         Private ReadOnly m_group As UltraExplorerBarGroup
 
@@ -269,55 +269,21 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             m_group = group
         End Sub
 
-        Public Sub AddRange(items As UltraExplorerBarItem())
-            For Each it In items
-                it.Owner = m_group
-                MyBase.Items.Add(it)
-            Next
-            m_group.Notify()
-        End Sub
-
-        Public Overloads Function Add(key As String, text As String) As UltraExplorerBarItem
-            Dim it As New UltraExplorerBarItem(key) With {.Text = text}
-            Add(it)
-            Return it
+        Protected Overrides Function KeyOf(item As UltraExplorerBarItem) As String
+            Return item.Key
         End Function
 
-        Default Public Overloads ReadOnly Property Item(key As String) As UltraExplorerBarItem
-            Get
-                For Each it In Me
-                    If String.Equals(it.Key, key, StringComparison.OrdinalIgnoreCase) Then Return it
-                Next
-                Throw New ArgumentException("Key not found: " & key, "key")
-            End Get
-        End Property
-
-        Public Function Exists(key As String) As Boolean
-            For Each it In Me
-                If String.Equals(it.Key, key, StringComparison.OrdinalIgnoreCase) Then Return True
-            Next
-            Return False
-        End Function
-
-        Protected Overrides Sub InsertItem(index As Integer, item As UltraExplorerBarItem)
+        Protected Overrides Sub Adopt(item As UltraExplorerBarItem)
             item.Owner = m_group
-            MyBase.InsertItem(index, item)
-            m_group.Notify()
         End Sub
 
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            m_group.Notify()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
+        Protected Overrides Sub OnChanged()
             m_group.Notify()
         End Sub
     End Class
 
     Public Class UltraExplorerBarGroupsCollection
-        Inherits System.Collections.ObjectModel.Collection(Of UltraExplorerBarGroup)
+        Inherits KeyedItemsCollection(Of UltraExplorerBarGroup)
 
         Private ReadOnly m_bar As UltraExplorerBar
 
@@ -325,49 +291,15 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             m_bar = bar
         End Sub
 
-        Public Sub AddRange(groups As UltraExplorerBarGroup())
-            For Each g In groups
-                g.Owner = m_bar
-                MyBase.Items.Add(g)
-            Next
-            m_bar.OnStructureChanged()
-        End Sub
-
-        Public Overloads Function Add(key As String, text As String) As UltraExplorerBarGroup
-            Dim g As New UltraExplorerBarGroup(key) With {.Text = text}
-            Add(g)
-            Return g
+        Protected Overrides Function KeyOf(item As UltraExplorerBarGroup) As String
+            Return item.Key
         End Function
 
-        Default Public Overloads ReadOnly Property Item(key As String) As UltraExplorerBarGroup
-            Get
-                For Each g In Me
-                    If String.Equals(g.Key, key, StringComparison.OrdinalIgnoreCase) Then Return g
-                Next
-                Throw New ArgumentException("Key not found: " & key, "key")
-            End Get
-        End Property
-
-        Public Function Exists(key As String) As Boolean
-            For Each g In Me
-                If String.Equals(g.Key, key, StringComparison.OrdinalIgnoreCase) Then Return True
-            Next
-            Return False
-        End Function
-
-        Protected Overrides Sub InsertItem(index As Integer, item As UltraExplorerBarGroup)
+        Protected Overrides Sub Adopt(item As UltraExplorerBarGroup)
             item.Owner = m_bar
-            MyBase.InsertItem(index, item)
-            m_bar.OnStructureChanged()
         End Sub
 
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            m_bar.OnStructureChanged()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
+        Protected Overrides Sub OnChanged()
             m_bar.OnStructureChanged()
         End Sub
     End Class

@@ -110,7 +110,7 @@ Namespace Infragistics.Win.UltraWinTabControl
     End Class
 
     Public Class UltraTabsCollection
-        Inherits System.Collections.ObjectModel.Collection(Of UltraTab)
+        Inherits KeyedItemsCollection(Of UltraTab)
 
         Private ReadOnly m_owner As UltraTabControl
 
@@ -118,49 +118,15 @@ Namespace Infragistics.Win.UltraWinTabControl
             m_owner = owner
         End Sub
 
-        Public Sub AddRange(tabs As UltraTab())
-            For Each t In tabs
-                t.Owner = m_owner
-                MyBase.Items.Add(t)
-            Next
-            m_owner.OnTabsChanged()
-        End Sub
-
-        Public Overloads Function Add(key As String, text As String) As UltraTab
-            Dim t As New UltraTab(key) With {.Text = text}
-            Add(t)
-            Return t
+        Protected Overrides Function KeyOf(item As UltraTab) As String
+            Return item.Key
         End Function
 
-        Default Public Overloads ReadOnly Property Item(key As String) As UltraTab
-            Get
-                For Each t In Me
-                    If String.Equals(t.Key, key, StringComparison.OrdinalIgnoreCase) Then Return t
-                Next
-                Throw New ArgumentException("Key not found: " & key, "key")
-            End Get
-        End Property
-
-        Public Function Exists(key As String) As Boolean
-            For Each t In Me
-                If String.Equals(t.Key, key, StringComparison.OrdinalIgnoreCase) Then Return True
-            Next
-            Return False
-        End Function
-
-        Protected Overrides Sub InsertItem(index As Integer, item As UltraTab)
+        Protected Overrides Sub Adopt(item As UltraTab)
             item.Owner = m_owner
-            MyBase.InsertItem(index, item)
-            m_owner.OnTabsChanged()
         End Sub
 
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            m_owner.OnTabsChanged()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
+        Protected Overrides Sub OnChanged()
             m_owner.OnTabsChanged()
         End Sub
     End Class

@@ -234,4 +234,48 @@ Namespace Infragistics.Win
         End Sub
     End Class
 
+    ''' <summary>The shape shared by the explorer bar's groups and items and the tab control's tabs:
+    ''' a list found by index or by key (ignoring case) that adopts what is added and tells its
+    ''' owner of every change.</summary>
+    Public MustInherit Class KeyedItemsCollection(Of T)
+        Inherits System.Collections.ObjectModel.Collection(Of T)
+
+        Protected MustOverride Function KeyOf(item As T) As String
+        Protected MustOverride Sub Adopt(item As T)
+        Protected MustOverride Sub OnChanged()
+
+        Public Sub AddRange(list As T())
+            For Each x In list
+                Adopt(x)
+                MyBase.Items.Add(x)
+            Next
+            OnChanged()
+        End Sub
+
+        Default Public Overloads ReadOnly Property Item(key As String) As T
+            Get
+                For Each x In Me
+                    If String.Equals(KeyOf(x), key, StringComparison.OrdinalIgnoreCase) Then Return x
+                Next
+                Throw New ArgumentException("Key not found: " & key, "key")
+            End Get
+        End Property
+
+        Protected Overrides Sub InsertItem(index As Integer, item As T)
+            Adopt(item)
+            MyBase.InsertItem(index, item)
+            OnChanged()
+        End Sub
+
+        Protected Overrides Sub RemoveItem(index As Integer)
+            MyBase.RemoveItem(index)
+            OnChanged()
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            OnChanged()
+        End Sub
+    End Class
+
 End Namespace
