@@ -139,10 +139,18 @@ Public Class clsGeneralMethods
                 ' A single-quote report built from g_lngQuoteID.
                 cryRpt.SetDataSource(GetQuoteReportData(ApplicationVariables.g_lngQuoteID))
 
-            Case "rptQuoteDetails.rpt", "rptTimeframeReport.rpt", "rptReferral.rpt", "rptQuoteByEmployee.rpt", "rptForecastByMonthPercentReport.rpt", "rptForecastByPercentMonthReport.rpt", "rptForecastByWeekPercentReport.rpt", "rptForecastByPercentWeekReport.rpt"
+            Case "rptQuoteDetails.rpt", "rptTimeframeReport.rpt", "rptReferral.rpt", "rptForecastByMonthPercentReport.rpt", "rptForecastByPercentMonthReport.rpt", "rptForecastByWeekPercentReport.rpt", "rptForecastByPercentWeekReport.rpt"
                 ' Date-range reports pass False, so dtItem stays empty for them.
                 cryRpt.SetDataSource(GetQuoteReportData(ApplicationVariables.g_dStartDate, ApplicationVariables.g_dEndDate, False))
 
+
+            Case "rptQuoteByEmployee.rpt"
+                ' With an employee chosen, only the quotes of that employee's first name are kept.
+                Dim dsReport As dsQuoteItemsReport = GetQuoteReportData(ApplicationVariables.g_dStartDate, ApplicationVariables.g_dEndDate, False)
+                For Each drQuote As DataRow In dsReport.dtQuote.Select()
+                    If ApplicationVariables.g_strEmployeeFirstName <> "" AndAlso drQuote("EmployeeContactFirstName").ToString <> ApplicationVariables.g_strEmployeeFirstName Then dsReport.dtQuote.Rows.Remove(drQuote)
+                Next
+                cryRpt.SetDataSource(dsReport)
 
             Case Else
                 Throw New Exception("Report """ & ApplicationVariables.g_strReportFileName & """ is not supported.")

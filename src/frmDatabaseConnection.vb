@@ -92,7 +92,7 @@ Public Class frmDatabaseConnection
             Dim oSrvNames As SQLDMO.NameList
 
             oSrvNames = oSrvDisc.ListAvailableSQLServers
-            For i = 1 To oSrvNames.Count - 1
+            For i = 1 To oSrvNames.Count
                 Try
                     cmbServerNames.Items.Add(oSrvNames.Item(i).ToString)
                     Application.DoEvents()
@@ -279,7 +279,7 @@ Public Class frmDatabaseConnection
             Dim oSrvNames As SQLDMO.NameList
             oSrvNames = oSrvDisc.ListAvailableSQLServers
             Threading.Thread.Sleep(5000)
-            For i = 1 To oSrvNames.Count - 1
+            For i = 1 To oSrvNames.Count
                 Try
                     cmbServerNames.Items.Add(oSrvNames.Item(i).ToString)
                     Application.DoEvents()

@@ -32,7 +32,7 @@ Public Class frmDatabaseEnterprise
             ' names are added.
             Dim objSqlApp As New SQLDMO.Application
             Dim objSqlNames As SQLDMO.NameList = objSqlApp.ListAvailableSQLServers
-            For intCount As Integer = 1 To objSqlNames.Count - 1
+            For intCount As Integer = 1 To objSqlNames.Count
                 Try
                     cmbServerNames.Items.Add(objSqlNames.Item(intCount).ToString)
                     Application.DoEvents()
@@ -217,7 +217,7 @@ Public Class frmDatabaseEnterprise
             Dim objSqlApp As New SQLDMO.Application
             Dim objSqlNames As SQLDMO.NameList = objSqlApp.ListAvailableSQLServers
             Threading.Thread.Sleep(5000)
-            For intCount As Integer = 1 To objSqlNames.Count - 1
+            For intCount As Integer = 1 To objSqlNames.Count
                 Try
                     cmbServerNames.Items.Add(objSqlNames.Item(intCount).ToString)
                     Application.DoEvents()

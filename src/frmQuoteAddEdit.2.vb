@@ -507,6 +507,7 @@ Partial Public Class frmQuoteAddEdit
         If g_lngQuoteID <> Nothing Then
 
             'Repopulate items grid and quote total
+            RecalculateSectionTotal()
             PopulateItemsDisplay()
             DisplayQuoteTotal()
 

@@ -63,9 +63,9 @@ Public Class frmQuoteView
 
         Dim dtsQuotes As DataSet
         Dim dtFrom As Date = GetFilterDate(cmbDateFrom.Value, New Date(1900, 1, 1))
-        ' Both data functions compare with "QuoteDateTime <= to", and QuoteGetDataset cuts the
-        ' date to midnight, so the day after the chosen date is passed to include the whole day.
-        Dim dtTo As Date = GetFilterDate(cmbDateTo.Value, New Date(9999, 12, 30)).AddDays(1)
+        ' Quotes are stored at midnight and both data functions compare with "QuoteDateTime <= to",
+        ' so the chosen date itself includes that whole day.
+        Dim dtTo As Date = GetFilterDate(cmbDateTo.Value, New Date(9999, 12, 30))
 
         Try
             If String.IsNullOrEmpty(txtItemCode.Text) AndAlso String.IsNullOrEmpty(txtItemDescription.Text) Then

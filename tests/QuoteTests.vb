@@ -4,8 +4,7 @@ Imports Infragistics.Win.UltraWinExplorerBar
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Issues 8 and 10, Quote / List Quotes: the start page frmQuoteView (J11, J14, J15) and the quote
-''' editor frmQuoteAddEdit (J12, J13, J16 to J24), driven through the forms' own handlers as a user
+''' Quote / List Quotes: the start page frmQuoteView and the quote editor frmQuoteAddEdit, driven through the forms' own handlers as a user
 ''' would through the explorer bars and buttons.
 ''' </summary>
 <Collection("Database")>
@@ -235,6 +234,8 @@ Public Class QuoteTests
                     CallHandler(frmDialog, "btnSave_Click", EventArgs.Empty)
                 End Sub)
             Assert.Equal("153.00", frmQuote.txtEstimatedValue.Text)
+            ' The section's stored subtotal follows the edit: 4 at 25.50.
+            Assert.Equal(102D, CDec(clsDatabaseFunctions.QuoteSectionGetDatasetBySectionID(g_lngSectionID).Tables(0).Rows(0)("QuoteSectionSubTotal")))
 
             frmQuote.dgItems.ActiveRow = frmQuote.dgItems.Rows(0)
             RunAnsweringDialogs(Sub() CallHandler(frmQuote, "uebQuote_ItemClick", Click(frmQuote.uebQuote, "Delete Item")))
@@ -311,7 +312,7 @@ Public Class QuoteTests
         End Using
     End Sub
 
-    ''' <summary>J23: the "..." button edits the payment chosen in the combo, which then offers it.</summary>
+    ''' <summary>The payment's "..." button edits the payment chosen in the combo, which then offers it.</summary>
     <Fact>
     Public Sub PaymentButtonEditsTheChosenPayment()
         clsDatabaseFunctions.PaymentInsert("Pay " & m_strTag, True)
@@ -329,7 +330,7 @@ Public Class QuoteTests
         Assert.Equal("Paid " & m_strTag, CStr(clsDatabaseFunctions.PaymentGetDatasetByPaymentID(lngPaymentID).Tables(0).Rows(0)("PaymentDescription")))
     End Sub
 
-    ''' <summary>J24: the customer picker's Select puts the company on the quote and lists its contacts.</summary>
+    ''' <summary>The customer picker's Select puts the company on the quote and lists its contacts.</summary>
     <Fact>
     Public Sub CustomerPickerSetsTheCustomerAndItsContacts()
         Using frmQuote As frmQuoteAddEdit = OpenQuote(0)
@@ -350,6 +351,19 @@ Public Class QuoteTests
     ''' only active quotes that have items. Without item filters QuoteActiveGetDataset also lists
     ''' a quote with no items yet, but no inactive one.
     ''' </summary>
+    ''' <summary>The list's To date includes the quotes of that day and none of the next.</summary>
+    <Fact>
+    Public Sub QuoteListToDateIncludesThatDayAndNotTheNext()
+        Using frmView As frmQuoteView = ViewOn(QuoteNo(CreateQuote("Dated " & m_strTag)))
+            frmView.cmbDateTo.Value = Today.AddDays(-1)
+            CallHandler(frmView, "btnSearch_Click", EventArgs.Empty)
+            Assert.Equal(0, frmView.dg.Rows.Count)
+            frmView.cmbDateTo.Value = Today
+            CallHandler(frmView, "btnSearch_Click", EventArgs.Empty)
+            Assert.Equal(1, frmView.dg.Rows.Count)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub QuoteListFiltersByEachFieldAndListsOnlyActiveQuotes()
         Dim lngActive As Long = CreateQuote("Active " & m_strTag)

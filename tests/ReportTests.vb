@@ -1,8 +1,8 @@
 Imports Infragistics.Win.UltraWinExplorerBar
 
 ''' <summary>
-''' Issue 10, Reports: Quote Report (J45), Quote Report By Employee (J46), Referral Report (J47),
-''' Quote Conversion Timeframe (J48) and Quote Forecast in each grouping (J49). Each opens the
+''' Reports: Quote Report, Quote Report By Employee, Referral Report, Quote Conversion Timeframe
+''' and Quote Forecast in each grouping. Each opens the
 ''' report viewer on the chosen dates, which shows the active quotes of that period: from the
 ''' start of the first day to the end of the last.
 ''' </summary>
@@ -27,11 +27,35 @@ Public Class ReportTests
 
     ''' <summary>A quote of the seeded company, contact, stage, referral, payment and trading name
     ''' with one item in one section (the report lists quotes that have items).</summary>
-    Private Sub NewQuote(ByVal strSuffix As String, ByVal dtQuote As Date, ByVal blnActive As Boolean)
-        clsDatabaseFunctions.QuoteInsert(m_strTag & strSuffix, "Quote " & strSuffix, dtQuote, DBNull.Value, 0D, DBNull.Value, "", False, False, False, 10D, 0D, 1, "", "", 1, 1, 1, "", 1, 1, 1, blnActive)
+    Private Sub NewQuote(ByVal strSuffix As String, ByVal dtQuote As Date, ByVal blnActive As Boolean, Optional ByVal intEmployeeContactID As Integer = 1)
+        clsDatabaseFunctions.QuoteInsert(m_strTag & strSuffix, "Quote " & strSuffix, dtQuote, DBNull.Value, 0D, DBNull.Value, "", False, False, False, 10D, 0D, 1, "", "", 1, 1, 1, "", 1, 1, intEmployeeContactID, blnActive)
         Dim lngQuoteID As Long = CLng(SQLHelper.ExecuteDataSet(g_strConnectionString, CommandType.Text, "SELECT QuoteID FROM qQuote WHERE QuoteNo = @QuoteNo", New SqlClient.SqlParameter("@QuoteNo", m_strTag & strSuffix)).Tables(0).Rows(0)(0))
         Dim lngSectionID As Long = clsDatabaseFunctions.QuoteSectionInsert(m_strTag & strSuffix, "Section", 20.0)
         clsDatabaseFunctions.QuoteItemInsert("Report item", 10D, 2, m_lngItemID, lngQuoteID, lngSectionID, 1)
+    End Sub
+
+    ''' <summary>By Employee with one employee chosen keeps only the quotes of that employee.</summary>
+    <Fact>
+    Public Sub QuoteReportByEmployeeListsOnlyTheChosenEmployeesQuotes()
+        clsDatabaseFunctions.ContactInsert("E" & m_strTag, "Sales", "Other" & m_strTag, "Employee", "", "", "", "", "", "", "", True, 1, 1, 0, Nothing)
+        Dim intOther As Integer = CInt(clsDatabaseFunctions.ContactGetDataset("1", "E" & m_strTag, "", "").Tables(0).Rows(0)("ContactID"))
+        NewQuote("F", New Date(2001, 3, 6, 0, 0, 0), True, intOther)
+        Dim strShown As String = ""
+        Using frmReport As New frmReportQuoteByEmployee
+            frmReport.Show()
+            frmReport.dtPkStartDate.Value = New Date(2001, 3, 5)
+            frmReport.dtPkEndDate.Value = New Date(2001, 3, 9)
+            frmReport.cmbEmployee.Value = 1
+            Assert.Equal("Admin", frmReport.cmbEmployee.Text)
+            Dim objOpen As UltraExplorerBarItem = frmReport.UltraExplorerBar1.Groups(0).Items.Cast(Of UltraExplorerBarItem)().Single(Function(i) i.Text = "Open")
+            RunAnsweringDialogs(Sub() CallHandler(frmReport, "UltraExplorerBar1_ItemClick", New ItemEventArgs(objOpen)), ,
+                Sub(frmDialog)
+                    strShown = frmDialog.Controls.Find("txtReport", True)(0).Text
+                    frmDialog.Close()
+                End Sub)
+        End Using
+        Assert.Contains("  QuoteNo: " & m_strTag & "A", strShown)
+        Assert.DoesNotContain("  QuoteNo: " & m_strTag & "F", strShown)
     End Sub
 
     <Theory>

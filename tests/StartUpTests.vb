@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Xml
 
-''' <summary>J1 to J4, J7: first-run setup, the start-up connection and its defaults, the setup
+''' <summary>Start-up: first-run setup, the start-up connection and its defaults, the setup
 ''' password, database settings, restoring the settings backup and the update check.</summary>
 <Collection("Database")>
 Public Class StartUpTests
@@ -72,6 +72,9 @@ Public Class StartUpTests
         Dim strSavedConnection As String = g_strConnectionString
         Try
             Using frmSettings As New frmDatabaseConnection("Single")
+                ' Its Load lists the servers that this machine's SQL Server Browser names.
+                frmSettings.Show()
+                Assert.Equal({Environment.MachineName & "\CYROFEN"}, frmSettings.cmbServerNames.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToArray())
                 frmSettings.cmbServerNames.Text = Environment.MachineName & "\CYROFEN"
                 frmSettings.cmbDatabaseNames.Text = "CyrofenQuotationSystem"
                 frmSettings.txtLogin.Text = "sa"

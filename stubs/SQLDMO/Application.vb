@@ -1,20 +1,43 @@
-' Stand-in for SQL-DMO's Application and NameList (the SQLDMO COM library). The only SQL Server
-' here is the local stand-in, which the program names <machine name>\CYROFEN.
+' Stand-in for SQL-DMO's Application and NameList (the SQLDMO COM library). The server list is
+' asked of this machine's SQL Server Browser (SSRP on UDP 1434).
 
 Imports System.Collections.Generic
+Imports System.Net.Sockets
+Imports System.Text
 
 Namespace SQLDMO
 
     Public Class Application
 
-        Public Const LocalInstanceName As String = "CYROFEN"
-
         ''' <summary>
-        ''' The servers known here: the local instance, under its network name and then under
-        ''' "(local)". The forms list items 1 To Count - 1, so the network name is the one they show.
+        ''' Sends the SSRP request that lists every instance (CLNT_UCAST_EX, 0x03) to this machine and
+        ''' lists "server name\instance name" for each instance in the answer (SVR_RESP, 0x05). No
+        ''' answer within a second, or none at all, gives an empty list.
         ''' </summary>
         Public Function ListAvailableSQLServers() As NameList
-            Return New NameList(New String() {Environment.MachineName & "\" & LocalInstanceName, "(local)\" & LocalInstanceName})
+            Dim lstNames As New List(Of String)
+            Try
+                Using udp As New UdpClient(Environment.MachineName, 1434)
+                    udp.Client.ReceiveTimeout = 1000
+                    udp.Send(New Byte() {3}, 1)
+                    Dim remote As New System.Net.IPEndPoint(System.Net.IPAddress.Any, 0)
+                    Dim resp As Byte() = udp.Receive(remote)
+                    If resp.Length > 3 AndAlso resp(0) = 5 Then
+                        ' Each instance is "ServerName;x;InstanceName;y;...;;".
+                        For Each strInstance As String In Encoding.ASCII.GetString(resp, 3, resp.Length - 3).Split(New String() {";;"}, StringSplitOptions.RemoveEmptyEntries)
+                            Dim strParts() As String = strInstance.Split(";"c)
+                            Dim intServer As Integer = Array.IndexOf(strParts, "ServerName")
+                            Dim intInstance As Integer = Array.IndexOf(strParts, "InstanceName")
+                            If intServer >= 0 AndAlso intInstance >= 0 AndAlso intInstance + 1 < strParts.Length Then
+                                lstNames.Add(strParts(intServer + 1) & "\" & strParts(intInstance + 1))
+                            End If
+                        Next
+                    End If
+                End Using
+            Catch ex As SocketException
+                ' No browser answered.
+            End Try
+            Return New NameList(lstNames)
         End Function
 
     End Class

@@ -76,14 +76,21 @@ Public Module Program
         Loop
     End Function
 
-    ' SSRP: CLNT_UCAST_INST (4), as SqlClient sends it for host\INSTANCE; any instance maps to our port.
+    ' SSRP: CLNT_UCAST_INST (4), as SqlClient sends it for host\INSTANCE, where any instance maps to our
+    ' port; and CLNT_UCAST_EX (3), the list of instances, which names this one CYROFEN.
     Private Sub Browser(udp As UdpClient)
         Do
             Try
                 Dim remote As New IPEndPoint(IPAddress.Any, 0)
                 Dim req = udp.Receive(remote)
-                If req.Length < 2 OrElse req(0) <> 4 Then Continue Do
-                Dim inst = Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0))
+                Dim inst As String
+                If req.Length = 1 AndAlso req(0) = 3 Then
+                    inst = "CYROFEN"
+                ElseIf req.Length >= 2 AndAlso req(0) = 4 Then
+                    inst = Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0))
+                Else
+                    Continue Do
+                End If
                 Dim s = "ServerName;" & Environment.MachineName & ";InstanceName;" & inst & ";IsClustered;No;Version;15.0.2000.5;tcp;" & _port & ";;"
                 Dim b = Encoding.ASCII.GetBytes(s)
                 Dim resp = New Byte(b.Length + 2) {}
