@@ -3,8 +3,8 @@ Imports Infragistics.Win.UltraWinExplorerBar
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Issue 10, Quote / List Companies: the company list (J28), the company form with its trading
-''' names (J29), addresses and their list editors (J30), contacts (J31) and attachments (J32),
+''' Quote / List Companies: the company list, the company form with its trading names, addresses
+''' and their list editors, contacts and attachments,
 ''' driven through the forms' own handlers.
 ''' </summary>
 <Collection("Database")>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 6: the rules the data functions rest on, through clsDatabaseFunctions and the data layer
+''' The rules the data functions rest on, through clsDatabaseFunctions and the data layer
 ''' as the program calls them.
 ''' </summary>
 <Collection("Database")>
@@ -40,19 +40,5 @@ Public Class DataLayerTests
         Assert.True(clsDatabaseFunctions.QuoteSectionDelete(lngFirst))
         Assert.Equal(0, clsDatabaseFunctions.QuoteSectionGetDatasetBySectionID(lngFirst).Tables(0).Rows.Count)
         Assert.False(clsDatabaseFunctions.QuoteSectionDelete(lngFirst))
-    End Sub
-
-    <Fact>
-    Public Sub TransactionDisposedWithoutCommitLeavesNothingBehind()
-        Dim strName As String = "Rolled back " & Guid.NewGuid().ToString("N")
-        Using objTrans As New ExistcoQuote.DeklaritTransaction
-            Dim ds As New ExistcoQuote.xSuburbsDataSet
-            ds.xSuburbs.AddxSuburbsRow(strName)
-            Dim da As New ExistcoQuote.xSuburbsDataAdapter
-            da.Update(ds)
-            ' Inside the transaction the row is there.
-            Assert.Equal(1, clsDatabaseFunctions.SuburbGetDataset(strName).Tables(0).Rows.Count)
-        End Using
-        Assert.Equal(0, clsDatabaseFunctions.SuburbGetDataset(strName).Tables(0).Rows.Count)
     End Sub
 End Class

@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>J9: a failure reported by ExceptionHandler is stored and shown.</summary>
+''' <summary>Error log: a failure reported by ExceptionHandler is stored and shown.</summary>
 <Collection("Database")>
 Public Class ErrorLogTests
     Public Sub New(ByVal objServer As clsTestServer)

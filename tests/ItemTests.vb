@@ -1,8 +1,8 @@
 Imports Infragistics.Win.UltraWinExplorerBar
 
 ''' <summary>
-''' Issue 10, Quote / List Items: the item list (J25) and the item form with its warranty, lead
-''' time and supplier buttons (J26), driven through the forms' own handlers.
+''' Quote / List Items: the item list and the item form with its warranty, lead time and supplier
+''' buttons, driven through the forms' own handlers.
 ''' </summary>
 <Collection("Database")>
 Public Class ItemTests

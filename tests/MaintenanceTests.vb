@@ -3,9 +3,9 @@ Imports Infragistics.Win.UltraWinExplorerBar
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Issue 10, Maintenance: privileges (J37), departments (J36), salutations (J35), defaults (J38),
-''' company types (J34) and item types (J27), each added and edited through its edit form and
-''' deleted (or hidden) through its list; and the grids' Copy menu (J10).
+''' Maintenance: privileges, departments, salutations, defaults, company types and item types, each
+''' added and edited through its edit form and deleted (or hidden) through its list; and the grids'
+''' Copy menu.
 ''' </summary>
 <Collection("Database")>
 Public Class MaintenanceTests
@@ -235,7 +235,7 @@ Public Class MaintenanceTests
         Assert.Equal(intRows, CInt(SQLHelper.ExecuteDataSet(g_strConnectionString, CommandType.Text, strCount).Tables(0).Rows(0)(0)))
     End Sub
 
-    ''' <summary>J10: the grid's Copy menu puts the selected rows, under the visible column captions,
+    ''' <summary>The grid's Copy menu puts the selected rows, under the visible column captions,
     ''' on the clipboard; with no row selected the menu does not open.</summary>
     <Fact>
     Public Sub CopyMenuPutsTheSelectedRowsOnTheClipboard()

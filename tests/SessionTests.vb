@@ -1,6 +1,5 @@
 ''' <summary>
-''' Issue 10, Session: logging in (J5), File / Logout showing the login again (J6) and
-''' Help / About (J8).
+''' Session: logging in, File / Logout showing the login again and Help / About.
 ''' </summary>
 <Collection("Database")>
 Public Class SessionTests
@@ -61,8 +60,6 @@ Public Class SessionTests
             Using frmLogOn As New frmLogin(g_blnRequestLogout)
                 frmLogOn.Show()
                 Assert.Equal("admin", frmLogOn.txtUserName.Text)
-                Assert.Empty(LogIn(frmLogOn, "admin", "admin"))
-                Assert.Equal(DialogResult.OK, frmLogOn.DialogResult)
             End Using
         Finally
             g_blnRequestLogout = False

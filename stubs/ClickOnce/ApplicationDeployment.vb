@@ -1,9 +1,8 @@
 ' Stand-in for ClickOnce's System.Deployment.Application.ApplicationDeployment (the framework's
 ' System.Deployment.dll; Mono's has no ApplicationDeployment). The program is never
 ' network-deployed here: IsNetworkDeployed is False and CurrentDeployment throws
-' InvalidDeploymentException, as the real one does outside ClickOnce. Since CurrentDeployment
-' never returns, the instance members below are never reached; they behave as a deployment with
-' no update available would.
+' InvalidDeploymentException, as the real one does outside ClickOnce. The members the program
+' calls on a deployment fail the same way, and the event arguments are never raised.
 
 Imports System.ComponentModel
 
@@ -22,6 +21,10 @@ Namespace System.Deployment.Application
         Private Sub New()
         End Sub
 
+        Private Shared Function NotDeployed() As InvalidDeploymentException
+            Return New InvalidDeploymentException("Application identity is not set.")
+        End Function
+
         Public Shared ReadOnly Property IsNetworkDeployed() As Boolean
             Get
                 Return False
@@ -30,111 +33,66 @@ Namespace System.Deployment.Application
 
         Public Shared ReadOnly Property CurrentDeployment() As ApplicationDeployment
             Get
-                Throw New InvalidDeploymentException("Application identity is not set.")
+                Throw NotDeployed()
             End Get
         End Property
 
         Public ReadOnly Property CurrentVersion() As Version
             Get
-                Dim asmEntry As Reflection.Assembly = Reflection.Assembly.GetEntryAssembly()
-                Return If(asmEntry Is Nothing, New Version(0, 0, 0, 0), asmEntry.GetName().Version)
+                Throw NotDeployed()
             End Get
         End Property
 
         Public Function CheckForDetailedUpdate() As UpdateCheckInfo
-            Return New UpdateCheckInfo(False, False)
+            Throw NotDeployed()
         End Function
 
         Public Sub CheckForUpdateAsync()
-            RaiseEvent CheckForUpdateCompleted(Me, New CheckForUpdateCompletedEventArgs(Nothing, False, Nothing, False, False))
+            Throw NotDeployed()
         End Sub
 
         Public Sub CheckForUpdateAsyncCancel()
+            Throw NotDeployed()
         End Sub
 
-        ''' <summary>There is nothing to download: completes at once with an error.</summary>
         Public Sub UpdateAsync()
-            RaiseEvent UpdateCompleted(Me, New AsyncCompletedEventArgs(New InvalidOperationException("No update is available."), False, Nothing))
+            Throw NotDeployed()
         End Sub
 
         Public Sub UpdateAsyncCancel()
+            Throw NotDeployed()
         End Sub
 
     End Class
 
     Public Class UpdateCheckInfo
-        Private ReadOnly m_blnUpdateAvailable As Boolean
-        Private ReadOnly m_blnIsUpdateRequired As Boolean
-
-        Friend Sub New(ByVal updateAvailable As Boolean, ByVal isUpdateRequired As Boolean)
-            m_blnUpdateAvailable = updateAvailable
-            m_blnIsUpdateRequired = isUpdateRequired
+        Private Sub New()
         End Sub
 
         Public ReadOnly Property UpdateAvailable() As Boolean
-            Get
-                Return m_blnUpdateAvailable
-            End Get
-        End Property
-
         Public ReadOnly Property IsUpdateRequired() As Boolean
-            Get
-                Return m_blnIsUpdateRequired
-            End Get
-        End Property
     End Class
 
     Public Class DeploymentProgressChangedEventArgs
         Inherits ProgressChangedEventArgs
 
-        Private ReadOnly m_lngBytesCompleted As Long
-        Private ReadOnly m_lngBytesTotal As Long
-
-        Friend Sub New(ByVal bytesCompleted As Long, ByVal bytesTotal As Long)
-            MyBase.New(If(bytesTotal > 0, CInt(bytesCompleted * 100 \ bytesTotal), 0), Nothing)
-            m_lngBytesCompleted = bytesCompleted
-            m_lngBytesTotal = bytesTotal
+        Private Sub New()
+            MyBase.New(0, Nothing)
         End Sub
 
         Public ReadOnly Property BytesCompleted() As Long
-            Get
-                Return m_lngBytesCompleted
-            End Get
-        End Property
-
         Public ReadOnly Property BytesTotal() As Long
-            Get
-                Return m_lngBytesTotal
-            End Get
-        End Property
     End Class
 
     Public Class CheckForUpdateCompletedEventArgs
         Inherits AsyncCompletedEventArgs
 
-        Private ReadOnly m_blnUpdateAvailable As Boolean
-        Private ReadOnly m_blnIsUpdateRequired As Boolean
-
-        Friend Sub New(ByVal [error] As Exception, ByVal cancelled As Boolean, ByVal userState As Object, ByVal updateAvailable As Boolean, ByVal isUpdateRequired As Boolean)
-            MyBase.New([error], cancelled, userState)
-            m_blnUpdateAvailable = updateAvailable
-            m_blnIsUpdateRequired = isUpdateRequired
+        Private Sub New()
+            MyBase.New(Nothing, False, Nothing)
         End Sub
 
-        ''' <summary>Like the real one, throws when the check failed or was cancelled.</summary>
         Public ReadOnly Property UpdateAvailable() As Boolean
-            Get
-                RaiseExceptionIfNecessary()
-                Return m_blnUpdateAvailable
-            End Get
-        End Property
-
         Public ReadOnly Property IsUpdateRequired() As Boolean
-            Get
-                RaiseExceptionIfNecessary()
-                Return m_blnIsUpdateRequired
-            End Get
-        End Property
     End Class
 
     Public Class InvalidDeploymentException

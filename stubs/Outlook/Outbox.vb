@@ -1,9 +1,8 @@
 ' Part of the Outlook stand-in (Microsoft.Office.Interop.Outlook): where saved drafts go.
-' The outbox folder is the appSettings value "OutlookOutbox" of the program's .config file, else
-' the environment variable OUTLOOK_OUTBOX, else <local application data>/OutlookStandIn/Outbox.
+' The outbox folder is the environment variable OUTLOOK_OUTBOX, else
+' <local application data>/OutlookStandIn/Outbox.
 ' Each draft gets its own subfolder, named by time and subject.
 
-Imports System.Configuration
 Imports System.IO
 Imports System.Threading
 
@@ -11,7 +10,6 @@ Namespace Microsoft.Office.Interop.Outlook
 
     Friend NotInheritable Class Outbox
 
-        Public Const SettingName As String = "OutlookOutbox"
         Public Const EnvironmentVariableName As String = "OUTLOOK_OUTBOX"
 
         Private Shared s_intCount As Integer
@@ -20,13 +18,7 @@ Namespace Microsoft.Office.Interop.Outlook
         End Sub
 
         Public Shared Function FolderPath() As String
-            Dim strFolder As String = Nothing
-            Try
-                strFolder = ConfigurationManager.AppSettings(SettingName)
-            Catch ex As ConfigurationErrorsException
-                ' A broken .config file leaves the other two choices.
-            End Try
-            If String.IsNullOrEmpty(strFolder) Then strFolder = Environment.GetEnvironmentVariable(EnvironmentVariableName)
+            Dim strFolder As String = Environment.GetEnvironmentVariable(EnvironmentVariableName)
             If String.IsNullOrEmpty(strFolder) Then
                 strFolder = Path.Combine(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "OutlookStandIn"), "Outbox")
             End If

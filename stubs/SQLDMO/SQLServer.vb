@@ -14,25 +14,22 @@ Namespace SQLDMO
         ''' <summary>Seconds to wait for a login; 0 or less leaves the driver's default.</summary>
         Public Property LoginTimeout() As Integer = -1
 
-        ''' <summary>True: Windows authentication (on Unix, the current user's name as a SQL login); False: the login and password given to Connect.</summary>
+        ''' <summary>Set True by every caller: Windows authentication, the only login used here.</summary>
         Public Property LoginSecure() As Boolean
 
         ''' <summary>Connects to the server (a login is tried at once, as SQL-DMO does); fails like SqlConnection.Open.</summary>
-        Public Sub Connect(Optional ByVal ServerName As Object = Nothing, Optional ByVal Login As Object = Nothing, Optional ByVal Password As Object = Nothing)
+        Public Sub Connect(ByVal ServerName As Object)
             Dim csb As New SqlConnectionStringBuilder()
-            csb.DataSource = If(ServerName Is Nothing, "(local)", Convert.ToString(ServerName))
+            csb.DataSource = Convert.ToString(ServerName)
             csb.InitialCatalog = "master"
-            If LoginSecure AndAlso Environment.OSVersion.Platform <> PlatformID.Unix Then
+            If Environment.OSVersion.Platform <> PlatformID.Unix Then
                 csb.IntegratedSecurity = True
-            ElseIf LoginSecure Then
+            Else
                 ' Windows authentication can't be had here: Mono's SqlClient tries Kerberos and fails
                 ' before the login is sent. The trusted login stands in as a SQL login named after
                 ' the current user, with no password.
                 csb.UserID = Environment.UserName
                 csb.Password = ""
-            Else
-                csb.UserID = If(Login Is Nothing, "", Convert.ToString(Login))
-                csb.Password = If(Password Is Nothing, "", Convert.ToString(Password))
             End If
             If LoginTimeout > 0 Then csb.ConnectTimeout = LoginTimeout
 
@@ -40,10 +37,6 @@ Namespace SQLDMO
                 cn.Open()
             End Using
             m_strConnectionString = csb.ConnectionString
-        End Sub
-
-        Public Sub DisConnect()
-            m_strConnectionString = Nothing
         End Sub
 
         ''' <summary>The server's databases, read when asked for.</summary>

@@ -352,7 +352,7 @@ Partial Public Class DbSession
     End Sub
 
     Private Shared Function NameText(t As Token) As String
-        Return If(t.Kind = TokKind.Str, t.Text, t.Text)
+        Return t.Text
     End Function
 
     Private Sub UseDb(name As String)
