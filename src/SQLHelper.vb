@@ -1,5 +1,3 @@
-Option Strict On
-
 Imports System.Data.SqlClient
 
 ''' <summary>

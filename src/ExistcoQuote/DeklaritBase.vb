@@ -1,5 +1,3 @@
-Option Strict On
-
 Imports System.Data.SqlClient
 
 Namespace ExistcoQuote
@@ -134,7 +132,7 @@ Namespace ExistcoQuote
             Dim sql As String = m_select
             Dim orderBy As String = m_orderBy
             If sql Is Nothing Then
-                sql = "SELECT " & ColumnList(table, "") & " FROM " & m_table
+                sql = "SELECT " & ColumnList(table) & " FROM " & m_table
                 orderBy = table.Columns(0).ColumnName
             End If
             If where <> "" Then sql &= " WHERE " & where
@@ -213,7 +211,7 @@ Namespace ExistcoQuote
                     cmd.CommandText = "INSERT INTO " & m_table & " (" & String.Join(", ", names) & ") VALUES (" &
                         String.Join(", ", names.Select(Function(n, i) "@p" & i)) & ")"
                     If identity Then
-                        cmd.CommandText &= "; SELECT " & ColumnList(table, "") & " FROM " & m_table & " WHERE " & key.ColumnName & " = SCOPE_IDENTITY()"
+                        cmd.CommandText &= "; SELECT " & ColumnList(table) & " FROM " & m_table & " WHERE " & key.ColumnName & " = SCOPE_IDENTITY()"
                         Using reader As SqlDataReader = cmd.ExecuteReader()
                             If Not reader.Read() Then Throw New DataException("The new " & m_table & " row could not be read back.")
                             For Each col As DataColumn In table.Columns
@@ -251,8 +249,8 @@ Namespace ExistcoQuote
             End Select
         End Function
 
-        Private Shared Function ColumnList(ByVal table As DataTable, ByVal prefix As String) As String
-            Return String.Join(", ", table.Columns.Cast(Of DataColumn)().Select(Function(c) prefix & c.ColumnName))
+        Private Shared Function ColumnList(ByVal table As DataTable) As String
+            Return String.Join(", ", table.Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName))
         End Function
 
         ''' <summary>Runs work on the ambient transaction's command, or on a connection of its own.</summary>

@@ -1,7 +1,5 @@
 ' The read-only filtered reads (vw*, qvw*, s*): a typed DataSet and a Fill-only DataAdapter each,
 ' joining the base tables; filters on text mean "contains, empty means all" unless they compare with '='.
-Option Strict On
-
 Namespace ExistcoQuote
 
     Public Class vwConfigurationsDataSet
@@ -10,12 +8,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwConfigurationsDataTable())
         End Sub
-
-        Public ReadOnly Property vwConfigurations As vwConfigurationsDataTable
-            Get
-                Return CType(Tables(0), vwConfigurationsDataTable)
-            End Get
-        End Property
 
         Public Class vwConfigurationsDataTable
             Inherits DeklaritTable(Of vwConfigurationsRow)
@@ -53,12 +45,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwUsersDataTable())
         End Sub
-
-        Public ReadOnly Property vwUsers As vwUsersDataTable
-            Get
-                Return CType(Tables(0), vwUsersDataTable)
-            End Get
-        End Property
 
         Public Class vwUsersDataTable
             Inherits DeklaritTable(Of vwUsersRow)
@@ -98,12 +84,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwCompaniesDataTable())
         End Sub
-
-        Public ReadOnly Property vwCompanies As vwCompaniesDataTable
-            Get
-                Return CType(Tables(0), vwCompaniesDataTable)
-            End Get
-        End Property
 
         Public Class vwCompaniesDataTable
             Inherits DeklaritTable(Of vwCompaniesRow)
@@ -147,12 +127,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwCompanyTypesDataTable())
         End Sub
 
-        Public ReadOnly Property vwCompanyTypes As vwCompanyTypesDataTable
-            Get
-                Return CType(Tables(0), vwCompanyTypesDataTable)
-            End Get
-        End Property
-
         Public Class vwCompanyTypesDataTable
             Inherits DeklaritTable(Of vwCompanyTypesRow)
 
@@ -188,12 +162,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwAddressTypesDataTable())
         End Sub
-
-        Public ReadOnly Property vwAddressTypes As vwAddressTypesDataTable
-            Get
-                Return CType(Tables(0), vwAddressTypesDataTable)
-            End Get
-        End Property
 
         Public Class vwAddressTypesDataTable
             Inherits DeklaritTable(Of vwAddressTypesRow)
@@ -231,12 +199,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwSuburbsDataTable())
         End Sub
 
-        Public ReadOnly Property vwSuburbs As vwSuburbsDataTable
-            Get
-                Return CType(Tables(0), vwSuburbsDataTable)
-            End Get
-        End Property
-
         Public Class vwSuburbsDataTable
             Inherits DeklaritTable(Of vwSuburbsRow)
 
@@ -272,12 +234,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwPostcodesDataTable())
         End Sub
-
-        Public ReadOnly Property vwPostcodes As vwPostcodesDataTable
-            Get
-                Return CType(Tables(0), vwPostcodesDataTable)
-            End Get
-        End Property
 
         Public Class vwPostcodesDataTable
             Inherits DeklaritTable(Of vwPostcodesRow)
@@ -315,12 +271,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwStatesDataTable())
         End Sub
 
-        Public ReadOnly Property vwStates As vwStatesDataTable
-            Get
-                Return CType(Tables(0), vwStatesDataTable)
-            End Get
-        End Property
-
         Public Class vwStatesDataTable
             Inherits DeklaritTable(Of vwStatesRow)
 
@@ -357,12 +307,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwCountriesDataTable())
         End Sub
 
-        Public ReadOnly Property vwCountries As vwCountriesDataTable
-            Get
-                Return CType(Tables(0), vwCountriesDataTable)
-            End Get
-        End Property
-
         Public Class vwCountriesDataTable
             Inherits DeklaritTable(Of vwCountriesRow)
 
@@ -398,12 +342,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwAddressDataTable())
         End Sub
-
-        Public ReadOnly Property vwAddress As vwAddressDataTable
-            Get
-                Return CType(Tables(0), vwAddressDataTable)
-            End Get
-        End Property
 
         Public Class vwAddressDataTable
             Inherits DeklaritTable(Of vwAddressRow)
@@ -447,12 +385,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwSaluteDataTable())
         End Sub
 
-        Public ReadOnly Property vwSalute As vwSaluteDataTable
-            Get
-                Return CType(Tables(0), vwSaluteDataTable)
-            End Get
-        End Property
-
         Public Class vwSaluteDataTable
             Inherits DeklaritTable(Of vwSaluteRow)
 
@@ -488,12 +420,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwDefaultsDataTable())
         End Sub
-
-        Public ReadOnly Property vwDefaults As vwDefaultsDataTable
-            Get
-                Return CType(Tables(0), vwDefaultsDataTable)
-            End Get
-        End Property
 
         Public Class vwDefaultsDataTable
             Inherits DeklaritTable(Of vwDefaultsRow)
@@ -531,12 +457,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwStatusDataTable())
         End Sub
 
-        Public ReadOnly Property vwStatus As vwStatusDataTable
-            Get
-                Return CType(Tables(0), vwStatusDataTable)
-            End Get
-        End Property
-
         Public Class vwStatusDataTable
             Inherits DeklaritTable(Of vwStatusRow)
 
@@ -572,12 +492,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwUserContactDataTable())
         End Sub
-
-        Public ReadOnly Property vwUserContact As vwUserContactDataTable
-            Get
-                Return CType(Tables(0), vwUserContactDataTable)
-            End Get
-        End Property
 
         Public Class vwUserContactDataTable
             Inherits DeklaritTable(Of vwUserContactRow)
@@ -616,12 +530,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwContactsDataTable())
         End Sub
-
-        Public ReadOnly Property vwContacts As vwContactsDataTable
-            Get
-                Return CType(Tables(0), vwContactsDataTable)
-            End Get
-        End Property
 
         Public Class vwContactsDataTable
             Inherits DeklaritTable(Of vwContactsRow)
@@ -669,12 +577,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwCompanyInfoContactsDataTable())
         End Sub
 
-        Public ReadOnly Property vwCompanyInfoContacts As vwCompanyInfoContactsDataTable
-            Get
-                Return CType(Tables(0), vwCompanyInfoContactsDataTable)
-            End Get
-        End Property
-
         Public Class vwCompanyInfoContactsDataTable
             Inherits DeklaritTable(Of vwCompanyInfoContactsRow)
 
@@ -716,12 +618,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwLicensesDataTable())
         End Sub
 
-        Public ReadOnly Property vwLicenses As vwLicensesDataTable
-            Get
-                Return CType(Tables(0), vwLicensesDataTable)
-            End Get
-        End Property
-
         Public Class vwLicensesDataTable
             Inherits DeklaritTable(Of vwLicensesRow)
 
@@ -758,12 +654,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwDepartmentDataTable())
         End Sub
 
-        Public ReadOnly Property vwDepartment As vwDepartmentDataTable
-            Get
-                Return CType(Tables(0), vwDepartmentDataTable)
-            End Get
-        End Property
-
         Public Class vwDepartmentDataTable
             Inherits DeklaritTable(Of vwDepartmentRow)
 
@@ -799,12 +689,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwAttachmentDataTable())
         End Sub
-
-        Public ReadOnly Property vwAttachment As vwAttachmentDataTable
-            Get
-                Return CType(Tables(0), vwAttachmentDataTable)
-            End Get
-        End Property
 
         Public Class vwAttachmentDataTable
             Inherits DeklaritTable(Of vwAttachmentRow)
@@ -844,12 +728,6 @@ Namespace ExistcoQuote
             MyBase.New(New sAttachmentDataTable())
         End Sub
 
-        Public ReadOnly Property sAttachment As sAttachmentDataTable
-            Get
-                Return CType(Tables(0), sAttachmentDataTable)
-            End Get
-        End Property
-
         Public Class sAttachmentDataTable
             Inherits DeklaritTable(Of sAttachmentRow)
 
@@ -887,12 +765,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwAttachmentTypeDataTable())
         End Sub
 
-        Public ReadOnly Property vwAttachmentType As vwAttachmentTypeDataTable
-            Get
-                Return CType(Tables(0), vwAttachmentTypeDataTable)
-            End Get
-        End Property
-
         Public Class vwAttachmentTypeDataTable
             Inherits DeklaritTable(Of vwAttachmentTypeRow)
 
@@ -928,12 +800,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwQuoteDataTable())
         End Sub
-
-        Public ReadOnly Property vwQuote As vwQuoteDataTable
-            Get
-                Return CType(Tables(0), vwQuoteDataTable)
-            End Get
-        End Property
 
         Public Class vwQuoteDataTable
             Inherits DeklaritTable(Of vwQuoteRow)
@@ -995,12 +861,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwQuoteGetQuoteIDDataTable())
         End Sub
 
-        Public ReadOnly Property vwQuoteGetQuoteID As vwQuoteGetQuoteIDDataTable
-            Get
-                Return CType(Tables(0), vwQuoteGetQuoteIDDataTable)
-            End Get
-        End Property
-
         Public Class vwQuoteGetQuoteIDDataTable
             Inherits DeklaritTable(Of vwQuoteGetQuoteIDRow)
 
@@ -1036,12 +896,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New qvwGetQuoteIDDataTable())
         End Sub
-
-        Public ReadOnly Property qvwGetQuoteID As qvwGetQuoteIDDataTable
-            Get
-                Return CType(Tables(0), qvwGetQuoteIDDataTable)
-            End Get
-        End Property
 
         Public Class qvwGetQuoteIDDataTable
             Inherits DeklaritTable(Of qvwGetQuoteIDRow)
@@ -1079,12 +933,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwStageDataTable())
         End Sub
 
-        Public ReadOnly Property vwStage As vwStageDataTable
-            Get
-                Return CType(Tables(0), vwStageDataTable)
-            End Get
-        End Property
-
         Public Class vwStageDataTable
             Inherits DeklaritTable(Of vwStageRow)
 
@@ -1120,12 +968,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwReferralDataTable())
         End Sub
-
-        Public ReadOnly Property vwReferral As vwReferralDataTable
-            Get
-                Return CType(Tables(0), vwReferralDataTable)
-            End Get
-        End Property
 
         Public Class vwReferralDataTable
             Inherits DeklaritTable(Of vwReferralRow)
@@ -1163,12 +1005,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwPaymentDataTable())
         End Sub
 
-        Public ReadOnly Property vwPayment As vwPaymentDataTable
-            Get
-                Return CType(Tables(0), vwPaymentDataTable)
-            End Get
-        End Property
-
         Public Class vwPaymentDataTable
             Inherits DeklaritTable(Of vwPaymentRow)
 
@@ -1204,12 +1040,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwWarrantyDataTable())
         End Sub
-
-        Public ReadOnly Property vwWarranty As vwWarrantyDataTable
-            Get
-                Return CType(Tables(0), vwWarrantyDataTable)
-            End Get
-        End Property
 
         Public Class vwWarrantyDataTable
             Inherits DeklaritTable(Of vwWarrantyRow)
@@ -1247,12 +1077,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwLeadTimeDataTable())
         End Sub
 
-        Public ReadOnly Property vwLeadTime As vwLeadTimeDataTable
-            Get
-                Return CType(Tables(0), vwLeadTimeDataTable)
-            End Get
-        End Property
-
         Public Class vwLeadTimeDataTable
             Inherits DeklaritTable(Of vwLeadTimeRow)
 
@@ -1288,12 +1112,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwItemDataTable())
         End Sub
-
-        Public ReadOnly Property vwItem As vwItemDataTable
-            Get
-                Return CType(Tables(0), vwItemDataTable)
-            End Get
-        End Property
 
         Public Class vwItemDataTable
             Inherits DeklaritTable(Of vwItemRow)
@@ -1337,12 +1155,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwItemByItemCodeDataTable())
         End Sub
 
-        Public ReadOnly Property vwItemByItemCode As vwItemByItemCodeDataTable
-            Get
-                Return CType(Tables(0), vwItemByItemCodeDataTable)
-            End Get
-        End Property
-
         Public Class vwItemByItemCodeDataTable
             Inherits DeklaritTable(Of vwItemByItemCodeRow)
 
@@ -1384,12 +1196,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwQuoteFollowupDataTable())
         End Sub
 
-        Public ReadOnly Property vwQuoteFollowup As vwQuoteFollowupDataTable
-            Get
-                Return CType(Tables(0), vwQuoteFollowupDataTable)
-            End Get
-        End Property
-
         Public Class vwQuoteFollowupDataTable
             Inherits DeklaritTable(Of vwQuoteFollowupRow)
 
@@ -1428,12 +1234,6 @@ Namespace ExistcoQuote
             MyBase.New(New vwTradingNamesDataTable())
         End Sub
 
-        Public ReadOnly Property vwTradingNames As vwTradingNamesDataTable
-            Get
-                Return CType(Tables(0), vwTradingNamesDataTable)
-            End Get
-        End Property
-
         Public Class vwTradingNamesDataTable
             Inherits DeklaritTable(Of vwTradingNamesRow)
 
@@ -1469,12 +1269,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New(New vwSectionByCodeDataTable())
         End Sub
-
-        Public ReadOnly Property vwSectionByCode As vwSectionByCodeDataTable
-            Get
-                Return CType(Tables(0), vwSectionByCodeDataTable)
-            End Get
-        End Property
 
         Public Class vwSectionByCodeDataTable
             Inherits DeklaritTable(Of vwSectionByCodeRow)

@@ -1,6 +1,4 @@
 ' The quote tables q*: one typed DataSet and one DataAdapter per table.
-Option Strict On
-
 Namespace ExistcoQuote
 
     Public Class qQuoteDataSet
@@ -27,10 +25,6 @@ Namespace ExistcoQuote
                     "PaymentID int, TradingNameID int, QuoteEstConversionDate date, QuoteEstSuccessRate short, " &
                     "QuoteActConversionDate date")
             End Sub
-
-            Public Function AddqQuoteRow(ByVal QuoteNo As String, ByVal QuoteDescription As String, ByVal QuoteDateTime As Date, ByVal QuoteMessage As String, ByVal QuoteColourLetterHead As Boolean, ByVal QuotePrintTermsConditions As Boolean, ByVal QuoteIsVerbal As Boolean, ByVal QuoteGST As Decimal, ByVal QuoteFreight As Decimal, ByVal QuoteProfIndemnity As String, ByVal QuoteCurrencyVariation As String, ByVal QuoteLostTo As String, ByVal qQuoteCustomerCompanyCompanyID As Integer, ByVal qCustomerContactContactID As Integer, ByVal qEmployeeContactContactID As Integer, ByVal QuoteIsActive As Boolean, ByVal StageID As Integer, ByVal ReferralID As Integer, ByVal PaymentID As Integer, ByVal TradingNameID As Integer, ByVal QuoteEstConversionDate As Date, ByVal QuoteEstSuccessRate As Short, ByVal QuoteActConversionDate As Date) As qQuoteRow
-                Return AddRowFrom(QuoteNo, QuoteDescription, QuoteDateTime, QuoteMessage, QuoteColourLetterHead, QuotePrintTermsConditions, QuoteIsVerbal, QuoteGST, QuoteFreight, QuoteProfIndemnity, QuoteCurrencyVariation, QuoteLostTo, qQuoteCustomerCompanyCompanyID, qCustomerContactContactID, qEmployeeContactContactID, QuoteIsActive, StageID, ReferralID, PaymentID, TradingNameID, QuoteEstConversionDate, QuoteEstSuccessRate, QuoteActConversionDate)
-            End Function
         End Class
 
         Public Class qQuoteRow
@@ -39,15 +33,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property QuoteID As Integer
-                Get
-                    Return GetField(Of Integer)("QuoteID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("QuoteID", value)
-                End Set
-            End Property
 
             Public Property QuoteNo As String
                 Get
@@ -82,24 +67,6 @@ Namespace ExistcoQuote
                 End Get
                 Set(ByVal value As String)
                     SetField("QuoteMessage", value)
-                End Set
-            End Property
-
-            Public Property QuoteColourLetterHead As Boolean
-                Get
-                    Return GetField(Of Boolean)("QuoteColourLetterHead")
-                End Get
-                Set(ByVal value As Boolean)
-                    SetField("QuoteColourLetterHead", value)
-                End Set
-            End Property
-
-            Public Property QuotePrintTermsConditions As Boolean
-                Get
-                    Return GetField(Of Boolean)("QuotePrintTermsConditions")
-                End Get
-                Set(ByVal value As Boolean)
-                    SetField("QuotePrintTermsConditions", value)
                 End Set
             End Property
 
@@ -256,17 +223,9 @@ Namespace ExistcoQuote
                 End Set
             End Property
 
-            Public Function IsQuoteEstConversionDateNull() As Boolean
-                Return IsNull("QuoteEstConversionDate")
-            End Function
-
             Public Sub SetQuoteEstConversionDateNull()
                 SetField("QuoteEstConversionDate", Nothing)
             End Sub
-
-            Public Function IsQuoteActConversionDateNull() As Boolean
-                Return IsNull("QuoteActConversionDate")
-            End Function
 
             Public Sub SetQuoteActConversionDateNull()
                 SetField("QuoteActConversionDate", Nothing)
@@ -321,15 +280,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property ItemTypeID As Integer
-                Get
-                    Return GetField(Of Integer)("ItemTypeID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("ItemTypeID", value)
-                End Set
-            End Property
 
             Public Property ItemTypeName As String
                 Get
@@ -389,15 +339,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property StageID As Integer
-                Get
-                    Return GetField(Of Integer)("StageID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("StageID", value)
-                End Set
-            End Property
 
             Public Property StageDescription As String
                 Get
@@ -463,15 +404,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property ReferralID As Integer
-                Get
-                    Return GetField(Of Integer)("ReferralID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("ReferralID", value)
-                End Set
-            End Property
-
             Public Property ReferralDescription As String
                 Get
                     Return GetField(Of String)("ReferralDescription")
@@ -535,15 +467,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property PaymentID As Integer
-                Get
-                    Return GetField(Of Integer)("PaymentID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("PaymentID", value)
-                End Set
-            End Property
 
             Public Property PaymentDescription As String
                 Get
@@ -609,15 +532,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property WarrantyID As Integer
-                Get
-                    Return GetField(Of Integer)("WarrantyID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("WarrantyID", value)
-                End Set
-            End Property
-
             Public Property WarrantyDescription As String
                 Get
                     Return GetField(Of String)("WarrantyDescription")
@@ -681,15 +595,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property LeadTimeID As Integer
-                Get
-                    Return GetField(Of Integer)("LeadTimeID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("LeadTimeID", value)
-                End Set
-            End Property
 
             Public Property LeadTimeDescription As String
                 Get
@@ -755,15 +660,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property ItemID As Integer
-                Get
-                    Return GetField(Of Integer)("ItemID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("ItemID", value)
-                End Set
-            End Property
 
             Public Property ItemCode As String
                 Get
@@ -854,14 +750,6 @@ Namespace ExistcoQuote
                     SetField("ItemIsTaxable", value)
                 End Set
             End Property
-
-            Public Function IsLeadTimeIDNull() As Boolean
-                Return IsNull("LeadTimeID")
-            End Function
-
-            Public Sub SetLeadTimeIDNull()
-                SetField("LeadTimeID", Nothing)
-            End Sub
         End Class
     End Class
 
@@ -914,15 +802,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property QuoteItemID As Integer
-                Get
-                    Return GetField(Of Integer)("QuoteItemID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("QuoteItemID", value)
-                End Set
-            End Property
-
             Public Property QuoteItemDescription As String
                 Get
                     Return GetField(Of String)("QuoteItemDescription")
@@ -950,24 +829,6 @@ Namespace ExistcoQuote
                 End Set
             End Property
 
-            Public Property ItemID As Integer
-                Get
-                    Return GetField(Of Integer)("ItemID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("ItemID", value)
-                End Set
-            End Property
-
-            Public Property QuoteID As Integer
-                Get
-                    Return GetField(Of Integer)("QuoteID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("QuoteID", value)
-                End Set
-            End Property
-
             Public Property QuoteSectionID As Integer
                 Get
                     Return GetField(Of Integer)("QuoteSectionID")
@@ -985,22 +846,6 @@ Namespace ExistcoQuote
                     SetField("qLeadLeadTimeID", value)
                 End Set
             End Property
-
-            Public Function IsQuoteSectionIDNull() As Boolean
-                Return IsNull("QuoteSectionID")
-            End Function
-
-            Public Sub SetQuoteSectionIDNull()
-                SetField("QuoteSectionID", Nothing)
-            End Sub
-
-            Public Function IsqLeadLeadTimeIDNull() As Boolean
-                Return IsNull("qLeadLeadTimeID")
-            End Function
-
-            Public Sub SetqLeadLeadTimeIDNull()
-                SetField("qLeadLeadTimeID", Nothing)
-            End Sub
         End Class
     End Class
 
@@ -1053,57 +898,12 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property QuoteFollowupID As Integer
-                Get
-                    Return GetField(Of Integer)("QuoteFollowupID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("QuoteFollowupID", value)
-                End Set
-            End Property
-
-            Public Property QuoteFollowupDate As String
-                Get
-                    Return GetField(Of String)("QuoteFollowupDate")
-                End Get
-                Set(ByVal value As String)
-                    SetField("QuoteFollowupDate", value)
-                End Set
-            End Property
-
-            Public Property QuoteFollowupTime As String
-                Get
-                    Return GetField(Of String)("QuoteFollowupTime")
-                End Get
-                Set(ByVal value As String)
-                    SetField("QuoteFollowupTime", value)
-                End Set
-            End Property
-
             Public Property QuoteFollowupNote As String
                 Get
                     Return GetField(Of String)("QuoteFollowupNote")
                 End Get
                 Set(ByVal value As String)
                     SetField("QuoteFollowupNote", value)
-                End Set
-            End Property
-
-            Public Property QuoteFollowupPerson As String
-                Get
-                    Return GetField(Of String)("QuoteFollowupPerson")
-                End Get
-                Set(ByVal value As String)
-                    SetField("QuoteFollowupPerson", value)
-                End Set
-            End Property
-
-            Public Property QuoteID As Integer
-                Get
-                    Return GetField(Of Integer)("QuoteID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("QuoteID", value)
                 End Set
             End Property
         End Class
@@ -1153,15 +953,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property TradingNameID As Integer
-                Get
-                    Return GetField(Of Integer)("TradingNameID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("TradingNameID", value)
-                End Set
-            End Property
-
             Public Property TradingNameCode As String
                 Get
                     Return GetField(Of String)("TradingNameCode")
@@ -1177,15 +968,6 @@ Namespace ExistcoQuote
                 End Get
                 Set(ByVal value As String)
                     SetField("TradingNameDescription", value)
-                End Set
-            End Property
-
-            Public Property CompanyID As Integer
-                Get
-                    Return GetField(Of Integer)("CompanyID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("CompanyID", value)
                 End Set
             End Property
         End Class
@@ -1239,24 +1021,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property UserContactID As Integer
-                Get
-                    Return GetField(Of Integer)("UserContactID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("UserContactID", value)
-                End Set
-            End Property
-
-            Public Property ContactID As Integer
-                Get
-                    Return GetField(Of Integer)("ContactID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("ContactID", value)
-                End Set
-            End Property
-
             Public Property UserID As Integer
                 Get
                     Return GetField(Of Integer)("UserID")
@@ -1281,10 +1045,6 @@ Namespace ExistcoQuote
 
         Public Function FillByUserID(ByVal ds As DataSet, ByVal userID As Long) As Integer
             Return FillWhere(ds, "UserID = @p0", userID)
-        End Function
-
-        Public Function Fill(ByVal ds As DataSet, ByVal id As Long) As Integer
-            Return FillWhere(ds, "UserContactID = @p0", id)
         End Function
     End Class
 
@@ -1319,24 +1079,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property QuoteSectionID As Integer
-                Get
-                    Return GetField(Of Integer)("QuoteSectionID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("QuoteSectionID", value)
-                End Set
-            End Property
-
-            Public Property QuoteSectionCode As String
-                Get
-                    Return GetField(Of String)("QuoteSectionCode")
-                End Get
-                Set(ByVal value As String)
-                    SetField("QuoteSectionCode", value)
-                End Set
-            End Property
 
             Public Property QuoteSectionDesc As String
                 Get

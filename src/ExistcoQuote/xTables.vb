@@ -1,6 +1,4 @@
 ' The base tables x*: one typed DataSet and one DataAdapter per table.
-Option Strict On
-
 Namespace ExistcoQuote
 
     Public Class xConfigurationsDataSet
@@ -35,24 +33,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property ConfigurationID As Integer
-                Get
-                    Return GetField(Of Integer)("ConfigurationID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("ConfigurationID", value)
-                End Set
-            End Property
-
-            Public Property ConfigurationKey As String
-                Get
-                    Return GetField(Of String)("ConfigurationKey")
-                End Get
-                Set(ByVal value As String)
-                    SetField("ConfigurationKey", value)
-                End Set
-            End Property
-
             Public Property ConfigurationValue As String
                 Get
                     Return GetField(Of String)("ConfigurationValue")
@@ -70,14 +50,6 @@ Namespace ExistcoQuote
                     SetField("ConfigurationPC", value)
                 End Set
             End Property
-
-            Public Function IsConfigurationValueNull() As Boolean
-                Return IsNull("ConfigurationValue")
-            End Function
-
-            Public Sub SetConfigurationValueNull()
-                SetField("ConfigurationValue", Nothing)
-            End Sub
         End Class
     End Class
 
@@ -124,15 +96,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property UserID As Integer
-                Get
-                    Return GetField(Of Integer)("UserID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("UserID", value)
-                End Set
-            End Property
 
             Public Property UserName As String
                 Get
@@ -220,15 +183,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property PrivilegeID As Integer
-                Get
-                    Return GetField(Of Integer)("PrivilegeID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("PrivilegeID", value)
-                End Set
-            End Property
-
             Public Property PrivilegeLevel As Integer
                 Get
                     Return GetField(Of Integer)("PrivilegeLevel")
@@ -298,15 +252,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property CompanyID As Integer
-                Get
-                    Return GetField(Of Integer)("CompanyID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("CompanyID", value)
-                End Set
-            End Property
-
             Public Property CompanyCode As String
                 Get
                     Return GetField(Of String)("CompanyCode")
@@ -331,15 +276,6 @@ Namespace ExistcoQuote
                 End Get
                 Set(ByVal value As String)
                     SetField("CompanyABN", value)
-                End Set
-            End Property
-
-            Public Property CompanyDate As Date
-                Get
-                    Return GetField(Of Date)("CompanyDate")
-                End Get
-                Set(ByVal value As Date)
-                    SetField("CompanyDate", value)
                 End Set
             End Property
 
@@ -429,15 +365,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property CompanyTypeID As Integer
-                Get
-                    Return GetField(Of Integer)("CompanyTypeID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("CompanyTypeID", value)
-                End Set
-            End Property
-
             Public Property CompanyTypeName As String
                 Get
                     Return GetField(Of String)("CompanyTypeName")
@@ -506,30 +433,12 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property AddressTypeID As Integer
-                Get
-                    Return GetField(Of Integer)("AddressTypeID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("AddressTypeID", value)
-                End Set
-            End Property
-
             Public Property AddressTypeName As String
                 Get
                     Return GetField(Of String)("AddressTypeName")
                 End Get
                 Set(ByVal value As String)
                     SetField("AddressTypeName", value)
-                End Set
-            End Property
-
-            Public Property AddressTypeShow As Boolean
-                Get
-                    Return GetField(Of Boolean)("AddressTypeShow")
-                End Get
-                Set(ByVal value As Boolean)
-                    SetField("AddressTypeShow", value)
                 End Set
             End Property
         End Class
@@ -578,15 +487,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property SuburbID As Integer
-                Get
-                    Return GetField(Of Integer)("SuburbID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("SuburbID", value)
-                End Set
-            End Property
 
             Public Property SuburbName As String
                 Get
@@ -643,15 +543,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property PostcodeID As Integer
-                Get
-                    Return GetField(Of Integer)("PostcodeID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("PostcodeID", value)
-                End Set
-            End Property
-
             Public Property PostcodeNumber As String
                 Get
                     Return GetField(Of String)("PostcodeNumber")
@@ -707,15 +598,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property StateID As Integer
-                Get
-                    Return GetField(Of Integer)("StateID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("StateID", value)
-                End Set
-            End Property
-
             Public Property StateName As String
                 Get
                     Return GetField(Of String)("StateName")
@@ -770,15 +652,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property CountryID As Integer
-                Get
-                    Return GetField(Of Integer)("CountryID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("CountryID", value)
-                End Set
-            End Property
 
             Public Property CountryCode As String
                 Get
@@ -844,15 +717,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property AddressID As Integer
-                Get
-                    Return GetField(Of Integer)("AddressID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("AddressID", value)
-                End Set
-            End Property
 
             Public Property AddressLine1 As String
                 Get
@@ -972,15 +836,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property SalutationID As Integer
-                Get
-                    Return GetField(Of Integer)("SalutationID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("SalutationID", value)
-                End Set
-            End Property
-
             Public Property SalutationName As String
                 Get
                     Return GetField(Of String)("SalutationName")
@@ -1035,15 +890,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property DefaultID As Integer
-                Get
-                    Return GetField(Of Integer)("DefaultID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("DefaultID", value)
-                End Set
-            End Property
 
             Public Property DefaultKey As String
                 Get
@@ -1112,24 +958,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property StatusID As Integer
-                Get
-                    Return GetField(Of Integer)("StatusID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("StatusID", value)
-                End Set
-            End Property
-
-            Public Property StatusDescription As String
-                Get
-                    Return GetField(Of String)("StatusDescription")
-                End Get
-                Set(ByVal value As String)
-                    SetField("StatusDescription", value)
-                End Set
-            End Property
         End Class
     End Class
 
@@ -1179,15 +1007,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property ContactID As Integer
-                Get
-                    Return GetField(Of Integer)("ContactID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("ContactID", value)
-                End Set
-            End Property
 
             Public Property ContactCode As String
                 Get
@@ -1306,15 +1125,6 @@ Namespace ExistcoQuote
                 End Set
             End Property
 
-            Public Property CompanyID As Integer
-                Get
-                    Return GetField(Of Integer)("CompanyID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("CompanyID", value)
-                End Set
-            End Property
-
             Public Property DepartmentID As Integer
                 Get
                     Return GetField(Of Integer)("DepartmentID")
@@ -1332,26 +1142,6 @@ Namespace ExistcoQuote
                     SetField("ContactPicture", value)
                 End Set
             End Property
-
-            Public Function IsSalutationIDNull() As Boolean
-                Return IsNull("SalutationID")
-            End Function
-
-            Public Sub SetSalutationIDNull()
-                SetField("SalutationID", Nothing)
-            End Sub
-
-            Public Function IsDepartmentIDNull() As Boolean
-                Return IsNull("DepartmentID")
-            End Function
-
-            Public Sub SetDepartmentIDNull()
-                SetField("DepartmentID", Nothing)
-            End Sub
-
-            Public Function IsContactPictureNull() As Boolean
-                Return IsNull("ContactPicture")
-            End Function
 
             Public Sub SetContactPictureNull()
                 SetField("ContactPicture", Nothing)
@@ -1411,15 +1201,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property LicenseKey As String
-                Get
-                    Return GetField(Of String)("LicenseKey")
-                End Get
-                Set(ByVal value As String)
-                    SetField("LicenseKey", value)
-                End Set
-            End Property
-
             Public Property LicenseValue As String
                 Get
                     Return GetField(Of String)("LicenseValue")
@@ -1428,23 +1209,6 @@ Namespace ExistcoQuote
                     SetField("LicenseValue", value)
                 End Set
             End Property
-
-            Public Property LicenseDate As Date
-                Get
-                    Return GetField(Of Date)("LicenseDate")
-                End Get
-                Set(ByVal value As Date)
-                    SetField("LicenseDate", value)
-                End Set
-            End Property
-
-            Public Function IsLicenseDateNull() As Boolean
-                Return IsNull("LicenseDate")
-            End Function
-
-            Public Sub SetLicenseDateNull()
-                SetField("LicenseDate", Nothing)
-            End Sub
         End Class
     End Class
 
@@ -1496,15 +1260,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property LicenseServerKey As String
-                Get
-                    Return GetField(Of String)("LicenseServerKey")
-                End Get
-                Set(ByVal value As String)
-                    SetField("LicenseServerKey", value)
-                End Set
-            End Property
-
             Public Property LicenseServerValue As String
                 Get
                     Return GetField(Of String)("LicenseServerValue")
@@ -1513,31 +1268,6 @@ Namespace ExistcoQuote
                     SetField("LicenseServerValue", value)
                 End Set
             End Property
-
-            Public Property LicenseServerDate As Date
-                Get
-                    Return GetField(Of Date)("LicenseServerDate")
-                End Get
-                Set(ByVal value As Date)
-                    SetField("LicenseServerDate", value)
-                End Set
-            End Property
-
-            Public Function IsLicenseServerValueNull() As Boolean
-                Return IsNull("LicenseServerValue")
-            End Function
-
-            Public Sub SetLicenseServerValueNull()
-                SetField("LicenseServerValue", Nothing)
-            End Sub
-
-            Public Function IsLicenseServerDateNull() As Boolean
-                Return IsNull("LicenseServerDate")
-            End Function
-
-            Public Sub SetLicenseServerDateNull()
-                SetField("LicenseServerDate", Nothing)
-            End Sub
         End Class
     End Class
 
@@ -1588,15 +1318,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property DepartmentID As Integer
-                Get
-                    Return GetField(Of Integer)("DepartmentID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("DepartmentID", value)
-                End Set
-            End Property
 
             Public Property DepartmentCode As String
                 Get
@@ -1665,15 +1386,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property AttachmentID As Integer
-                Get
-                    Return GetField(Of Integer)("AttachmentID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("AttachmentID", value)
-                End Set
-            End Property
 
             Public Property ForeignID As Integer
                 Get
@@ -1748,15 +1460,6 @@ Namespace ExistcoQuote
                 MyBase.New(builder)
             End Sub
 
-            Public Property AttachmentTypeID As Integer
-                Get
-                    Return GetField(Of Integer)("AttachmentTypeID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("AttachmentTypeID", value)
-                End Set
-            End Property
-
             Public Property AttachmentTypeDescription As String
                 Get
                     Return GetField(Of String)("AttachmentTypeDescription")
@@ -1811,50 +1514,6 @@ Namespace ExistcoQuote
             Public Sub New(ByVal builder As DataRowBuilder)
                 MyBase.New(builder)
             End Sub
-
-            Public Property ErrorLoggingID As Integer
-                Get
-                    Return GetField(Of Integer)("ErrorLoggingID")
-                End Get
-                Set(ByVal value As Integer)
-                    SetField("ErrorLoggingID", value)
-                End Set
-            End Property
-
-            Public Property ErrorLoggingText As String
-                Get
-                    Return GetField(Of String)("ErrorLoggingText")
-                End Get
-                Set(ByVal value As String)
-                    SetField("ErrorLoggingText", value)
-                End Set
-            End Property
-
-            Public Property ErrorLoggingDate As Date
-                Get
-                    Return GetField(Of Date)("ErrorLoggingDate")
-                End Get
-                Set(ByVal value As Date)
-                    SetField("ErrorLoggingDate", value)
-                End Set
-            End Property
-
-            Public Property ErrorLoggingUser As String
-                Get
-                    Return GetField(Of String)("ErrorLoggingUser")
-                End Get
-                Set(ByVal value As String)
-                    SetField("ErrorLoggingUser", value)
-                End Set
-            End Property
-
-            Public Function IsErrorLoggingUserNull() As Boolean
-                Return IsNull("ErrorLoggingUser")
-            End Function
-
-            Public Sub SetErrorLoggingUserNull()
-                SetField("ErrorLoggingUser", Nothing)
-            End Sub
         End Class
     End Class
 
@@ -1864,10 +1523,6 @@ Namespace ExistcoQuote
         Public Sub New()
             MyBase.New("xErrorLogging")
         End Sub
-
-        Public Function Fill(ByVal ds As DataSet, ByVal id As Long) As Integer
-            Return FillWhere(ds, "ErrorLoggingID = @p0", id)
-        End Function
     End Class
 
 End Namespace
