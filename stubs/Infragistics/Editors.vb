@@ -52,8 +52,6 @@ Namespace Infragistics.Win.UltraWinEditors
         Inherits Panel
         Implements ISupportInitialize
 
-        Public Event ValueChanged As EventHandler
-
         Private ReadOnly m_items As New ValueListItemsCollection()
         Private ReadOnly m_buttons As New List(Of RadioButton)
         Private m_checkedIndex As Integer = -1
@@ -87,15 +85,7 @@ Namespace Infragistics.Win.UltraWinEditors
                     m_buttons(i).Checked = (i = value)
                 Next
                 m_updating = False
-                RaiseEvent ValueChanged(Me, EventArgs.Empty)
             End Set
-        End Property
-
-        Public ReadOnly Property CheckedItem As ValueListItem
-            Get
-                If m_checkedIndex < 0 Then Return Nothing
-                Return m_items(m_checkedIndex)
-            End Get
         End Property
 
         Public Property Value As Object
@@ -146,7 +136,7 @@ Namespace Infragistics.Win.UltraWinEditors
         End Sub
     End Class
 
-    ''' <summary>A TrackBar; MaxValue/MinValue are its Maximum/Minimum.</summary>
+    ''' <summary>A TrackBar; MaxValue is its Maximum.</summary>
     Public Class UltraTrackBar
         Inherits TrackBar
 
@@ -156,15 +146,6 @@ Namespace Infragistics.Win.UltraWinEditors
             End Get
             Set(value As Integer)
                 Maximum = value
-            End Set
-        End Property
-
-        Public Property MinValue As Integer
-            Get
-                Return Minimum
-            End Get
-            Set(value As Integer)
-                Minimum = value
             End Set
         End Property
     End Class

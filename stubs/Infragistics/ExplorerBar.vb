@@ -9,18 +9,14 @@ Namespace Infragistics.Win.UltraWinExplorerBar
     Public Enum UltraExplorerBarStyle
         ExplorerBar = 0
         Listbar = 1
-        Toolbox = 2
-        OutlookNavigationPane = 3
     End Enum
 
     Public Enum GroupStyle
-        [Default] = 0
         LargeImages = 1
         LargeImagesWithText = 2
         LargeImagesWithTextBelow = 3
         SmallImagesWithText = 4
         Text = 5
-        ControlContainer = 6
     End Enum
 
     Public Class ItemEventArgs
@@ -102,11 +98,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             AddHandler Settings.Changed, Sub(s, e) Notify()
         End Sub
 
-        Public Sub New(key As String)
-            Me.New()
-            m_key = key
-        End Sub
-
         Friend Property Owner As UltraExplorerBarGroup
 
         Public ReadOnly Property Group As UltraExplorerBarGroup
@@ -156,21 +147,10 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             End Set
         End Property
 
-        Public ReadOnly Property Index As Integer
-            Get
-                If Owner Is Nothing Then Return -1
-                Return Owner.Items.IndexOf(Me)
-            End Get
-        End Property
-
         Private Sub Notify()
             Dim bar = If(Owner Is Nothing, Nothing, Owner.Owner)
             If bar IsNot Nothing Then bar.OnItemChanged(Me)
         End Sub
-
-        Public Overrides Function ToString() As String
-            Return m_text
-        End Function
     End Class
 
     Public Class UltraExplorerBarGroup
@@ -183,20 +163,8 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             Items = New UltraExplorerBarItemsCollection(Me)
         End Sub
 
-        Public Sub New(key As String)
-            Me.New()
-            m_key = key
-        End Sub
-
         Friend Property Owner As UltraExplorerBar
         Public ReadOnly Property Items As UltraExplorerBarItemsCollection
-
-        Public ReadOnly Property Index As Integer
-            Get
-                If Owner Is Nothing Then Return -1
-                Return Owner.Groups.IndexOf(Me)
-            End Get
-        End Property
 
         Public Property Key As String
             Get
@@ -254,10 +222,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         Friend Sub Notify()
             If Owner IsNot Nothing Then Owner.OnStructureChanged()
         End Sub
-
-        Public Overrides Function ToString() As String
-            Return m_text
-        End Function
     End Class
 
     Public Class UltraExplorerBarItemsCollection

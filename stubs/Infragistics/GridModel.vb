@@ -7,61 +7,46 @@ Namespace Infragistics.Win.UltraWinGrid
 
 #Region "Enums"
     Public Enum AllowAddNew
-        [Default] = 0
         No = 1
         Yes = 2
     End Enum
 
     Public Enum AutoFitStyle
-        None = 0
         ResizeAllColumns = 1
-        ExtendLastColumn = 2
     End Enum
 
     Public Enum CellClickAction
-        [Default] = 0
-        Edit = 1
         RowSelect = 2
         CellSelect = 3
         EditAndSelectText = 4
     End Enum
 
     Public Enum HeaderClickAction
-        [Default] = 0
         [Select] = 1
         SortSingle = 2
         SortMulti = 3
     End Enum
 
     Public Enum RowSelectorHeaderStyle
-        [Default] = 0
-        None = 1
         SeparateElement = 2
-        ExtendFirstColumn = 3
         ColumnChooserButton = 4
     End Enum
 
     Public Enum ScrollBounds
-        ScrollToLastItem = 0
         ScrollToFill = 1
     End Enum
 
     Public Enum ScrollStyle
-        Deferred = 0
         Immediate = 1
     End Enum
 
     Public Enum ViewStyleBand
-        Horizontal = 0
-        Vertical = 1
         OutlookGroupBy = 2
     End Enum
 
     Public Enum Activation
         AllowEdit = 0
-        ActivateOnly = 1
         NoEdit = 2
-        Disabled = 3
     End Enum
 
     Public Enum UltraComboStyle
@@ -82,24 +67,16 @@ Namespace Infragistics.Win.UltraWinGrid
 #Region "Event args"
     Public Class InitializeLayoutEventArgs
         Inherits EventArgs
-
-        Public Sub New(layout As UltraGridLayout)
-            Me.Layout = layout
-        End Sub
-
-        Public ReadOnly Property Layout As UltraGridLayout
     End Class
 
     Public Class InitializeRowEventArgs
         Inherits EventArgs
 
-        Public Sub New(row As UltraGridRow, reInitialize As Boolean)
+        Public Sub New(row As UltraGridRow)
             Me.Row = row
-            Me.ReInitialize = reInitialize
         End Sub
 
         Public ReadOnly Property Row As UltraGridRow
-        Public ReadOnly Property ReInitialize As Boolean
     End Class
 
     Public Class DoubleClickRowEventArgs
@@ -110,7 +87,6 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Public ReadOnly Property Row As UltraGridRow
-        Public Property Cancel As Boolean
     End Class
 
     Public Delegate Sub InitializeLayoutEventHandler(sender As Object, e As InitializeLayoutEventArgs)
@@ -177,7 +153,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property BandLabelAppearance As Appearance = New Appearance()
         Public Property PromptAppearance As Appearance = New Appearance()
         Public Property BorderStyle As UIElementBorderStyle
-        Public Property Hidden As Boolean
     End Class
 
     Public Class UltraGridOverride
@@ -271,12 +246,10 @@ Namespace Infragistics.Win.UltraWinGrid
 
 #Region "Bands and columns"
     Public Class BandsCollection
-        Implements IEnumerable(Of UltraGridBand)
-
         Private ReadOnly m_bands As New List(Of UltraGridBand)
 
         Friend Sub New(host As IGridHost)
-            m_bands.Add(New UltraGridBand(host, 0))
+            m_bands.Add(New UltraGridBand(host))
         End Sub
 
         Default Public ReadOnly Property Item(index As Integer) As UltraGridBand
@@ -284,33 +257,17 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return m_bands(index)
             End Get
         End Property
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return m_bands.Count
-            End Get
-        End Property
-
-        Public Function GetEnumerator() As IEnumerator(Of UltraGridBand) Implements IEnumerable(Of UltraGridBand).GetEnumerator
-            Return m_bands.GetEnumerator()
-        End Function
-
-        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return m_bands.GetEnumerator()
-        End Function
     End Class
 
     Public Class UltraGridBand
         Private ReadOnly m_host As IGridHost
         Private m_colHeadersVisible As Boolean = True
 
-        Friend Sub New(host As IGridHost, index As Integer)
+        Friend Sub New(host As IGridHost)
             m_host = host
-            Me.Index = index
             Columns = New ColumnsCollection()
         End Sub
 
-        Public ReadOnly Property Index As Integer
         Public ReadOnly Property Columns As ColumnsCollection
 
         Public Property ColHeadersVisible As Boolean
@@ -328,7 +285,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Columns.Clear()
             If table Is Nothing Then Return
             For Each dc As DataColumn In table.Columns
-                Columns.AddColumn(New UltraGridColumn(m_host, Me, dc, Columns.Count))
+                Columns.AddColumn(New UltraGridColumn(m_host, dc, Columns.Count))
             Next
         End Sub
     End Class
@@ -367,10 +324,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Return Nothing
         End Function
 
-        Public Function Exists(key As String) As Boolean
-            Return Find(key) IsNot Nothing
-        End Function
-
         Public ReadOnly Property Count As Integer
             Get
                 Return m_cols.Count
@@ -404,12 +357,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 m_col.Changed()
             End Set
         End Property
-
-        Public ReadOnly Property Column As UltraGridColumn
-            Get
-                Return m_col
-            End Get
-        End Property
     End Class
 
     Public Class UltraGridColumn
@@ -423,16 +370,14 @@ Namespace Infragistics.Win.UltraWinGrid
         Private m_cellActivation As Activation
         Private m_cellClickAction As CellClickAction
 
-        Friend Sub New(host As IGridHost, band As UltraGridBand, dc As DataColumn, index As Integer)
+        Friend Sub New(host As IGridHost, dc As DataColumn, index As Integer)
             m_host = host
-            Me.Band = band
             Me.DataColumn = dc
             Me.Index = index
             Header = New ColumnHeader(Me)
         End Sub
 
         Friend ReadOnly Property DataColumn As DataColumn
-        Public ReadOnly Property Band As UltraGridBand
         Public ReadOnly Property Index As Integer
         Public ReadOnly Property Header As ColumnHeader
 
@@ -606,12 +551,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Property GridRow As DataGridViewRow
         Public ReadOnly Property Band As UltraGridBand
 
-        Public ReadOnly Property ListObject As Object
-            Get
-                Return DataRow
-            End Get
-        End Property
-
         Public ReadOnly Property Index As Integer
             Get
                 Return m_host.IndexOfRow(Me)
@@ -691,18 +630,6 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(column As UltraGridColumn) As UltraGridCell
-            Get
-                Return CellFor(column)
-            End Get
-        End Property
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return m_row.Band.Columns.Count
-            End Get
-        End Property
-
         Public Function GetEnumerator() As IEnumerator(Of UltraGridCell) Implements IEnumerable(Of UltraGridCell).GetEnumerator
             Dim l As New List(Of UltraGridCell)
             For Each col In m_row.Band.Columns
@@ -750,12 +677,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub New(getter As Func(Of IList(Of UltraGridRow)))
             m_get = getter
         End Sub
-
-        Default Public ReadOnly Property Item(index As Integer) As UltraGridRow
-            Get
-                Return m_get()(index)
-            End Get
-        End Property
 
         Public ReadOnly Property Count As Integer
             Get

@@ -65,37 +65,22 @@ Namespace Infragistics.Win.Misc
     End Class
 
     Public Class UltraDesktopAlertWindowInfo
-        Friend Sub New(window As Form, caption As String, text As String)
-            Me.Window = window
-            Me.Caption = caption
-            Me.Text = text
+        Friend Sub New()
         End Sub
-
-        Friend ReadOnly Property Window As Form
-        Public ReadOnly Property Caption As String
-        Public ReadOnly Property Text As String
     End Class
 
     Public Class AlertButtonClickedEventArgs
         Inherits EventArgs
 
-        Friend Sub New(button As UltraDesktopAlertButton, info As UltraDesktopAlertWindowInfo)
-            Me.Button = button
-            Me.WindowInfo = info
+        Friend Sub New()
         End Sub
-
-        Public ReadOnly Property Button As UltraDesktopAlertButton
-        Public ReadOnly Property WindowInfo As UltraDesktopAlertWindowInfo
     End Class
 
     Public Class DesktopAlertLinkClickedEventArgs
         Inherits EventArgs
 
-        Friend Sub New(info As UltraDesktopAlertWindowInfo)
-            Me.WindowInfo = info
+        Friend Sub New()
         End Sub
-
-        Public ReadOnly Property WindowInfo As UltraDesktopAlertWindowInfo
     End Class
 
     Public Delegate Sub AlertButtonClickedEventHandler(sender As Object, e As AlertButtonClickedEventArgs)
@@ -111,9 +96,6 @@ Namespace Infragistics.Win.Misc
         Public Event DesktopAlertLinkClicked As DesktopAlertLinkClickedEventHandler
 
         Private ReadOnly m_open As New List(Of Form)
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
@@ -135,13 +117,13 @@ Namespace Infragistics.Win.Misc
             f.StartPosition = FormStartPosition.Manual
             f.Text = caption
             f.ClientSize = New Size(280, 90)
-            Dim info As New UltraDesktopAlertWindowInfo(f, caption, text)
+            Dim info As New UltraDesktopAlertWindowInfo()
 
             Dim lblCaption As New Label() With {.Text = caption, .Font = New Font(f.Font, FontStyle.Bold),
                 .Location = New Point(8, 6), .AutoSize = True}
             Dim lnk As New LinkLabel() With {.Text = text, .Location = New Point(8, 28), .Size = New Size(264, 30)}
             AddHandler lnk.LinkClicked, Sub(s, e)
-                                            RaiseEvent DesktopAlertLinkClicked(Me, New DesktopAlertLinkClickedEventArgs(info))
+                                            RaiseEvent DesktopAlertLinkClicked(Me, New DesktopAlertLinkClickedEventArgs())
                                             f.Close()
                                         End Sub
             f.Controls.Add(lblCaption)
@@ -153,9 +135,8 @@ Namespace Infragistics.Win.Misc
                 If img IsNot Nothing Then btn.Image = New Bitmap(img, ButtonImageSize) Else btn.Text = "..."
                 Dim tip As New ToolTip()
                 If b.ToolTipText IsNot Nothing Then tip.SetToolTip(btn, b.ToolTipText)
-                Dim thisButton = b
                 AddHandler btn.Click, Sub(s, e)
-                                          RaiseEvent AlertButtonClicked(Me, New AlertButtonClickedEventArgs(thisButton, info))
+                                          RaiseEvent AlertButtonClicked(Me, New AlertButtonClickedEventArgs())
                                           f.Close()
                                       End Sub
                 f.Controls.Add(btn)

@@ -6,8 +6,6 @@ Namespace Infragistics.Win.UltraWinSchedule.CalendarCombo
 
     ''' <summary>A shortcut button of the drop-down calendar (cosmetic here).</summary>
     Public Class DateButton
-        Public Property Caption As String
-        Public Property [Date] As Date
     End Class
 
     Public Class DateButtonsCollection

@@ -8,23 +8,12 @@ Namespace Infragistics.Win.UltraWinTabControl
 
     Public Class SelectedTabChangedEventArgs
         Inherits EventArgs
-
-        Public Sub New(previousSelectedTab As UltraTab, tab As UltraTab)
-            Me.PreviousSelectedTab = previousSelectedTab
-            Me.Tab = tab
-        End Sub
-
-        Public ReadOnly Property PreviousSelectedTab As UltraTab
-        Public ReadOnly Property Tab As UltraTab
     End Class
 
     Public Delegate Sub SelectedTabChangedEventHandler(sender As Object, e As SelectedTabChangedEventArgs)
 
     Public Class UltraTabPageControl
         Inherits Panel
-
-        <Browsable(False)>
-        Public Property Tab As UltraTab
     End Class
 
     Public Class UltraTabSharedControlsPage
@@ -39,14 +28,8 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public Sub New()
         End Sub
 
-        Public Sub New(key As String)
-            Me.Key = key
-        End Sub
-
         Friend Property Owner As UltraTabControl
         Public Property Key As String
-        Public Property Tag As Object
-        Public Property Enabled As Boolean = True
 
         Public Property Text As String
             Get
@@ -74,16 +57,8 @@ Namespace Infragistics.Win.UltraWinTabControl
             End Get
             Set(value As UltraTabPageControl)
                 m_tabPage = value
-                If value IsNot Nothing Then value.Tab = Me
                 If Owner IsNot Nothing Then Owner.OnTabsChanged()
             End Set
-        End Property
-
-        Public ReadOnly Property Index As Integer
-            Get
-                If Owner Is Nothing Then Return -1
-                Return Owner.Tabs.IndexOf(Me)
-            End Get
         End Property
 
         Public Property Selected As Boolean
@@ -94,19 +69,6 @@ Namespace Infragistics.Win.UltraWinTabControl
                 If Owner IsNot Nothing AndAlso value Then Owner.SelectedTab = Me
             End Set
         End Property
-
-        Public Property Active As Boolean
-            Get
-                Return Selected
-            End Get
-            Set(value As Boolean)
-                Selected = value
-            End Set
-        End Property
-
-        Public Overrides Function ToString() As String
-            Return m_text
-        End Function
     End Class
 
     Public Class UltraTabsCollection
@@ -221,7 +183,7 @@ Namespace Infragistics.Win.UltraWinTabControl
             ShowSelectedPage()
             UpdateStripHighlight()
             If raise AndAlso prev IsNot Nothing AndAlso Not m_initializing Then
-                RaiseEvent SelectedTabChanged(Me, New SelectedTabChangedEventArgs(prev, tab))
+                RaiseEvent SelectedTabChanged(Me, New SelectedTabChangedEventArgs())
             End If
         End Sub
 

@@ -10,7 +10,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Implements ISupportInitialize, IGridHost
 
         Public Event InitializeLayout As InitializeLayoutEventHandler
-        Public Event ValueChanged As EventHandler
 
         Private ReadOnly m_layout As UltraGridLayout
         Private ReadOnly m_rowsColl As RowsCollection
@@ -21,7 +20,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Private m_valueMember As String = ""
         Private m_hasPending As Boolean
         Private m_pendingValue As Object
-        Private m_lastValue As Object
         Private m_style As UltraComboStyle = UltraComboStyle.DropDown
         Private m_initializing As Boolean
         Private m_updating As Integer
@@ -231,7 +229,7 @@ Namespace Infragistics.Win.UltraWinGrid
             FillRows()
             AttachView()
             If m_view IsNot Nothing Then
-                RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(m_layout))
+                RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs())
                 m_hasPending = False
                 m_pendingValue = Nothing
                 If hadValue Then ApplyValue(keep)
@@ -268,7 +266,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Finally
                 m_updating -= 1
             End Try
-            CheckValueChanged()
         End Sub
 
         ''' <summary>After DisplayMember/ValueMember change, shows again the value code last set.</summary>
@@ -289,7 +286,6 @@ Namespace Infragistics.Win.UltraWinGrid
             If value Is Nothing OrElse TypeOf value Is DBNull Then
                 SelectRowIndex(-1)
                 If MyBase.DropDownStyle <> ComboBoxStyle.DropDownList Then MyBase.Text = ""
-                CheckValueChanged()
                 Return
             End If
             Dim c = ValueColumn()
@@ -303,7 +299,6 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
             SelectRowIndex(-1)
             If MyBase.DropDownStyle <> ComboBoxStyle.DropDownList Then MyBase.Text = value.ToString()
-            CheckValueChanged()
         End Sub
 
         Private Sub SelectRowIndex(i As Integer)
@@ -316,26 +311,11 @@ Namespace Infragistics.Win.UltraWinGrid
             If i < 0 AndAlso MyBase.DropDownStyle <> ComboBoxStyle.DropDownList Then
                 ' keep whatever text is there; callers set it
             End If
-            CheckValueChanged()
-        End Sub
-
-        Private Sub CheckValueChanged()
-            If m_updating > 0 Then Return
-            Dim v = Value
-            If LooseEquals(v, m_lastValue) AndAlso (v Is Nothing) = (m_lastValue Is Nothing) Then Return
-            m_lastValue = v
-            RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             If m_applying = 0 AndAlso m_updating = 0 AndAlso Focused Then m_hasSetValue = False
             MyBase.OnTextChanged(e)
-            CheckValueChanged()
-        End Sub
-
-        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
-            MyBase.OnSelectedIndexChanged(e)
-            CheckValueChanged()
         End Sub
 
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)

@@ -86,8 +86,6 @@ Namespace Infragistics.Win.UltraWinGrid
             End Set
         End Property
 
-        Public Property DataMember As String
-
         Public Sub DataBind()
             Bind()
         End Sub
@@ -190,9 +188,9 @@ Namespace Infragistics.Win.UltraWinGrid
                 m_filling -= 1
             End Try
             AttachView()
-            RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(m_layout))
+            RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs())
             For Each r In GetRows()
-                RaiseEvent InitializeRow(Me, New InitializeRowEventArgs(r, False))
+                RaiseEvent InitializeRow(Me, New InitializeRowEventArgs(r))
             Next
             Dim rows = GetRows()
             If rows.Count > 0 Then SetActiveRowCore(rows(0), True)

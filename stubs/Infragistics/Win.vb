@@ -5,23 +5,14 @@ Imports System.ComponentModel
 Namespace Infragistics.Win
 
     Public Enum DefaultableBoolean
-        [Default] = 0
         [True] = 1
         [False] = 2
     End Enum
 
     Public Enum UIElementBorderStyle
-        [Default] = 0
         None = 1
-        NotSet = 2
         Dotted = 3
-        Dashed = 4
         Solid = 5
-        Inset = 6
-        Raised = 7
-        InsetSoft = 8
-        RaisedSoft = 9
-        Rounded1 = 10
         Rounded1Etched = 11
         Rounded2 = 12
         Rounded3 = 13
@@ -29,30 +20,19 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum GradientStyle
-        [Default] = 0
-        None = 1
         Vertical = 2
         Horizontal = 3
     End Enum
 
     Public Enum GradientAlignment
-        [Default] = 0
         Element = 1
-        Client = 2
-        Form = 3
     End Enum
 
     Public Enum TextTrimming
-        [Default] = 0
-        None = 1
-        Character = 2
-        Word = 3
         EllipsisCharacter = 4
-        EllipsisWord = 5
     End Enum
 
     Public Enum HeaderStyle
-        [Default] = 0
         Standard = 1
         WindowsXPCommand = 2
         XPThemed = 3
@@ -71,21 +51,14 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum UIElementButtonStyle
-        [Default] = 0
-        Standard = 1
         VistaToolbarButton = 2
     End Enum
 
     Public Enum ImageBackgroundStyle
-        [Default] = 0
-        Centered = 1
         Stretched = 2
-        Tiled = 3
     End Enum
 
     Public Enum Alpha
-        [Default] = 0
-        Opaque = 1
         Transparent = 2
     End Enum
 
@@ -189,11 +162,6 @@ Namespace Infragistics.Win
 
     Public Class ValueListItem
         Public Sub New()
-        End Sub
-
-        Public Sub New(dataValue As Object, displayText As String)
-            Me.DataValue = dataValue
-            Me.DisplayText = displayText
         End Sub
 
         Public Property DataValue As Object
