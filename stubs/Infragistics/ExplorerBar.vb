@@ -89,7 +89,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
     End Class
 
     Public Class UltraExplorerBarItem
-        Private m_key As String
         Private m_text As String
         Private m_visible As Boolean = True
         Private m_checked As Boolean
@@ -109,13 +108,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         Public ReadOnly Property Settings As New ItemSettings()
 
         Public Property Key As String
-            Get
-                Return m_key
-            End Get
-            Set(value As String)
-                m_key = value
-            End Set
-        End Property
 
         Public Property Text As String
             Get
@@ -154,7 +146,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
     End Class
 
     Public Class UltraExplorerBarGroup
-        Private m_key As String
         Private m_text As String
         Private m_visible As Boolean = True
         Private m_expanded As Boolean = True
@@ -167,13 +158,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         Public ReadOnly Property Items As UltraExplorerBarItemsCollection
 
         Public Property Key As String
-            Get
-                Return m_key
-            End Get
-            Set(value As String)
-                m_key = value
-            End Set
-        End Property
 
         Public Property Text As String
             Get

@@ -40,29 +40,24 @@ Public Module TdsParams
             Case &HE7
                 Dim maxLen = r.U16()
                 r.Bytes(5)
-                Dim data As Byte()
-                If maxLen = &HFFFF Then
-                    data = r.Plp()
-                Else
-                    Dim len = r.U16()
-                    data = If(len = &HFFFF, Nothing, r.Bytes(len))
-                End If
+                Dim data = ReadVarData(r, maxLen)
                 If data Is Nothing Then Return DBNull.Value
                 Return Encoding.Unicode.GetString(data)
             Case &HA5
-                Dim maxLen = r.U16()
-                Dim data As Byte()
-                If maxLen = &HFFFF Then
-                    data = r.Plp()
-                Else
-                    Dim len = r.U16()
-                    data = If(len = &HFFFF, Nothing, r.Bytes(len))
-                End If
+                Dim data = ReadVarData(r, r.U16())
                 If data Is Nothing Then Return DBNull.Value
                 Return data
             Case Else
                 Throw New NotSupportedException("Parameter type 0x" & t.ToString("X2") & " is not supported.")
         End Select
+    End Function
+
+    ' A nvarchar/varbinary value: PLP when its maximum length is 0xFFFF, else a USHORT length
+    ' (0xFFFF for NULL, returned as Nothing).
+    Private Function ReadVarData(r As TdsReader, maxLen As Integer) As Byte()
+        If maxLen = &HFFFF Then Return r.Plp()
+        Dim len = r.U16()
+        Return If(len = &HFFFF, Nothing, r.Bytes(len))
     End Function
 
     Private Function ReadDateTime(r As TdsReader, len As Integer) As Object

@@ -43,6 +43,26 @@ Public Class Token
 End Class
 
 Public Module TSqlLexer
+    ' Reads the text after the opening quote at i up to the closing one (a doubled closing quote
+    ' stands for itself) and leaves i after it.
+    Private Function ReadQuoted(sql As String, ByRef i As Integer, close As Char) As String
+        Dim n = sql.Length
+        i += 1
+        Dim sb As New StringBuilder()
+        While i < n
+            If sql(i) = close Then
+                If i + 1 < n AndAlso sql(i + 1) = close Then
+                    sb.Append(close) : i += 2
+                Else
+                    i += 1 : Exit While
+                End If
+            Else
+                sb.Append(sql(i)) : i += 1
+            End If
+        End While
+        Return sb.ToString()
+    End Function
+
     Public Function Tokenize(sql As String) As List(Of Token)
         Dim r As New List(Of Token)
         Dim i = 0, n = sql.Length
@@ -54,36 +74,9 @@ Public Module TSqlLexer
                 While i < n AndAlso sql(i) <> vbLf : i += 1 : End While
             ElseIf c = "'"c OrElse ((c = "N"c OrElse c = "n"c) AndAlso i + 1 < n AndAlso sql(i + 1) = "'"c) Then
                 If c <> "'"c Then i += 1
-                i += 1
-                Dim sb As New StringBuilder()
-                While i < n
-                    If sql(i) = "'"c Then
-                        If i + 1 < n AndAlso sql(i + 1) = "'"c Then
-                            sb.Append("'"c) : i += 2
-                        Else
-                            i += 1 : Exit While
-                        End If
-                    Else
-                        sb.Append(sql(i)) : i += 1
-                    End If
-                End While
-                r.Add(New Token(TokKind.Str, sb.ToString()))
+                r.Add(New Token(TokKind.Str, ReadQuoted(sql, i, "'"c)))
             ElseIf c = "["c OrElse c = """"c Then
-                Dim close = If(c = "["c, "]"c, """"c)
-                i += 1
-                Dim sb As New StringBuilder()
-                While i < n
-                    If sql(i) = close Then
-                        If i + 1 < n AndAlso sql(i + 1) = close Then
-                            sb.Append(close) : i += 2
-                        Else
-                            i += 1 : Exit While
-                        End If
-                    Else
-                        sb.Append(sql(i)) : i += 1
-                    End If
-                End While
-                r.Add(New Token(TokKind.QIdent, sb.ToString()))
+                r.Add(New Token(TokKind.QIdent, ReadQuoted(sql, i, If(c = "["c, "]"c, """"c))))
             ElseIf Char.IsDigit(c) OrElse (c = "."c AndAlso i + 1 < n AndAlso Char.IsDigit(sql(i + 1))) Then
                 Dim s = i
                 While i < n AndAlso (Char.IsDigit(sql(i)) OrElse sql(i) = "."c) : i += 1 : End While
