@@ -136,7 +136,9 @@ Public Class UgSelectionPreserve
             m_ugGrid = Value
 
             ' The new grid gets the Copy menu, which replaces any context menu it already had.
-            SetGrid(Value)
+            If Value IsNot Nothing Then
+                SetGrid(Value)
+            End If
         End Set
     End Property
 
@@ -244,13 +246,16 @@ Public Class UgSelectionPreserve
                 'Check each row to see if it's the original selection
                 For Each urCheck In m_ugGrid.Rows
                     'If it is, select it.
-                    If (m_strIDColumnName IsNot Nothing AndAlso CInt(urCheck.Cells(m_strIDColumnName).Value) = m_intSelectedID) OrElse _
-                            (m_intIDColumnIndex >= 0 AndAlso CInt(urCheck.Cells(m_intIDColumnIndex).Value) = m_intSelectedID) _
-                        Then
-                        ' Every matching row is activated in turn, so the last match ends up
-                        ' active.
-                        urCheck.Activated = True
-                    End If
+                    Try
+                        If (m_strIDColumnName IsNot Nothing AndAlso CInt(urCheck.Cells(m_strIDColumnName).Value) = m_intSelectedID) OrElse _
+                                (m_intIDColumnIndex >= 0 AndAlso CInt(urCheck.Cells(m_intIDColumnIndex).Value) = m_intSelectedID) _
+                            Then
+                            ' Every matching row is activated in turn, so the last match ends up
+                            ' active.
+                            urCheck.Activated = True
+                        End If
+                    Catch ex As Exception
+                    End Try
                 Next urCheck
 
                 'Reset flag
