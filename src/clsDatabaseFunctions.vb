@@ -60,7 +60,8 @@ Public Class clsDatabaseFunctions
     End Function
 
     ''' <summary>
-    ''' Writes a setting. The UPDATE only touches the row for this machine. When it touches none,
+    ''' Writes a setting. The UPDATE touches this machine's row, or the shared row when this machine
+    ''' has none. When it touches none,
     ''' the INSERT writes the row with an empty ConfigurationPC, which is the shared default
     ''' ConfigurationGetValue falls back to on every machine. Errors are swallowed, so the caller
     ''' cannot tell whether the value was stored.
@@ -74,7 +75,7 @@ Public Class clsDatabaseFunctions
                 Using trans = conn.BeginTransaction
 
                     Dim sql As String
-                    sql = "UPDATE xConfigurations SET ConfigurationValue = @ConfigurationValue WHERE ConfigurationKey = @ConfigurationKey AND ConfigurationPC = @ConfigurationPC"
+                    sql = "UPDATE xConfigurations SET ConfigurationValue = @ConfigurationValue WHERE ConfigurationKey = @ConfigurationKey AND ConfigurationPC = CASE WHEN EXISTS (SELECT 1 FROM xConfigurations WHERE ConfigurationKey = @ConfigurationKey AND ConfigurationPC = @ConfigurationPC) THEN @ConfigurationPC ELSE '' END"
                     Dim rowsAffected As Integer
                     Using cmd As New SqlClient.SqlCommand(sql, conn, trans)
                         With cmd.Parameters
@@ -894,6 +895,7 @@ Public Class clsDatabaseFunctions
             ds.xContacts(0).ContactIsActive = blnIsActive
             ds.xContacts(0).SalutationID = intSaluteID
             ds.xContacts(0).DepartmentID = intDepartmentID
+            ds.xContacts(0).CompanyID = intCoID
             ' Nothing or an empty array clears the stored picture to NULL. A caller that wants to
             ' keep the current picture has to pass its bytes again.
             If abytPicture Is Nothing OrElse abytPicture.Length = 0 Then
@@ -1262,7 +1264,7 @@ Public Class clsDatabaseFunctions
                                                                               " (dbo.qItem.ItemCode LIKE @ItemCode) AND" & _
                                                                               " (dbo.xCompanies.CompanyName LIKE @CompanyName) AND" &
                                                                               " (dbo.qItem.ItemDescription LIKE @ItemDescription) AND" & _
-                                                                              " (dbo.qQuote.QuoteDateTime <= @QuoteDateTimeTo) AND" & _
+                                                                              " (dbo.qQuote.QuoteDateTime < @QuoteDateTimeTo) AND" & _
                                                                               " (dbo.qStage.StageDescription LIKE @StageDescription) AND" & _
                                                                               " (dbo.qQuote.QuoteIsActive = 1)" & _
                                                              ") AS MyQuotes INNER JOIN" & _
@@ -1277,13 +1279,13 @@ Public Class clsDatabaseFunctions
             ' Every text filter becomes LIKE '%text%'. An empty filter matches any non-NULL value
             ' but never NULL, so a quote whose contact has a NULL last name is dropped even when
             ' the last-name box is blank. A % or _ typed by the user acts as a wildcard. Both
-            ' dates are cut to midnight by .Date, so rows match from the start of dtFrom's day up
-            ' to 00:00 at the start of dtTo's day; a quote timed 09:30 on the dtTo day falls
-            ' outside.
+            ' dates are cut to midnight by .Date and dtTo is moved on one day, so rows match from
+            ' the start of dtFrom's day up to the end of dtTo's day; a quote timed 09:30 on the
+            ' dtTo day is included.
             ds = SQLHelper.ExecuteDataSet(g_strConnectionString, CommandType.Text, strSQL, _
                                            New SqlClient.SqlParameter("@QuoteNo", "%" & strQuoteNo & "%"), _
                                            New SqlClient.SqlParameter("@QuoteDateTimeFrom", dtFrom.Date), _
-                                           New SqlClient.SqlParameter("@QuoteDateTimeTo", dtTo.Date), _
+                                           New SqlClient.SqlParameter("@QuoteDateTimeTo", dtTo.Date.AddDays(1)), _
                                            New SqlClient.SqlParameter("@ContactFirstName", "%" & strCustomerFirstName & "%"), _
                                            New SqlClient.SqlParameter("@ContactLastName", "%" & strCustomerLastName & "%"), _
                                            New SqlClient.SqlParameter("@ItemCode", "%" & strItemCode & "%"), _
@@ -2400,8 +2402,9 @@ As Boolean
                                     "dbo.qQuoteSection.QuoteSectionCode AS SectionCode, dbo.qQuoteSection.QuoteSectionID AS SectionID, " & _
                                     "dbo.qQuote.QuoteID " & _
                                     "FROM dbo.qQuoteSection LEFT OUTER JOIN " & _
-                                    "dbo.qQuoteItem ON dbo.qQuoteSection.QuoteSectionID <> dbo.qQuoteItem.QuoteSectionID LEFT OUTER JOIN " & _
+                                    "dbo.qQuoteItem ON dbo.qQuoteSection.QuoteSectionID = dbo.qQuoteItem.QuoteSectionID LEFT OUTER JOIN " & _
                                     "dbo.qQuote ON dbo.qQuoteItem.QuoteID = dbo.qQuote.QuoteID " & _
+                                    "WHERE dbo.qQuoteItem.QuoteItemID IS NULL " & _
                                     "GROUP BY dbo.qQuoteSection.QuoteSectionSubTotal, dbo.qQuoteSection.QuoteSectionDesc, dbo.qQuoteSection.QuoteSectionCode, " & _
                                     "dbo.qQuoteSection.QuoteSectionID, dbo.qQuote.QuoteID"
             ds = SQLHelper.ExecuteDataSet(g_strConnectionString, CommandType.Text, strSQL)

@@ -63,8 +63,8 @@ Public Class frmQuoteView
 
         Dim dtsQuotes As DataSet
         Dim dtFrom As Date = GetFilterDate(cmbDateFrom.Value, New Date(1900, 1, 1))
-        ' Quotes are stored at midnight and both data functions compare with "QuoteDateTime <= to",
-        ' so the chosen date itself includes that whole day.
+        ' Quotes are stored at midnight and both data functions include the To date itself, so
+        ' the chosen date includes that whole day.
         Dim dtTo As Date = GetFilterDate(cmbDateTo.Value, New Date(9999, 12, 30))
 
         Try

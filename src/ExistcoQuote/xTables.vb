@@ -1125,6 +1125,15 @@ Namespace ExistcoQuote
                 End Set
             End Property
 
+            Public Property CompanyID As Integer
+                Get
+                    Return GetField(Of Integer)("CompanyID")
+                End Get
+                Set(ByVal value As Integer)
+                    SetField("CompanyID", value)
+                End Set
+            End Property
+
             Public Property DepartmentID As Integer
                 Get
                     Return GetField(Of Integer)("DepartmentID")
