@@ -104,15 +104,15 @@ Public Class clsSecurity
 
             byteData = ascii.GetBytes(strData)
 
-            Dim m_RSA As New RSACryptoServiceProvider
+            Dim m_RSA As RSACryptoServiceProvider = GetRSA()
 
             byteEncrypt = m_RSA.Encrypt(byteData, False)
 
-            Key = ascii.GetString(byteEncrypt)
+            Key = Convert.ToBase64String(byteEncrypt)
         Catch ex As Exception
             ExceptionHandler(ex)
         End Try
-        Return strData
+        Return Key
     End Function
 
     Public Function RSADecrypt(ByVal strData As String) As String
@@ -126,9 +126,9 @@ Public Class clsSecurity
         Try
             ascii = New ASCIIEncoding
 
-            byteData = ascii.GetBytes(strData)
+            byteData = Convert.FromBase64String(strData)
 
-            Dim m_RSA As New RSACryptoServiceProvider
+            Dim m_RSA As RSACryptoServiceProvider = GetRSA()
 
             byteDecrypt = m_RSA.Decrypt(byteData, False)
 
@@ -136,7 +136,13 @@ Public Class clsSecurity
         Catch ex As Exception
             ExceptionHandler(ex)
         End Try
-        Return strData
+        Return Key
+    End Function
+
+    Private Function GetRSA() As RSACryptoServiceProvider
+        Dim cspParams As New CspParameters
+        cspParams.KeyContainerName = "clsSecurity"
+        Return New RSACryptoServiceProvider(cspParams)
     End Function
 
 End Class
