@@ -322,10 +322,14 @@ Public Class frmAddressEdit
 
                 Dim lngAddressID As Long
 
-                ' Saving is keyed on company and address type, not on g_lngAddressID: it updates
-                ' the first stored address of this type for the company, or inserts one if none
-                ' exists.
-                lngAddressID = GetAddressID(cmbAddressTypes.Value)
+                ' An existing address (g_lngAddressID <> 0) is updated in place. A new address is
+                ' keyed on company and address type: it updates the first stored address of this
+                ' type for the company, or inserts one if none exists.
+                If g_lngAddressID <> 0 Then
+                    lngAddressID = g_lngAddressID
+                Else
+                    lngAddressID = GetAddressID(cmbAddressTypes.Value)
+                End If
 
                 If lngAddressID <> 0 Then
                     ' CInt throws on IDs above the Int32 range; the Catch below reports it and the
