@@ -84,6 +84,7 @@ Public Class frmAttachmentTypeView
                             ds.xAttachmentType(0).Delete()
                             tsa.Update(ds)
                         Catch ex1 As Exception
+                            MsgBox("Attachment Type could not be deleted: " & ex1.Message, MsgBoxStyle.Exclamation, "Deleting Attachment Type")
                         End Try
                 End Select
 
