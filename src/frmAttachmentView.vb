@@ -84,6 +84,7 @@ Public Class frmAttachmentView
                             CType(dsAttachment.xAttachment(0), DataRow).Delete()
                             ta.Update(CType(dsAttachment, DataSet))
                         Catch ex As Exception
+                            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Deleting Attachment")
                         End Try
                 End Select
         End Select
