@@ -122,6 +122,8 @@ Public Class frmCheckForUpdates
         ' If the user declines, the current version keeps running and the downloaded version takes
         ' effect on the next start.
         If MsgBox("Application update complete. Restart application?", MsgBoxStyle.YesNo, "Update Complete") <> MsgBoxResult.Yes Then
+            butCancel.Text = "&Close"
+            butCancel.Enabled = True
             Return
         Else
             Application.Restart()
