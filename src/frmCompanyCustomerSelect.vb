@@ -141,6 +141,8 @@ Public Class frmCompanyCustomerSelect
                             Dim _companyEdit As New frmQuoteCompanyEdit
 
                             _companyEdit.ShowDialog()
+
+                            PopulateDG(txtCode.Text, txtName.Text)
                         End If
                     Case "Exit"
                         Me.Close()
