@@ -11,10 +11,10 @@ Public Class frmCompanyInfoView
         If dsVwCompanies.Tables(0).Rows.Count = 1 Then
             ' The view's columns are read by position: 0 is the ID, 1 the code, 2 the name, 3 the
             ' ABN and 6 the note. Reordering the view's columns breaks this mapping.
-            txtCode.Text = dsVwCompanies.Tables(0).Rows(0).Item(1)
-            txtName.Text = dsVwCompanies.Tables(0).Rows(0).Item(2)
-            txtABN.Text = dsVwCompanies.Tables(0).Rows(0).Item(3)
-            txtNote.Text = dsVwCompanies.Tables(0).Rows(0).Item(6)
+            txtCode.Text = dsVwCompanies.Tables(0).Rows(0).Item(1).ToString()
+            txtName.Text = dsVwCompanies.Tables(0).Rows(0).Item(2).ToString()
+            txtABN.Text = dsVwCompanies.Tables(0).Rows(0).Item(3).ToString()
+            txtNote.Text = dsVwCompanies.Tables(0).Rows(0).Item(6).ToString()
             ' Only exactly one company row counts. Zero or several rows leave the fields unchanged
             ' and return lngErrorCode, which is never assigned and so is 0.
             PopulateForm = dsVwCompanies.Tables(0).Rows(0).Item(0)
@@ -172,6 +172,7 @@ Public Class frmCompanyInfoView
                         Dim frmAddresses As New frmAddressEdit
 
                         frmAddresses.ShowDialog()
+                        frmAddresses.Dispose()
 
                         ' ShowDialog is modal, so the grid reloads only after the dialog closes,
                         ' whichever way it was closed.
@@ -202,6 +203,7 @@ Public Class frmCompanyInfoView
                             Dim frmAddresses As New frmAddressEdit
 
                             frmAddresses.ShowDialog()
+                            frmAddresses.Dispose()
 
                             PopulateAddressGrid(g_lngCompanyID)
 
@@ -224,6 +226,7 @@ Public Class frmCompanyInfoView
                         Dim frmContacts As New frmContactEdit
 
                         frmContacts.ShowDialog()
+                        frmContacts.Dispose()
 
                         PopulateContactGrid(g_lngCompanyID)
 
@@ -251,6 +254,7 @@ Public Class frmCompanyInfoView
                             Dim frmContacts As New frmContactEdit
 
                             frmContacts.ShowDialog()
+                            frmContacts.Dispose()
 
                             PopulateContactGrid(g_lngCompanyID)
 
