@@ -68,7 +68,7 @@ Public Class frmCompanyTypeView
                             ds.xCompanyTypes(0).CompanyTypeShow = False
                             da.Update(ds)
                         Catch ex As Exception
-
+                            MsgBox("Company Type could not be deleted." & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Deleting Company Type")
                         End Try
 
 
