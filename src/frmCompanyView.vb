@@ -109,7 +109,7 @@ Public Class frmCompanyView
                                 ds.xCompanies.Item(0).CompanyIsActive = False
                                 da.Update(ds)
                             Catch ex As Exception
-
+                                MsgBox("The company could not be deleted: " & ex.Message, MsgBoxStyle.Exclamation, "Deleting")
                             End Try
                     End Select
                 End If
