@@ -57,17 +57,17 @@ Public Class frmContactEdit
             daoContact.Fill(dstContact, intContactID)
             ' Fields are read by column position, so the contacts dataset must keep this column
             ' order.
-            txtCode.Text = dstContact.Tables(0).Rows(0).Item(1)
-            txtPosition.Text = dstContact.Tables(0).Rows(0).Item(2)
-            txtFirstName.Text = dstContact.Tables(0).Rows(0).Item(3)
-            txtLastName.Text = dstContact.Tables(0).Rows(0).Item(4)
-            txtInitials.Text = dstContact.Tables(0).Rows(0).Item(5)
-            txtPhone1.Text = dstContact.Tables(0).Rows(0).Item(6)
-            txtPhone2.Text = dstContact.Tables(0).Rows(0).Item(7)
-            txtMobile.Text = dstContact.Tables(0).Rows(0).Item(8)
-            txtFax.Text = dstContact.Tables(0).Rows(0).Item(9)
-            txtEmail.Text = dstContact.Tables(0).Rows(0).Item(10)
-            txtNote.Text = dstContact.Tables(0).Rows(0).Item(11)
+            txtCode.Text = dstContact.Tables(0).Rows(0).Item(1).ToString()
+            txtPosition.Text = dstContact.Tables(0).Rows(0).Item(2).ToString()
+            txtFirstName.Text = dstContact.Tables(0).Rows(0).Item(3).ToString()
+            txtLastName.Text = dstContact.Tables(0).Rows(0).Item(4).ToString()
+            txtInitials.Text = dstContact.Tables(0).Rows(0).Item(5).ToString()
+            txtPhone1.Text = dstContact.Tables(0).Rows(0).Item(6).ToString()
+            txtPhone2.Text = dstContact.Tables(0).Rows(0).Item(7).ToString()
+            txtMobile.Text = dstContact.Tables(0).Rows(0).Item(8).ToString()
+            txtFax.Text = dstContact.Tables(0).Rows(0).Item(9).ToString()
+            txtEmail.Text = dstContact.Tables(0).Rows(0).Item(10).ToString()
+            txtNote.Text = dstContact.Tables(0).Rows(0).Item(11).ToString()
             chkIsActive.Checked = dstContact.Tables(0).Rows(0).Item(12)
             cmbSalutation.Value = dstContact.Tables(0).Rows(0).Item(13)
             cmbDepartment.Value = dstContact.Tables(0).Rows(0).Item(15)
@@ -131,9 +131,10 @@ Public Class frmContactEdit
             MsgBox("Code field is empty", , "Data Error")
             Exit Sub
         End If
-        ' Matching is on the code within g_lngCompanyID, not on g_lngContactID, so changing an
-        ' existing contact's code makes this insert a new row instead of updating it.
-        Dim intContactID As Integer = ValidateData(g_lngCompanyID, txtCode.Text)
+        ' An existing contact is updated by g_lngContactID. Only a new contact is matched on the
+        ' code within g_lngCompanyID.
+        Dim intContactID As Integer = g_lngContactID
+        If intContactID = 0 Then intContactID = ValidateData(g_lngCompanyID, txtCode.Text)
         If intContactID > 0 Then
             clsDatabaseFunctions.ContactUpdate(intContactID, txtCode.Text, txtPosition.Text, txtFirstName.Text, txtLastName.Text, txtInitials.Text, txtPhone1.Text, txtPhone2.Text, txtMobile.Text, txtFax.Text, txtEmail.Text, txtNote.Text, chkIsActive.Checked, cmbSalutation.Value, g_lngCompanyID, cmbDepartment.Value, g_abytContactPicture)
         Else
