@@ -16,6 +16,7 @@ Public Class frmDatabaseConnectionLost
     Private m_blnFirstTimeRun As Boolean = False
     Private m_blnViewOnly As Boolean = False
     Private Shared timerDatabaseLostAlert As System.Timers.Timer
+    Private m_timerDatabaseLostAlert As System.Timers.Timer
     Private Shared windowDatabaseLostAlertInfo As UltraDesktopAlertWindowInfo
     Public Property IsConnectionOk() As Boolean
         Get
@@ -50,11 +51,21 @@ Public Class frmDatabaseConnectionLost
             ' 1000 * 30 = 30,000 ms, so one check every 30 seconds. The timer is Shared, so
             ' loading another instance replaces the reference.
             timerDatabaseLostAlert = New System.Timers.Timer(1000 * 30)
+            m_timerDatabaseLostAlert = timerDatabaseLostAlert
             AddHandler timerDatabaseLostAlert.Elapsed, AddressOf OnTimedDesktopAlert
             timerDatabaseLostAlert.Start()
             ' Otherwise the form starts minimized in the tray, and the timer keeps prompting.
             Me.WindowState = FormWindowState.Minimized
             notifyIcon.Visible = True
+        End If
+    End Sub
+    Private Sub frmDatabaseConnectionLost_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        ' Otherwise the alert timer outlives the dialog, and its next tick invokes on a closed form.
+        If m_timerDatabaseLostAlert IsNot Nothing Then
+            m_timerDatabaseLostAlert.Stop()
+            m_timerDatabaseLostAlert.Dispose()
+            If timerDatabaseLostAlert Is m_timerDatabaseLostAlert Then timerDatabaseLostAlert = Nothing
+            m_timerDatabaseLostAlert = Nothing
         End If
     End Sub
     Private Sub InitFormLayout()
@@ -130,6 +141,7 @@ Public Class frmDatabaseConnectionLost
         If dr = DialogResult.OK Then
             folderName = f.SelectedPath
         End If
+        f.Dispose()
 
         Return folderName
     End Function
@@ -240,20 +252,16 @@ Public Class frmDatabaseConnectionLost
     ''' </summary>
     Private Sub OnTimedDesktopAlert()
         Try
-            timerDatabaseLostAlert.Stop()
+            m_timerDatabaseLostAlert.Stop()
             If DateTime.Compare(dateTimeSnoozedUntil, DateTime.Now) < 0 Then
                 Dim d As New MakeDelegate(AddressOf ShowAlert)
                 ' The alert control belongs to the form, so ShowAlert must run on the UI thread.
                 Me.Invoke(d)
             End If
-            timerDatabaseLostAlert.Start()
+            m_timerDatabaseLostAlert.Start()
         Catch ex As Exception
             mdlLogging.ExceptionHandler(ex)
         End Try
-    End Sub
-    Private Sub frmDatabaseConnectionLost_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
-        ' Otherwise the alert timer outlives the dialog, and its next tick invokes on a closed form.
-        If timerDatabaseLostAlert IsNot Nothing Then timerDatabaseLostAlert.Stop()
     End Sub
     Private Sub btnMinimize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMinimize.Click
         Me.WindowState = FormWindowState.Minimized
