@@ -69,11 +69,12 @@ Public Class frmDefaultView
 
                         Try
                             dachk.Fill(dschk, tmpID)
-                            ' When no row matches the ID, indexing row 0 throws, the catch ends
-                            ' the delete silently, and the grid is still refreshed.
+                            ' When no row matches the ID, indexing row 0 throws, the catch reports
+                            ' the error and ends the delete, and the grid is still refreshed.
                             dschk.xDefaults(0).Delete()
                             dachk.Update(dschk)
                         Catch x1 As Exception
+                            MsgBox("The default could not be deleted: " & x1.Message, MsgBoxStyle.Exclamation, "Deleting Defaults")
                         End Try
 
                 End Select
