@@ -39,6 +39,7 @@ Partial Public Class frmDepartmentView
                 g_lngDepartmentID = 0
                 Dim frm As New frmDepartmentEdit
                 frm.ShowDialog()
+                frm.Dispose()
 
             Case "Update"
                 If dg.ActiveRow Is Nothing Then Exit Sub
@@ -53,6 +54,7 @@ Partial Public Class frmDepartmentView
 
                 Dim frm As New frmDepartmentEdit
                 frm.ShowDialog()
+                frm.Dispose()
 
             Case "Delete"
                 If dg.ActiveRow Is Nothing Then Exit Sub
@@ -71,7 +73,7 @@ Partial Public Class frmDepartmentView
                             xDepartmentDataSet.xDepartment(0).Delete()
                             xDepartmentDataAdapter.Update(xDepartmentDataSet)
                         Catch ex As Exception
-
+                            MsgBox("Department could not be deleted: " & ex.Message, MsgBoxStyle.Exclamation, "Deleting Department")
                         End Try
                 End Select
 
