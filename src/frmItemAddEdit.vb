@@ -1,8 +1,8 @@
 Public Class frmItemAddEdit
 
     Private Sub frmItemAddEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        PopulateForm(g_lngItemID)
         PopulateComboBoxes()
+        PopulateForm(g_lngItemID)
     End Sub
 
     Private Sub PopulateComboBoxes()
@@ -131,11 +131,11 @@ Public Class frmItemAddEdit
         g_strCoType = "Supplier"
         Dim frmCompanyCustomerSelect As New frmCompanyCustomerSelect(cmbItemSupplier.Value)
         frmCompanyCustomerSelect.ShowDialog()
+        PopulateItemSupplier()
         ' A company ID of 0 means nothing was picked, so the current supplier is kept.
         If g_lngCompanyID <> Nothing Then
             cmbItemSupplier.Value = g_lngCompanyID
         End If
-        PopulateItemSupplier()
     End Sub
 
 
@@ -154,12 +154,20 @@ Public Class frmItemAddEdit
             Else
                 ' An empty or non-numeric price makes Convert.ToDecimal throw before anything is
                 ' inserted.
-                clsDatabaseFunctions.ItemInsert(txtItemCode.Text, cmbItemType.Value, Convert.ToDecimal(txtItemPrice.Text), txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemInactive.Checked)
-                Me.Close()
+                Try
+                    clsDatabaseFunctions.ItemInsert(txtItemCode.Text, cmbItemType.Value, Convert.ToDecimal(txtItemPrice.Text), txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemInactive.Checked)
+                    Me.Close()
+                Catch ex As Exception
+                    ExceptionHandler(ex)
+                End Try
             End If
         Else
-            clsDatabaseFunctions.ItemUpdate(g_lngItemID, txtItemCode.Text, cmbItemType.Value, txtItemPrice.Text, txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemInactive.Checked)
-            Me.Close()
+            Try
+                clsDatabaseFunctions.ItemUpdate(g_lngItemID, txtItemCode.Text, cmbItemType.Value, txtItemPrice.Text, txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemInactive.Checked)
+                Me.Close()
+            Catch ex As Exception
+                ExceptionHandler(ex)
+            End Try
         End If
     End Sub
 
