@@ -15,6 +15,7 @@ Public Class frmLeadTimeAddEdit
             taData.Fill(dsData, lngLeadTimeID)
             ' A nonzero ID must return at least one row, since Rows(0) is read unchecked.
             txtLeadTimeDescription.Text = CStr(dsData.Tables(0).Rows(0).Item("LeadTimeDescription"))
+            chkLeadTimeInactive.Checked = CBool(dsData.Tables(0).Rows(0).Item("LeadTimeIsActive"))
         End If
     End Sub
     Private Function ValidateForm() As Boolean
