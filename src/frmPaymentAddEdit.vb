@@ -30,6 +30,7 @@ Public Class frmPaymentAddEdit
 
         ' Expects the fill to return a row for this ID; with no row this line throws.
         txtPaymentDescription.Text = ds.Tables(0).Rows(0).Item("PaymentDescription")
+        chkPaymentActive.Checked = ds.Tables(0).Rows(0).Item("PaymentIsActive")
 
     End Sub
 
