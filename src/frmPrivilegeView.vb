@@ -131,6 +131,8 @@ Public Class frmPrivilegeView
 
                         Catch ex As Exception
 
+                            MsgBox("The privilege could not be deleted: " & ex.Message, vbOKOnly, "Deleting Privileges")
+
                         End Try
 
                 End Select
