@@ -166,13 +166,18 @@ Partial Public Class frmQuoteAddEdit
 
             'Populate combo
             With cmbCustomerFirstName
-                ' This is reached only when the company has contacts. With none, the combo keeps
-                ' whatever list it was bound to before.
+                ' This is reached only when the company has contacts. With none, the empty list is
+                ' bound instead.
                 .DataSource = dsCustomerFirstName
                 .ValueMember = "ContactID"
                 .DisplayMember = "ContactFirstName"
                 .DataBind()
             End With
+
+        Else
+
+            cmbCustomerFirstName.DataSource = dsCustomerFirstName
+            cmbCustomerFirstName.DataBind()
 
         End If
 
@@ -336,44 +341,50 @@ Partial Public Class frmQuoteAddEdit
 
         'Set Payment ID
         g_lngPaymentID = cmbPayment.Value
+        Dim objPaymentValue As Object = cmbPayment.Value
 
         'Show frmPayment form
         Dim frm As New frmPaymentAddEdit
         ' The current payment ID is handed over through g_lngPaymentID before the modal dialog
-        ' opens. The list is rebuilt once it closes, which resets the choice to PaymentID 1.
+        ' opens. The list is rebuilt once it closes, and the earlier choice is then restored.
         frm.ShowDialog()
 
         'Populate Payment combo box
         PopulatePayment()
+        cmbPayment.Value = objPaymentValue
 
     End Sub
     Private Sub btnStage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStage.Click
 
         'Set Stage ID
         g_lngStageID = cmbStage.Value
+        Dim objStageValue As Object = cmbStage.Value
 
         'Show frmStage form
         Dim frm As New frmStageAddEdit
-        ' Rebinding after the dialog resets the selection to StageID 1, whatever was chosen
+        ' Rebinding after the dialog is followed by restoring the selection chosen
         ' before.
         frm.ShowDialog()
 
         'Populate Stage combo box
         PopulateStage()
+        cmbStage.Value = objStageValue
 
     End Sub
     Private Sub btnReferral_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReferral.Click
 
         'Set Referral ID
         g_lngReferralID = cmbReferral.Value
+        Dim objReferralValue As Object = cmbReferral.Value
 
         'Show frmReferral form
         Dim frm As New frmReferralAddEdit
-        ' Rebinding after the dialog resets the selection to ReferralID 1.
+        ' Rebinding after the dialog is followed by restoring the earlier selection.
         frm.ShowDialog()
 
         'Populate Referral combo box
         PopulateReferral()
+        cmbReferral.Value = objReferralValue
 
     End Sub
     Private Sub btnCustomer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCustomer.Click
@@ -449,12 +460,14 @@ Partial Public Class frmQuoteAddEdit
         HideStatus()
 
         'Get number of the Account Number from combobox
+        If cmbEmployeeFirstName.Value Is Nothing Then Exit Sub
         Dim ContactID As Integer = System.Convert.ToInt32(cmbEmployeeFirstName.Value.ToString)
 
         'Get all other account details and display on form
         Dim dsContact As DataSet = clsDatabaseFunctions.ContactGetDatasetByContactID(ContactID)
 
         'Display details
+        If dsContact.Tables(0).Rows.Count = 0 Then Exit Sub
         Dim strContactLastName As String = (dsContact.Tables(0).Rows(0)("ContactLastName"))
         ' Email and position are kept in fields rather than shown on the form.
         m_strEmployeeEmail = (dsContact.Tables(0).Rows(0)("ContactEmail"))
