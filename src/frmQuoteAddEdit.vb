@@ -81,7 +81,7 @@ Partial Public Class frmQuoteAddEdit
         Dim strEmployeeLastName As String = txtEmployeeLastName.Text
         Dim strPrefix As String = strEmployeeFirstName.Substring(0, 1) & strEmployeeLastName.Substring(0, 1)
 
-        Dim strSectionCode As String = strPrefix & Now.ToString("yyyyMMddhhmmss")
+        Dim strSectionCode As String = strPrefix & Now.ToString("yyyyMMddHHmmss")
 
         Return strSectionCode
 
