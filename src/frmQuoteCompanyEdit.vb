@@ -21,7 +21,7 @@ Public Class frmQuoteCompanyEdit
     End Sub
     ''' <summary>
     ''' Columns are read by position: 1 code, 2 name, 3 ABN, 6 note, 7 type, 8 website. A missing
-    ''' row or a DBNull in any of them throws, and fields after the failing one stay empty.
+    ''' row or a DBNull in code or name throws, and fields after the failing one stay empty.
     ''' </summary>
     Private Sub PopulateForm(ByVal intID As Integer)
         If intID = 0 Then Exit Sub
@@ -31,16 +31,16 @@ Public Class frmQuoteCompanyEdit
             dAdapter.Fill(dSet, intID)
             Me.txtCode.Text = dSet.Tables(0).Rows(0)(1)
             Me.txtName.Text = dSet.Tables(0).Rows(0)(2)
-            Me.txtABN.Text = dSet.Tables(0).Rows(0)(3)
-            Me.txtNote.Text = dSet.Tables(0).Rows(0)(6)
+            Me.txtABN.Text = dSet.Tables(0).Rows(0)(3).ToString()
+            Me.txtNote.Text = dSet.Tables(0).Rows(0)(6).ToString()
             Me.cmbCoType.Value = dSet.Tables(0).Rows(0)(7)
-            Me.txtWebsite.Text = dSet.Tables(0).Rows(0)(8)
+            Me.txtWebsite.Text = dSet.Tables(0).Rows(0)(8).ToString()
         Catch ex As Exception
             MessageBox.Show("Error PopulateForm" & ex.Message)
         End Try
     End Sub
     ''' <summary>
-    ''' Any exception here is caught without a message, so the grid and navigator keep their
+    ''' Any exception here is caught and shown in a message, and the grid and navigator keep their
     ''' previous state.
     ''' </summary>
     Private Sub PopulateTradingNamesGrid(ByVal ID As Integer)
@@ -61,7 +61,7 @@ Public Class frmQuoteCompanyEdit
             gridNavTrading.MyGrid = dgTradingNames
 
         Catch ex As Exception
-
+            MessageBox.Show("Error PopulateTradingNamesGrid" & ex.Message)
         End Try
 
     End Sub
@@ -234,8 +234,10 @@ Public Class frmQuoteCompanyEdit
                                 Dset = clsDatabaseFunctions.CompanyGetDataset(Me.txtCode.Text, Me.txtName.Text, "", True, True)
                                 If Dset.Tables(0).Rows.Count = 1 Then
                                     g_lngCompanyID = Dset.Tables(0).Rows(0)(0)
+                                    MsgBox("Company Saved", MsgBoxStyle.OkOnly, "Saved Data")
+                                Else
+                                    MsgBox("Error can not save company", MsgBoxStyle.OkOnly, "Error Saved Data")
                                 End If
-                                MsgBox("Company Saved", MsgBoxStyle.OkOnly, "Saved Data")
                             Else
                                 clsDatabaseFunctions.CompanyUpdate(g_lngCompanyID, Me.txtCode.Text, Me.txtName.Text, Me.txtABN.Text, True, Me.txtNote.Text, Me.cmbCoType.Value, Me.txtWebsite.Text)
                                 MsgBox("Company Updated", MsgBoxStyle.OkOnly, "Updated Data")
