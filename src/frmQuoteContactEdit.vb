@@ -85,17 +85,17 @@ Public Class frmQuoteContactEdit
             ' Fields are read by column position, and index 14 is not used. Reordering the
             ' adapter's columns would silently fill the wrong boxes.
             adTemp.Fill(dsTemp, intContactID)
-            txtCode.Text = dsTemp.Tables(0).Rows(0).Item(1)
-            txtPosition.Text = dsTemp.Tables(0).Rows(0).Item(2)
-            txtFirstName.Text = dsTemp.Tables(0).Rows(0).Item(3)
-            txtLastName.Text = dsTemp.Tables(0).Rows(0).Item(4)
-            txtInitials.Text = dsTemp.Tables(0).Rows(0).Item(5)
-            txtPhone1.Text = dsTemp.Tables(0).Rows(0).Item(6)
-            txtPhone2.Text = dsTemp.Tables(0).Rows(0).Item(7)
-            txtMobile.Text = dsTemp.Tables(0).Rows(0).Item(8)
-            txtFax.Text = dsTemp.Tables(0).Rows(0).Item(9)
-            txtEmail.Text = dsTemp.Tables(0).Rows(0).Item(10)
-            txtNote.Text = dsTemp.Tables(0).Rows(0).Item(11)
+            txtCode.Text = dsTemp.Tables(0).Rows(0).Item(1).ToString()
+            txtPosition.Text = dsTemp.Tables(0).Rows(0).Item(2).ToString()
+            txtFirstName.Text = dsTemp.Tables(0).Rows(0).Item(3).ToString()
+            txtLastName.Text = dsTemp.Tables(0).Rows(0).Item(4).ToString()
+            txtInitials.Text = dsTemp.Tables(0).Rows(0).Item(5).ToString()
+            txtPhone1.Text = dsTemp.Tables(0).Rows(0).Item(6).ToString()
+            txtPhone2.Text = dsTemp.Tables(0).Rows(0).Item(7).ToString()
+            txtMobile.Text = dsTemp.Tables(0).Rows(0).Item(8).ToString()
+            txtFax.Text = dsTemp.Tables(0).Rows(0).Item(9).ToString()
+            txtEmail.Text = dsTemp.Tables(0).Rows(0).Item(10).ToString()
+            txtNote.Text = dsTemp.Tables(0).Rows(0).Item(11).ToString()
             chkIsActive.Checked = dsTemp.Tables(0).Rows(0).Item(12)
             cmbSalutation.Value = dsTemp.Tables(0).Rows(0).Item(13)
             cmbDepartment.Value = dsTemp.Tables(0).Rows(0).Item(15)
@@ -202,7 +202,11 @@ Public Class frmQuoteContactEdit
         End If
 
         Dim intTempID As Integer
-        intTempID = ValidateData(g_lngCompanyID, txtCode.Text)
+        If g_lngContactID > 0 Then
+            intTempID = CInt(g_lngContactID)
+        Else
+            intTempID = ValidateData(g_lngCompanyID, txtCode.Text)
+        End If
         If intTempID > 0 Then
             'We are updating
             clsDatabaseFunctions.ContactUpdate(intTempID, txtCode.Text, txtPosition.Text, txtFirstName.Text, txtLastName.Text, txtInitials.Text, txtPhone1.Text, txtPhone2.Text, txtMobile.Text, txtFax.Text, txtEmail.Text, txtNote.Text, chkIsActive.Checked, cmbSalutation.Value, g_lngCompanyID, cmbDepartment.Value, g_abytContactPicture)
@@ -227,10 +231,12 @@ Public Class frmQuoteContactEdit
                 dsNew = clsDatabaseFunctions.ContactGetDataset(g_lngCompanyID, txtCode.Text, txtFirstName.Text, txtLastName.Text)
                 lngNewContactID = dsNew.Tables(0).Rows(0).Item("ContactID")
                 g_lngContactID = lngNewContactID
-            End If
-
-            If cmbUsername.Value <> Nothing Then
-                doUserName()
+                If cmbUsername.Value <> Nothing Then
+                    doUserName()
+                End If
+            Else
+                MsgBox("Contact could not be saved", , "Data Error")
+                Exit Sub
             End If
 
         End If
