@@ -46,7 +46,8 @@ Public Class frmQuoteDatabaseSetup
                     "Password=<password>")
         BackUpConfig(g_strApplicationFolderName)
         MessageBox.Show("Database Settings has been changed. You must restart program to apply", "Database Settings", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Application.Run(New frmRestartScreen)
+        Dim restartScreen As New frmRestartScreen
+        restartScreen.ShowDialog()
     End Sub
 
 End Class
