@@ -73,6 +73,7 @@ Public Class frmQuoteItemEdit
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        Try
         If Me.m_intMode = 0 Then
             'adding a new item to the section
             clsDatabaseFunctions.QuoteItemInsert(txtQuoteItemDescription.Text, _
@@ -90,6 +91,10 @@ Public Class frmQuoteItemEdit
                                                  CType(txtQuoteItemQty.Text, Integer), _
                                                  cmbQuoteItemLeadTime.Value.ToString)
         End If
+        Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+            MessageBox.Show("Please enter a valid numeric price and quantity.")
+            Exit Sub
+        End Try
 
         Me.Close()
     End Sub
