@@ -49,7 +49,7 @@ Partial Class frmReferralAddEdit
         'btnSaveExit
         '
         Me.btnSaveExit.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnSaveExit.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnSaveExit.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnSaveExit.Location = New System.Drawing.Point(176, 90)
         Me.btnSaveExit.Name = "btnSaveExit"
         Me.btnSaveExit.Size = New System.Drawing.Size(100, 30)

@@ -77,8 +77,8 @@ Public Class frmReferralAddEdit
 
                 End If
 
-                ' The button's designer result is Cancel, so setting OK here means the caller sees
-                ' OK only after a successful insert or update.
+                ' Setting OK here closes the dialog, so the caller sees OK only after a successful
+                ' insert or update.
                 Me.DialogResult = Windows.Forms.DialogResult.OK
 
             End If
