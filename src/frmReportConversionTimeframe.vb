@@ -29,6 +29,7 @@ Public Class frmReportConversionTimeframe
                     'Show the report
                     Dim frmCreportQuoteReport As New frmCrystalReportViewer
                     frmCreportQuoteReport.ShowDialog()
+                    frmCreportQuoteReport.Dispose()
 
             End Select
 
