@@ -79,6 +79,7 @@ Public Class frmReportForecast
 
                     Dim frmCrystal As New frmCrystalReportViewer
                     frmCrystal.ShowDialog()
+                    frmCrystal.Dispose()
             End Select
         Catch ex As Exception
             ExceptionHandler(ex)
