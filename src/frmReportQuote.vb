@@ -21,6 +21,7 @@ Public Class frmReportQuote
 
                     frm = New frmCrystalReportViewer
                     frm.ShowDialog()
+                    frm.Dispose()
             End Select
         Catch ex As Exception
             ExceptionHandler(ex)
