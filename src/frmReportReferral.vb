@@ -15,6 +15,7 @@ Public Class frmReportReferral
 
                     frm = New frmCrystalReportViewer()
                     frm.ShowDialog()
+                    frm.Dispose()
 
             End Select
         Catch ex As Exception
