@@ -36,7 +36,7 @@ Public Class frmSalutationEdit
         Dim drwTemp As DataRow
 
         Try
-            If String.IsNullOrEmpty(txtSalutation.Text) = True Then
+            If String.IsNullOrEmpty(Trim(txtSalutation.Text)) = True Then
                 MsgBox("Please enter a salutation.", MsgBoxStyle.Exclamation, "Missing Data")
                 txtSalutation.Focus()
                 txtSalutation.SelectAll()
@@ -44,13 +44,13 @@ Public Class frmSalutationEdit
             End If
 
             'check the database for duplicate salutation entries
-            dtsTemp = clsDatabaseFunctions.SalutationGetDataset(txtSalutation.Text)
+            dtsTemp = clsDatabaseFunctions.SalutationGetDataset(Trim(txtSalutation.Text))
 
             For Each drwTemp In dtsTemp.Tables(0).Rows
                 ' The row with the current ID is skipped so that saving an edited salutation under
                 ' its unchanged name is not reported as a duplicate.
                 If drwTemp.Item("SalutationID") <> g_lngSalutationID Then
-                    If drwTemp.Item("SalutationNAme") = txtSalutation.Text Then
+                    If drwTemp.Item("SalutationNAme") = Trim(txtSalutation.Text) Then
                         MsgBox("An entry with this name already exists.", MsgBoxStyle.Exclamation, "Duplicate Entry")
                         txtSalutation.Focus()
                         txtSalutation.SelectAll()
@@ -78,7 +78,7 @@ Public Class frmSalutationEdit
             If Me.ValidateForm() = True Then
                 If g_lngSalutationID = 0 Then
                     'insert into the database here
-                    clsDatabaseFunctions.SalutationInsert(Me.txtSalutation.Text)
+                    clsDatabaseFunctions.SalutationInsert(Me.txtSalutation.Text.Trim)
                 Else
                     clsDatabaseFunctions.SalutationUpdate(g_lngSalutationID, Me.txtSalutation.Text.Trim)
                 End If
