@@ -37,6 +37,7 @@ Public Class frmSalutationView
                 Dim frmSaluationEdit As New frmSalutationEdit()
                 frmSaluationEdit.ShowDialog()
             Case "Update"
+                If dg.ActiveRow Is Nothing Then Exit Select
                 Dim lngID As Object = dg.ActiveRow.Cells(0).Value
                 Try
                     ' Zero is also what Insert sets, so an ID that cannot convert to Long reaches
@@ -59,6 +60,7 @@ Public Class frmSalutationView
                         Dim SaluationDa As New ValtatiaQuote.xSalutationDataAdapter
 
 
+                        If dg.ActiveRow Is Nothing Then Exit Select
                         lngID = dg.ActiveRow.Cells(0).Value
                         Try
                             ' If Fill returns no row, xSalutation(0) throws and the catch skips
@@ -67,6 +69,7 @@ Public Class frmSalutationView
                             SaluationDs.xSalutation(0).Delete()
                             SaluationDa.Update(SaluationDs)
                         Catch ex As Exception
+                            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Deleting User")
 
                         End Try
                 End Select
