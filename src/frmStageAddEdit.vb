@@ -21,6 +21,7 @@ Public Class frmStageAddEdit
 
             ' The ID must exist. An empty result throws here.
             txtStageDescription.Text = CStr(qdsStage.Tables(0).Rows(0)("StageDescription"))
+            chkStageInactive.Checked = CBool(qdsStage.Tables(0).Rows(0)("StageIsActive"))
         End If
 
     End Sub
