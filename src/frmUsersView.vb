@@ -69,6 +69,7 @@ Public Class frmUsersView
                 g_lngUserID = 0
                 Dim frmNew As New frmUserEdit
                 frmNew.ShowDialog()
+                frmNew.Dispose()
             Case "Update"
                 If Me.dg.ActiveRow Is Nothing Then Exit Sub
                 Dim intID As Object = Me.dg.ActiveRow.Cells(0).Value
@@ -81,6 +82,7 @@ Public Class frmUsersView
                 End Try
                 Dim frmEdit As New frmUserEdit
                 frmEdit.ShowDialog()
+                frmEdit.Dispose()
             Case "Delete"
                 If Me.dg.ActiveRow Is Nothing Then Exit Sub
                 Dim answer As Object = MsgBox("Are you sure you want to delete user?", MsgBoxStyle.OkCancel, "Deleting User")
@@ -96,7 +98,7 @@ Public Class frmUsersView
                             ds.xUsers(0).Delete()
                             da.Update(ds)
                         Catch ex As Exception
-
+                            MsgBox("The user could not be deleted: " & ex.Message, MsgBoxStyle.Exclamation, "Deleting User")
                         End Try
                 End Select
         End Select
