@@ -16,6 +16,7 @@ Public Class frmWarrantyAddEdit
          qWarrantyDataAdapter.Fill(objWarrantyDataset, lngWarrantyID)
 
          txtWarrantyDescription.Text = objWarrantyDataset.Tables(0).Rows(0).Item("WarrantyDescription")
+         chkWarrantyInactive.Checked = objWarrantyDataset.Tables(0).Rows(0).Item("WarrantyIsActive")
 
       End If
 
