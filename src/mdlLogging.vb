@@ -87,13 +87,17 @@ Module mdlLogging
         Dim strLogFilePath As String = Path.Combine(objFileInfo.DirectoryName, "errorlog.txt")
 
         ' True appends, so the file keeps every report, each after a dashed separator line.
-        Using objLogFile As StreamWriter = New StreamWriter(strLogFilePath, True)
-            objLogFile.WriteLine("--------------------------------------------")
-            objLogFile.WriteLine("Timestamp: " & Now())
-            objLogFile.WriteLine("")
-            objLogFile.WriteLine(strErrorText)
-            objLogFile.Close()
-        End Using
+        Try
+            Using objLogFile As StreamWriter = New StreamWriter(strLogFilePath, True)
+                objLogFile.WriteLine("--------------------------------------------")
+                objLogFile.WriteLine("Timestamp: " & Now())
+                objLogFile.WriteLine("")
+                objLogFile.WriteLine(strErrorText)
+                objLogFile.Close()
+            End Using
+        Catch ex As Exception
+            'Ignore Exceptions
+        End Try
     End Sub
 
     ''' <summary>
