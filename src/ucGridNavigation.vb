@@ -41,7 +41,7 @@ Public Class ucGridNavigation
     Private Sub btnGridPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGridPrevious.Click
         Try
             If grid.Rows.Count > 1 Then
-                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.AboveCell)
+                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.AboveRow)
                 InitNavBox()
             End If
         Catch ex As Exception
@@ -51,7 +51,7 @@ Public Class ucGridNavigation
     Private Sub btnGridNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGridNext.Click
         Try
             If grid.Rows.Count > 1 Then
-                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.BelowCell)
+                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.BelowRow)
                 InitNavBox()
             End If
         Catch ex As Exception

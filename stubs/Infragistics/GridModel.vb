@@ -57,10 +57,8 @@ Namespace Infragistics.Win.UltraWinGrid
     Public Enum UltraGridAction
         FirstRowInGrid = 0
         LastRowInGrid = 1
-        AboveCell = 2
-        BelowCell = 3
-        PrevRow = 4
-        NextRow = 5
+        AboveRow = 2
+        BelowRow = 3
     End Enum
 #End Region
 

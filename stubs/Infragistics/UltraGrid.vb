@@ -124,8 +124,8 @@ Namespace Infragistics.Win.UltraWinGrid
             Select Case action
                 Case UltraGridAction.FirstRowInGrid : target = 0
                 Case UltraGridAction.LastRowInGrid : target = rows.Count - 1
-                Case UltraGridAction.AboveCell, UltraGridAction.PrevRow : target = If(cur < 0, 0, cur - 1)
-                Case UltraGridAction.BelowCell, UltraGridAction.NextRow : target = If(cur < 0, 0, cur + 1)
+                Case UltraGridAction.AboveRow : target = If(cur < 0, 0, cur - 1)
+                Case UltraGridAction.BelowRow : target = If(cur < 0, 0, cur + 1)
                 Case Else : Return False
             End Select
             If target < 0 OrElse target >= rows.Count Then Return False
