@@ -19,6 +19,7 @@ Public Class frmReferralAddEdit
 
             ' This expects Fill to return at least one row for the ID.
             txtReferralDescription.Text = q_tblData.Tables(0).Rows(0).Item("ReferralDescription")
+            chkReferralInactive.Checked = q_tblData.Tables(0).Rows(0).Item("ReferralIsActive")
 
         End If
 
