@@ -87,10 +87,10 @@ Module mdlEncryption
          Dim RSAdata1 As Byte() = asciiConverter.GetBytes(strData)
          Dim RSAoutput1 As Byte()
          Dim RSAobj1 As System.Security.Cryptography.RSACryptoServiceProvider
-         RSAobj1 = New System.Security.Cryptography.RSACryptoServiceProvider()
+         RSAobj1 = GetRSA()
          RSAoutput1 = RSAobj1.Encrypt(RSAdata1, False)
 
-         Dim strResult As String = asciiConverter.GetString(RSAoutput1)
+         Return Convert.ToBase64String(RSAoutput1)
 
       Catch ex As Exception
       End Try
@@ -104,20 +104,26 @@ Module mdlEncryption
       Try
 
          Dim asciiConverter As New System.Text.ASCIIEncoding
-         Dim RSAdata1 As Byte() = asciiConverter.GetBytes(strData)
+         Dim RSAdata1 As Byte() = Convert.FromBase64String(strData)
          Dim RSAoutput1 As Byte()
          Dim RSAobj1 As System.Security.Cryptography.RSACryptoServiceProvider
-         RSAobj1 = New System.Security.Cryptography.RSACryptoServiceProvider()
+         RSAobj1 = GetRSA()
          ' Decrypt:
          RSAoutput1 = RSAobj1.Decrypt(RSAdata1, False)
 
-         Dim strResult As String = asciiConverter.GetString(RSAoutput1)
+         Return asciiConverter.GetString(RSAoutput1)
 
       Catch ex As Exception
       End Try
 
       Return strData
 
+   End Function
+
+   Private Function GetRSA() As RSACryptoServiceProvider
+      Dim cspParams As New CspParameters
+      cspParams.KeyContainerName = "mdlEncryption"
+      Return New RSACryptoServiceProvider(cspParams)
    End Function
 
 End Module
