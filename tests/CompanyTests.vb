@@ -123,6 +123,30 @@ Public Class CompanyTests
             Assert.Equal(0, frmCompany.dgAddresses.Rows.Count)
         End Using
         Assert.Equal(0, clsDatabaseFunctions.AddressGetDataset(CStr(g_lngCompanyID)).Tables(0).Rows.Count)
+
+        ' An address whose type is changed to one the company already has is itself changed.
+        For Each strType As String In {"Postal", "Physical"}
+            g_lngAddressID = 0
+            Using frmAddress As New frmAddressEdit
+                frmAddress.Show()
+                frmAddress.cmbAddressTypes.Text = strType
+                frmAddress.txtLine1.Text = strType & " St"
+                frmAddress.cmbSuburbs.Text = "Suburb " & m_strTag
+                frmAddress.cmbPostcode.Text = "Z" & m_strTag
+                frmAddress.cmbStates.Text = "Vic"
+                frmAddress.cmbCountries.Text = "Australia"
+                CallHandler(frmAddress, "btnSaveExit_Click", EventArgs.Empty)
+            End Using
+        Next
+        g_lngAddressID = IdOf(clsDatabaseFunctions.AddressGetDataset(CStr(g_lngCompanyID)), "AddressLine1", "Physical St")
+        Using frmAddress As New frmAddressEdit
+            frmAddress.Show()
+            frmAddress.cmbAddressTypes.Text = "Postal"
+            CallHandler(frmAddress, "btnSaveExit_Click", EventArgs.Empty)
+        End Using
+        Dim lstLines As List(Of String) = clsDatabaseFunctions.AddressGetDataset(CStr(g_lngCompanyID)).Tables(0).Rows.Cast(Of DataRow)().Select(Function(dr) CStr(dr("AddressLine1"))).ToList()
+        lstLines.Sort()
+        Assert.Equal({"Physical St", "Postal St"}, lstLines)
     End Sub
 
     <Fact>
@@ -194,6 +218,16 @@ Public Class CompanyTests
         Dim lngAdminID As Long = IdOf(clsDatabaseFunctions.UsersGetDataset("admin", "", True), "UserName", "admin")
         Dim dsLink As DataSet = clsDatabaseFunctions.QuoteUserContactGetDatasetByContactID(CLng(drContact("ContactID")))
         Assert.Equal(lngAdminID, CLng(dsLink.Tables(0).Rows(0)("UserID")))
+
+        ' A new code for the contact being edited updates it rather than adding another contact.
+        g_lngContactID = CLng(drContact("ContactID"))
+        Using frmContact As New frmQuoteContactEdit
+            frmContact.Show()
+            frmContact.txtCode.Text = "F" & m_strTag
+            CallHandler(frmContact, "btnSaveExit_Click", EventArgs.Empty)
+        End Using
+        Dim dsContacts As DataSet = clsDatabaseFunctions.ContactGetDataset(CStr(g_lngCompanyID), "", "", "")
+        Assert.Equal("F" & m_strTag, CStr(dsContacts.Tables(0).Rows.Cast(Of DataRow)().Single()("ContactCode")))
     End Sub
 
     <Fact>

@@ -85,6 +85,9 @@ Public Class ItemTests
             Assert.Equal("Supplier " & m_strTag, frmItem.cmbItemSupplier.Text)
             Assert.Equal("Type " & m_strTag, frmItem.cmbItemType.Text)
             Assert.Equal(1L, CLng(frmItem.cmbItemWarranty.Value))
+            frmItem.txtItemPrice.Text = "abc"
+            Assert.Single(RunAnsweringDialogs(Sub() CallHandler(frmItem, "btnSave_Click", EventArgs.Empty)))
+            Assert.False(frmItem.IsDisposed)
             frmItem.txtItemPrice.Text = "99.5"
             CallHandler(frmItem, "btnSave_Click", EventArgs.Empty)
         End Using
@@ -133,7 +136,7 @@ Public Class ItemTests
 
     <Fact>
     Public Sub LeadTimeButtonRenamesTheChosenLeadTime()
-        clsDatabaseFunctions.LeadTimeInsert("Lead " & m_strTag, True)
+        clsDatabaseFunctions.LeadTimeInsert("Lead " & m_strTag, False)
         Dim lngLeadTimeID As Long = CLng(clsDatabaseFunctions.LeadTimeGetDataset().Tables(0).Select("LeadTimeDescription = 'Lead " & m_strTag & "'")(0)("LeadTimeID"))
         g_lngItemID = 0
         g_blnCopyItem = False
@@ -150,6 +153,7 @@ Public Class ItemTests
         End Using
         Dim drLeadTime As DataRow = clsDatabaseFunctions.LeadTimeGetDataset().Tables(0).Select("LeadTimeID = " & lngLeadTimeID)(0)
         Assert.Equal("Renamed " & m_strTag, CStr(drLeadTime("LeadTimeDescription")))
+        Assert.False(CBool(clsDatabaseFunctions.LeadTimeGetDatasetByLeadTimeID(lngLeadTimeID).Tables(0).Rows(0)("LeadTimeIsActive")))
     End Sub
 
     <Fact>

@@ -324,7 +324,7 @@ Public Class QuoteTests
                     CType(frmDialog, frmPaymentAddEdit).txtPaymentDescription.Text = "Paid " & m_strTag
                     CallHandler(frmDialog, "btnSaveExit_Click", EventArgs.Empty)
                 End Sub)
-            frmQuote.cmbPayment.Value = lngPaymentID
+            Assert.Equal(lngPaymentID, CLng(frmQuote.cmbPayment.Value))
             Assert.Equal("Paid " & m_strTag, frmQuote.cmbPayment.Text)
         End Using
         Assert.Equal("Paid " & m_strTag, CStr(clsDatabaseFunctions.PaymentGetDatasetByPaymentID(lngPaymentID).Tables(0).Rows(0)("PaymentDescription")))
