@@ -48,6 +48,7 @@ Public Class frmAttachmentTypeView
                 g_lngAttachmentTypeID = 0
                 fTypeEdit = New frmAttachmentTypeEdit
                 fTypeEdit.ShowDialog()
+                fTypeEdit.Dispose()
 
             Case "Update"
                 If dg.ActiveRow Is Nothing = True Then
@@ -65,6 +66,7 @@ Public Class frmAttachmentTypeView
 
                 fTypeEdit = New frmAttachmentTypeEdit
                 fTypeEdit.ShowDialog()
+                fTypeEdit.Dispose()
 
             Case "Delete"
                 If dg.ActiveRow Is Nothing = True Then

@@ -49,6 +49,7 @@ Public Class frmAttachmentView
                 ' ShowDialog blocks, so the refresh at the end of this handler sees the edit's
                 ' changes.
                 fromOpen.ShowDialog()
+                fromOpen.Dispose()
             Case "Update"
                 If dg.ActiveRow Is Nothing Then Exit Sub
                 Dim id As Object
@@ -65,6 +66,7 @@ Public Class frmAttachmentView
                 Dim fromOpen As frmAttachmentEdit
                 fromOpen = New frmAttachmentEdit
                 fromOpen.ShowDialog()
+                fromOpen.Dispose()
             Case "Delete"
                 If dg.ActiveRow Is Nothing Then Exit Sub
                 Dim result As Object

@@ -130,6 +130,7 @@ Public Class frmCompanyCustomerSelect
                         Dim addComp As New frmQuoteCompanyEdit
 
                         addComp.ShowDialog()
+                        addComp.Dispose()
 
                         ' Reloads with empty code and name, whatever is in the search boxes.
                         PopulateDG("", "")
@@ -141,6 +142,7 @@ Public Class frmCompanyCustomerSelect
                             Dim _companyEdit As New frmQuoteCompanyEdit
 
                             _companyEdit.ShowDialog()
+                            _companyEdit.Dispose()
 
                             PopulateDG(txtCode.Text, txtName.Text)
                         End If

@@ -230,6 +230,7 @@ Public Class frmCompanyEdit
                             g_lngAddressID = 0
                             Dim frm As New frmAddressEdit()
                             frm.ShowDialog()
+                            frm.Dispose()
                             ' ShowDialog is modal, so the grid reloads only after the dialog
                             ' closes, and it picks up any changes.
                             PopulateAddressGrid(g_lngCompanyID)
@@ -251,6 +252,7 @@ Public Class frmCompanyEdit
                             End Try
                             Dim frm As New frmAddressEdit()
                             frm.ShowDialog()
+                            frm.Dispose()
                             PopulateAddressGrid(g_lngCompanyID)
 
                         Case "Delete"
@@ -267,6 +269,7 @@ Public Class frmCompanyEdit
                             g_strCoType = cmbCoType.Text
                             Dim frm As New frmQuoteContactEdit()
                             frm.ShowDialog()
+                            frm.Dispose()
                             PopulateContactGrid(g_lngCompanyID)
 
                         Case "Update"
@@ -286,6 +289,7 @@ Public Class frmCompanyEdit
 
                             Dim frm As New frmQuoteContactEdit()
                             frm.ShowDialog()
+                            frm.Dispose()
                             PopulateContactGrid(g_lngCompanyID)
 
                         Case "Delete"

@@ -39,6 +39,7 @@ Public Class frmCompanyTypeView
                 g_lngCompanyTypeID = 0
                 Dim frmEdit As New frmCompanyTypeEdit
                 frmEdit.ShowDialog()
+                frmEdit.Dispose()
             Case "Update"
                 If dg.ActiveRow Is Nothing Then Exit Sub
 
@@ -52,6 +53,7 @@ Public Class frmCompanyTypeView
                 End Try
                 Dim frmEdit As New frmCompanyTypeEdit
                 frmEdit.ShowDialog()
+                frmEdit.Dispose()
             Case "Delete"
                 If dg.ActiveRow Is Nothing Then Exit Sub
 

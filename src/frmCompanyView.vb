@@ -77,6 +77,7 @@ Public Class frmCompanyView
                 g_lngCompanyID = 0
                 Dim locationin As New frmQuoteCompanyEdit
                 locationin.ShowDialog()
+                locationin.Dispose()
                 If g_lngCompanyID > 0 Then
 
                 End If
@@ -91,6 +92,7 @@ Public Class frmCompanyView
                     End Try
                     Dim locationin As New frmQuoteCompanyEdit
                     locationin.ShowDialog()
+                    locationin.Dispose()
                 Else
                     MsgBox("Need to select record to update.", MsgBoxStyle.OkCancel, "No Record Selected")
                 End If

@@ -40,6 +40,7 @@ Public Class frmDefaultView
                 g_lngDefaultID = 0
                 Dim frm As New frmDefaultEdit("", "")
                 frm.ShowDialog()
+                frm.Dispose()
             Case "Update"
                 'check that row
                 If dg.ActiveRow Is Nothing Then Exit Sub
@@ -57,6 +58,7 @@ Public Class frmDefaultView
 
                 Dim frm As New frmDefaultEdit(dg.ActiveRow.Cells(0).Value, dg.ActiveRow.Cells(1).Value)
                 frm.ShowDialog()
+                frm.Dispose()
 
             Case "Delete"
                 If dg.ActiveRow Is Nothing Then Exit Sub

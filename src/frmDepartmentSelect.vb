@@ -97,6 +97,7 @@ Public Class frmDepartmentSelect
                             'Open the department editor form and wait for OK from user, then refresh
                             form = New frmDepartmentEdit
                             form.ShowDialog()
+                            form.Dispose()
                             ' The grid reloads unfiltered whatever the editor returns, so any code
                             ' typed in the filter is dropped.
                             PopulateDG("", "")

@@ -121,6 +121,7 @@ Public Class frmItemSelect
 
                         Dim objInvoice As New frmItemAddEdit
                         objInvoice.ShowDialog()
+                        objInvoice.Dispose()
                         ' The grid reloads with the current filter values, whether or not the
                         ' dialog saved anything.
                         PopulateDG(Me.txtItemCode.Text, Me.txtItemDescription.Text, Me.cmbItemSupplier.Text)
@@ -131,6 +132,7 @@ Public Class frmItemSelect
                             g_lngItemID = CType(dg.ActiveRow.Cells(0).Value, Long)
                             Dim objInvoice As New frmItemAddEdit
                             objInvoice.ShowDialog()
+                            objInvoice.Dispose()
                             PopulateDG(Me.txtItemCode.Text, Me.txtItemDescription.Text, Me.cmbItemSupplier.Text)
                         End If
                     Case "Edit"
@@ -139,6 +141,7 @@ Public Class frmItemSelect
                             g_lngItemID = CType(dg.ActiveRow.Cells(0).Value, Long)
                             Dim objInvoice As New frmItemAddEdit
                             objInvoice.ShowDialog()
+                            objInvoice.Dispose()
                             PopulateDG(Me.txtItemCode.Text, Me.txtItemDescription.Text, Me.cmbItemSupplier.Text)
                         End If
                     Case "Exit"

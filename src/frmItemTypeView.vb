@@ -51,12 +51,14 @@ Public Class frmItemTypeView
         ' 0.
         g_lngItemTypeID = 0
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub EditItemType(ByVal lngItemTypeID As Long)
         Dim frm As New frmItemTypeEdit()
         g_lngItemTypeID = lngItemTypeID
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub DeleteItemType(ByVal lngItemTypeID As Long)

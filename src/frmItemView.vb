@@ -152,6 +152,7 @@ Public Class frmItemView
                 ' set before ShowDialog.
                 Dim fm As New frmItemAddEdit
                 fm.ShowDialog()
+                fm.Dispose()
                 ' The grid is reloaded with the current filter however the dialog closed, so saved
                 ' changes show without another search.
                 PopulateDG(txtItemCode.Text, txtItemDescription.Text, cmbItemSupplier.Text)
@@ -161,6 +162,7 @@ Public Class frmItemView
                     g_lngItemID = dg.ActiveRow.Cells(0).Value
                     Dim fm As New frmItemAddEdit
                     fm.ShowDialog()
+                    fm.Dispose()
                     PopulateDG(txtItemCode.Text, txtItemDescription.Text, cmbItemSupplier.Text)
                 End If
 
@@ -170,6 +172,7 @@ Public Class frmItemView
                     g_lngItemID = dg.ActiveRow.Cells(0).Value
                     Dim fm As New frmItemAddEdit
                     fm.ShowDialog()
+                    fm.Dispose()
                     PopulateDG(txtItemCode.Text, txtItemDescription.Text, cmbItemSupplier.Text)
                 End If
             ElseIf strExplorerItem = "Cancel" Then

@@ -76,6 +76,7 @@ Public Class frmPrivilegeView
                 Dim frmInsert As New frmPrivilegeEdit
 
                 frmInsert.ShowDialog()
+                frmInsert.Dispose()
 
             Case "Update"
 
@@ -98,6 +99,7 @@ Public Class frmPrivilegeView
                 Dim frmUpdate As New frmPrivilegeEdit
 
                 frmUpdate.ShowDialog()
+                frmUpdate.Dispose()
 
 
             Case "Delete"

@@ -710,6 +710,7 @@ Partial Public Class frmQuoteAddEdit
                         g_strReportFileName = "rptQuotePreview.rpt"
                         Dim frmReport As New frmCrystalReportViewer
                         frmReport.ShowDialog()
+                        frmReport.Dispose()
                     End If
 
                 Case "Email Quote"
@@ -730,10 +731,12 @@ Partial Public Class frmQuoteAddEdit
                         g_lngItemID = 0
                         Dim frmSelect As New frmItemSelect
                         frmSelect.ShowDialog()
+                        frmSelect.Dispose()
                         ' frmItemSelect leaves the chosen item in g_lngItemID, or 0 for none.
                         If g_lngItemID <> 0 Then
                             Dim frmItem As New frmQuoteItemEdit(g_lngItemID, 0, 0)
                             frmItem.ShowDialog()
+                            frmItem.Dispose()
                             RecalculateSectionTotal()
                             PopulateItemsDisplay()
                             DisplayQuoteTotal()

@@ -269,6 +269,7 @@ Public Class frmQuoteCompanyEdit
                             g_lngTradingNameID = 0
                             Dim fTradingNameAdd As Form = New frmTradingNameAddEdit
                             fTradingNameAdd.ShowDialog()
+                            fTradingNameAdd.Dispose()
                             PopulateTradingNamesGrid(g_lngCompanyID)
                         Case "Update"
                             ' Rows.Count is checked first, so an empty grid gets a message rather
@@ -279,6 +280,7 @@ Public Class frmQuoteCompanyEdit
                                     g_lngTradingNameID = Me.dgTradingNames.ActiveRow.Cells(0).Value
                                     Dim fTradingNameAdd As Form = New frmTradingNameAddEdit
                                     fTradingNameAdd.ShowDialog()
+                                    fTradingNameAdd.Dispose()
                                     PopulateTradingNamesGrid(g_lngCompanyID)
                                 Else
                                     MsgBox("Need to select a record to update.", MsgBoxStyle.OkCancel, "No Record Selected")
@@ -326,6 +328,7 @@ Public Class frmQuoteCompanyEdit
                             g_lngAddressID = 0
                             Dim fAddressAdd As Form = New frmAddressEdit
                             fAddressAdd.ShowDialog()
+                            fAddressAdd.Dispose()
                             PopulateAddressGrid(g_lngCompanyID)
                         Case "Update"
                             ' Any failure reading the active row, including having no active row,
@@ -345,6 +348,7 @@ Public Class frmQuoteCompanyEdit
 
                             Dim fAddressAdd As Form = New frmAddressEdit
                             fAddressAdd.ShowDialog()
+                            fAddressAdd.Dispose()
                             PopulateAddressGrid(g_lngCompanyID)
                         Case "Delete"
                             If Me.dgAddresses.Rows.Count <> 0 Then
@@ -375,6 +379,7 @@ Public Class frmQuoteCompanyEdit
                             g_strCoType = Me.cmbCoType.Text
                             Dim fContactEdit As Form = New frmQuoteContactEdit
                             fContactEdit.ShowDialog()
+                            fContactEdit.Dispose()
                             PopulateContactGrid(g_lngCompanyID)
                         Case "Update"
                             ' As with addresses, no readable active row falls back to 0 before the
@@ -394,6 +399,7 @@ Public Class frmQuoteCompanyEdit
 
                             Dim fContactEdit As Form = New frmQuoteContactEdit
                             fContactEdit.ShowDialog()
+                            fContactEdit.Dispose()
                             PopulateContactGrid(g_lngCompanyID)
                         Case "Delete"
                             result = MsgBox("Are you sure you want to delete company contact?", MsgBoxStyle.YesNo, "Delete Data")

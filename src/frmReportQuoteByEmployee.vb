@@ -56,6 +56,7 @@ Public Class frmReportQuoteByEmployee
 
                     Dim frmReport As New frmCrystalReportViewer
                     frmReport.ShowDialog()
+                    frmReport.Dispose()
             End Select
         Catch ex As Exception
             ExceptionHandler(ex)

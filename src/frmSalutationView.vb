@@ -36,6 +36,7 @@ Public Class frmSalutationView
                 g_lngSalutationID = 0
                 Dim frmSaluationEdit As New frmSalutationEdit()
                 frmSaluationEdit.ShowDialog()
+                frmSaluationEdit.Dispose()
             Case "Update"
                 If dg.ActiveRow Is Nothing Then Exit Select
                 Dim lngID As Object = dg.ActiveRow.Cells(0).Value
@@ -49,6 +50,7 @@ Public Class frmSalutationView
 
                 Dim frmSaluationEdit As New frmSalutationEdit()
                 frmSaluationEdit.ShowDialog()
+                frmSaluationEdit.Dispose()
 
             Case "Delete"
                 Dim lngID As Object
