@@ -1790,7 +1790,7 @@ Public Class clsDatabaseFunctions
         Return ds
     End Function
     
-    Public Shared Function ItemInsert(ByVal strItemCode As String, ByVal lngTypeID As Long, ByVal decItemPrice As Decimal, ByVal strItemDescription As String, ByVal intLeadTimeID As Long, ByVal strItemNote As String, ByVal intWarrantyID As Integer, ByVal intCompanyID As Integer, ByVal blnIsTaxable As Boolean, ByVal boolItemInactive As Boolean) As Boolean
+    Public Shared Function ItemInsert(ByVal strItemCode As String, ByVal lngTypeID As Long, ByVal decItemPrice As Decimal, ByVal strItemDescription As String, ByVal intLeadTimeID As Long, ByVal strItemNote As String, ByVal intWarrantyID As Integer, ByVal intCompanyID As Integer, ByVal blnIsTaxable As Boolean, ByVal boolItemIsActive As Boolean) As Boolean
         Dim Trans As New ExistcoQuote.DeklaritTransaction
         Dim ds As New qItemDataSet
         Dim da As New qItemDataAdapter
@@ -1799,7 +1799,7 @@ Public Class clsDatabaseFunctions
             ' Arguments follow the row's column order, not this method's parameter order. Here the
             ' description comes before the price, and the note and the active flag come before the
             ' lead time.
-            ds.qItem.AddqItemRow(strItemCode, lngTypeID, strItemDescription, decItemPrice, strItemNote, boolItemInactive, intLeadTimeID, intWarrantyID, intCompanyID, blnIsTaxable)
+            ds.qItem.AddqItemRow(strItemCode, lngTypeID, strItemDescription, decItemPrice, strItemNote, boolItemIsActive, intLeadTimeID, intWarrantyID, intCompanyID, blnIsTaxable)
             da.Update(ds)
             Trans.Commit()
             Return True

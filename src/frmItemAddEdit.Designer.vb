@@ -88,7 +88,7 @@ Partial Class frmItemAddEdit
         Me.UltraLabel9 = New Infragistics.Win.Misc.UltraLabel
         Me.cmbItemSupplier = New Infragistics.Win.UltraWinGrid.UltraCombo
         Me.UltraLabel8 = New Infragistics.Win.Misc.UltraLabel
-        Me.chkItemInactive = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
+        Me.chkItemActive = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
         Me.txtItemNote = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.UltraLabel6 = New Infragistics.Win.Misc.UltraLabel
         Me.UltraLabel4 = New Infragistics.Win.Misc.UltraLabel
@@ -127,7 +127,7 @@ Partial Class frmItemAddEdit
         Me.UltraGroupBox1.Controls.Add(Me.UltraLabel9)
         Me.UltraGroupBox1.Controls.Add(Me.cmbItemSupplier)
         Me.UltraGroupBox1.Controls.Add(Me.UltraLabel8)
-        Me.UltraGroupBox1.Controls.Add(Me.chkItemInactive)
+        Me.UltraGroupBox1.Controls.Add(Me.chkItemActive)
         Me.UltraGroupBox1.Controls.Add(Me.txtItemNote)
         Me.UltraGroupBox1.Controls.Add(Me.UltraLabel6)
         Me.UltraGroupBox1.Controls.Add(Me.UltraLabel4)
@@ -465,15 +465,15 @@ Partial Class frmItemAddEdit
         Me.UltraLabel8.TabIndex = 25
         Me.UltraLabel8.Text = "Item Supplier :"
         '
-        'chkItemInactive
+        'chkItemActive
         '
-        Me.chkItemInactive.Checked = True
-        Me.chkItemInactive.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.chkItemInactive.Location = New System.Drawing.Point(378, 168)
-        Me.chkItemInactive.Name = "chkItemInactive"
-        Me.chkItemInactive.Size = New System.Drawing.Size(120, 20)
-        Me.chkItemInactive.TabIndex = 9
-        Me.chkItemInactive.Text = "Item Active"
+        Me.chkItemActive.Checked = True
+        Me.chkItemActive.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkItemActive.Location = New System.Drawing.Point(378, 168)
+        Me.chkItemActive.Name = "chkItemActive"
+        Me.chkItemActive.Size = New System.Drawing.Size(120, 20)
+        Me.chkItemActive.TabIndex = 9
+        Me.chkItemActive.Text = "Item Active"
         '
         'txtItemNote
         '
@@ -607,7 +607,7 @@ Partial Class frmItemAddEdit
     Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents cmbItemSupplier As Infragistics.Win.UltraWinGrid.UltraCombo
     Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents chkItemInactive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkItemActive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
     Friend WithEvents txtItemNote As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel

@@ -37,9 +37,7 @@ Public Class frmItemAddEdit
             cmbItemSupplier.Value = dsItem.Tables(0).Rows(0).Item("CompanyID")
             cmbItemWarranty.Value = dsItem.Tables(0).Rows(0).Item("WarrantyID")
             cmbItemType.Value = dsItem.Tables(0).Rows(0).Item("ItemTypeID")
-            ' Despite the control's name, a ticked box means the item is active, and it is saved
-            ' as ItemIsActive.
-            chkItemInactive.Checked = dsItem.Tables(0).Rows(0).Item("ItemIsActive")
+            chkItemActive.Checked = dsItem.Tables(0).Rows(0).Item("ItemIsActive")
             chkIsTaxable.Checked = dsItem.Tables(0).Rows(0).Item("ItemIsTaxable")
         Catch ex As Exception
             ExceptionHandler(ex)
@@ -105,9 +103,9 @@ Public Class frmItemAddEdit
                     Select Case e.Item.Text
                         Case "Save"
                             If g_lngItemID = Nothing Or g_blnCopyItem Then
-                                clsDatabaseFunctions.ItemInsert(txtItemCode.Text, cmbItemType.Value, Convert.ToDecimal(txtItemPrice.Text), txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemInactive.Checked)
+                                clsDatabaseFunctions.ItemInsert(txtItemCode.Text, cmbItemType.Value, Convert.ToDecimal(txtItemPrice.Text), txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemActive.Checked)
                             Else
-                                clsDatabaseFunctions.ItemUpdate(g_lngItemID, txtItemCode.Text, cmbItemType.Value, txtItemPrice.Text, txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemInactive.Checked)
+                                clsDatabaseFunctions.ItemUpdate(g_lngItemID, txtItemCode.Text, cmbItemType.Value, txtItemPrice.Text, txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemActive.Checked)
                             End If
                             Me.Close()
                         Case "Exit"
@@ -155,7 +153,7 @@ Public Class frmItemAddEdit
                 ' An empty or non-numeric price makes Convert.ToDecimal throw before anything is
                 ' inserted.
                 Try
-                    clsDatabaseFunctions.ItemInsert(txtItemCode.Text, cmbItemType.Value, Convert.ToDecimal(txtItemPrice.Text), txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemInactive.Checked)
+                    clsDatabaseFunctions.ItemInsert(txtItemCode.Text, cmbItemType.Value, Convert.ToDecimal(txtItemPrice.Text), txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemActive.Checked)
                     Me.Close()
                 Catch ex As Exception
                     ExceptionHandler(ex)
@@ -163,7 +161,7 @@ Public Class frmItemAddEdit
             End If
         Else
             Try
-                clsDatabaseFunctions.ItemUpdate(g_lngItemID, txtItemCode.Text, cmbItemType.Value, txtItemPrice.Text, txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemInactive.Checked)
+                clsDatabaseFunctions.ItemUpdate(g_lngItemID, txtItemCode.Text, cmbItemType.Value, txtItemPrice.Text, txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemActive.Checked)
                 Me.Close()
             Catch ex As Exception
                 ExceptionHandler(ex)

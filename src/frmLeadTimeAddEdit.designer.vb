@@ -27,7 +27,7 @@ Partial Class frmLeadTimeAddEdit
         Me.btnSaveExit = New Infragistics.Win.Misc.UltraButton
         Me.txtLeadTimeDescription = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.UltraLabel2 = New Infragistics.Win.Misc.UltraLabel
-        Me.chkLeadTimeInactive = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
+        Me.chkLeadTimeActive = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
         Me.UltraGroupBox1 = New Infragistics.Win.Misc.UltraGroupBox
         Me.UltraTextEditor1 = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         CType(Me.txtLeadTimeDescription, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -71,18 +71,18 @@ Partial Class frmLeadTimeAddEdit
         Me.UltraLabel2.TabIndex = 7
         Me.UltraLabel2.Text = "Lead Time :"
         '
-        'chkLeadTimeInactive
+        'chkLeadTimeActive
         '
-        Me.chkLeadTimeInactive.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.chkLeadTimeActive.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.chkLeadTimeInactive.Checked = True
-        Me.chkLeadTimeInactive.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.chkLeadTimeInactive.Location = New System.Drawing.Point(86, 46)
-        Me.chkLeadTimeInactive.Name = "chkLeadTimeInactive"
-        Me.chkLeadTimeInactive.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.chkLeadTimeInactive.Size = New System.Drawing.Size(278, 20)
-        Me.chkLeadTimeInactive.TabIndex = 8
-        Me.chkLeadTimeInactive.Text = "Active"
+        Me.chkLeadTimeActive.Checked = True
+        Me.chkLeadTimeActive.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkLeadTimeActive.Location = New System.Drawing.Point(86, 46)
+        Me.chkLeadTimeActive.Name = "chkLeadTimeActive"
+        Me.chkLeadTimeActive.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.chkLeadTimeActive.Size = New System.Drawing.Size(278, 20)
+        Me.chkLeadTimeActive.TabIndex = 8
+        Me.chkLeadTimeActive.Text = "Active"
         '
         'UltraGroupBox1
         '
@@ -90,7 +90,7 @@ Partial Class frmLeadTimeAddEdit
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.UltraGroupBox1.Controls.Add(Me.UltraTextEditor1)
-        Me.UltraGroupBox1.Controls.Add(Me.chkLeadTimeInactive)
+        Me.UltraGroupBox1.Controls.Add(Me.chkLeadTimeActive)
         Me.UltraGroupBox1.Controls.Add(Me.txtLeadTimeDescription)
         Me.UltraGroupBox1.Controls.Add(Me.UltraLabel2)
         Me.UltraGroupBox1.Location = New System.Drawing.Point(12, 12)
@@ -134,7 +134,7 @@ Partial Class frmLeadTimeAddEdit
     Friend WithEvents btnSaveExit As Infragistics.Win.Misc.UltraButton
     Friend WithEvents txtLeadTimeDescription As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents chkLeadTimeInactive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkLeadTimeActive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
     Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
     Friend WithEvents UltraTextEditor1 As Infragistics.Win.UltraWinEditors.UltraTextEditor
 End Class

@@ -15,7 +15,7 @@ Public Class frmLeadTimeAddEdit
             taData.Fill(dsData, lngLeadTimeID)
             ' A nonzero ID must return at least one row, since Rows(0) is read unchecked.
             txtLeadTimeDescription.Text = CStr(dsData.Tables(0).Rows(0).Item("LeadTimeDescription"))
-            chkLeadTimeInactive.Checked = CBool(dsData.Tables(0).Rows(0).Item("LeadTimeIsActive"))
+            chkLeadTimeActive.Checked = CBool(dsData.Tables(0).Rows(0).Item("LeadTimeIsActive"))
         End If
     End Sub
     Private Function ValidateForm() As Boolean
@@ -54,9 +54,9 @@ Public Class frmLeadTimeAddEdit
                 If g_lngLeadTimeID = 0 Then
                     ' The check box is labelled Active, so Checked passes true for an active
                     ' entry.
-                    clsDatabaseFunctions.LeadTimeInsert(txtLeadTimeDescription.Text, chkLeadTimeInactive.Checked)
+                    clsDatabaseFunctions.LeadTimeInsert(txtLeadTimeDescription.Text, chkLeadTimeActive.Checked)
                 Else
-                    clsDatabaseFunctions.LeadTimeUpdate(g_lngLeadTimeID, txtLeadTimeDescription.Text, chkLeadTimeInactive.Checked)
+                    clsDatabaseFunctions.LeadTimeUpdate(g_lngLeadTimeID, txtLeadTimeDescription.Text, chkLeadTimeActive.Checked)
                 End If
                 ' This is set only after a successful save, so failed validation or an exception
                 ' keeps the dialog open.

@@ -27,7 +27,7 @@ Partial Class frmReferralAddEdit
         Me.btnSaveExit = New Infragistics.Win.Misc.UltraButton
         Me.txtReferralDescription = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.UltraLabel2 = New Infragistics.Win.Misc.UltraLabel
-        Me.chkReferralInactive = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
+        Me.chkReferralActive = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
         Me.UltraGroupBox1 = New Infragistics.Win.Misc.UltraGroupBox
         Me.UltraTextEditor1 = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         CType(Me.txtReferralDescription, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -73,18 +73,18 @@ Partial Class frmReferralAddEdit
         Me.UltraLabel2.TabIndex = 7
         Me.UltraLabel2.Text = "Referral :"
         '
-        'chkReferralInactive
+        'chkReferralActive
         '
-        Me.chkReferralInactive.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.chkReferralActive.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.chkReferralInactive.Checked = True
-        Me.chkReferralInactive.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.chkReferralInactive.Location = New System.Drawing.Point(73, 46)
-        Me.chkReferralInactive.Name = "chkReferralInactive"
-        Me.chkReferralInactive.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.chkReferralInactive.Size = New System.Drawing.Size(291, 20)
-        Me.chkReferralInactive.TabIndex = 8
-        Me.chkReferralInactive.Text = "Active"
+        Me.chkReferralActive.Checked = True
+        Me.chkReferralActive.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkReferralActive.Location = New System.Drawing.Point(73, 46)
+        Me.chkReferralActive.Name = "chkReferralActive"
+        Me.chkReferralActive.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.chkReferralActive.Size = New System.Drawing.Size(291, 20)
+        Me.chkReferralActive.TabIndex = 8
+        Me.chkReferralActive.Text = "Active"
         '
         'UltraGroupBox1
         '
@@ -92,7 +92,7 @@ Partial Class frmReferralAddEdit
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.UltraGroupBox1.Controls.Add(Me.UltraTextEditor1)
-        Me.UltraGroupBox1.Controls.Add(Me.chkReferralInactive)
+        Me.UltraGroupBox1.Controls.Add(Me.chkReferralActive)
         Me.UltraGroupBox1.Controls.Add(Me.txtReferralDescription)
         Me.UltraGroupBox1.Controls.Add(Me.UltraLabel2)
         Me.UltraGroupBox1.Location = New System.Drawing.Point(12, 12)
@@ -138,7 +138,7 @@ Partial Class frmReferralAddEdit
     Friend WithEvents btnSaveExit As Infragistics.Win.Misc.UltraButton
     Friend WithEvents txtReferralDescription As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents chkReferralInactive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkReferralActive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
     Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
     Friend WithEvents UltraTextEditor1 As Infragistics.Win.UltraWinEditors.UltraTextEditor
 End Class

@@ -19,7 +19,7 @@ Public Class frmReferralAddEdit
 
             ' This expects Fill to return at least one row for the ID.
             txtReferralDescription.Text = q_tblData.Tables(0).Rows(0).Item("ReferralDescription")
-            chkReferralInactive.Checked = q_tblData.Tables(0).Rows(0).Item("ReferralIsActive")
+            chkReferralActive.Checked = q_tblData.Tables(0).Rows(0).Item("ReferralIsActive")
 
         End If
 
@@ -70,11 +70,11 @@ Public Class frmReferralAddEdit
 
                     ' The checkbox is captioned Active and starts checked, so Checked means
                     ' active.
-                    Call clsDatabaseFunctions.ReferralInsert(txtReferralDescription.Text, chkReferralInactive.Checked)
+                    Call clsDatabaseFunctions.ReferralInsert(txtReferralDescription.Text, chkReferralActive.Checked)
 
                 Else
 
-                    Call clsDatabaseFunctions.ReferralUpdate(g_lngReferralID, txtReferralDescription.Text, chkReferralInactive.Checked)
+                    Call clsDatabaseFunctions.ReferralUpdate(g_lngReferralID, txtReferralDescription.Text, chkReferralActive.Checked)
 
                 End If
 

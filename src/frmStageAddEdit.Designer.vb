@@ -27,7 +27,7 @@ Partial Class frmStageAddEdit
         Me.btnSaveExit = New Infragistics.Win.Misc.UltraButton
         Me.txtStageDescription = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.UltraLabel2 = New Infragistics.Win.Misc.UltraLabel
-        Me.chkStageInactive = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
+        Me.chkStageActive = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
         Me.UltraGroupBox1 = New Infragistics.Win.Misc.UltraGroupBox
         Me.UltraTextEditor1 = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         CType(Me.txtStageDescription, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -72,18 +72,18 @@ Partial Class frmStageAddEdit
         Me.UltraLabel2.TabIndex = 7
         Me.UltraLabel2.Text = "Stage :"
         '
-        'chkStageInactive
+        'chkStageActive
         '
-        Me.chkStageInactive.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.chkStageActive.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.chkStageInactive.Checked = True
-        Me.chkStageInactive.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.chkStageInactive.Location = New System.Drawing.Point(66, 46)
-        Me.chkStageInactive.Name = "chkStageInactive"
-        Me.chkStageInactive.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.chkStageInactive.Size = New System.Drawing.Size(298, 20)
-        Me.chkStageInactive.TabIndex = 8
-        Me.chkStageInactive.Text = "Active"
+        Me.chkStageActive.Checked = True
+        Me.chkStageActive.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkStageActive.Location = New System.Drawing.Point(66, 46)
+        Me.chkStageActive.Name = "chkStageActive"
+        Me.chkStageActive.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.chkStageActive.Size = New System.Drawing.Size(298, 20)
+        Me.chkStageActive.TabIndex = 8
+        Me.chkStageActive.Text = "Active"
         '
         'UltraGroupBox1
         '
@@ -91,7 +91,7 @@ Partial Class frmStageAddEdit
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.UltraGroupBox1.Controls.Add(Me.UltraTextEditor1)
-        Me.UltraGroupBox1.Controls.Add(Me.chkStageInactive)
+        Me.UltraGroupBox1.Controls.Add(Me.chkStageActive)
         Me.UltraGroupBox1.Controls.Add(Me.txtStageDescription)
         Me.UltraGroupBox1.Controls.Add(Me.UltraLabel2)
         Me.UltraGroupBox1.Location = New System.Drawing.Point(12, 12)
@@ -137,7 +137,7 @@ Partial Class frmStageAddEdit
     Friend WithEvents btnSaveExit As Infragistics.Win.Misc.UltraButton
     Friend WithEvents txtStageDescription As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents chkStageInactive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkStageActive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
     Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
     Friend WithEvents UltraTextEditor1 As Infragistics.Win.UltraWinEditors.UltraTextEditor
 End Class

@@ -21,7 +21,7 @@ Public Class frmStageAddEdit
 
             ' The ID must exist. An empty result throws here.
             txtStageDescription.Text = CStr(qdsStage.Tables(0).Rows(0)("StageDescription"))
-            chkStageInactive.Checked = CBool(qdsStage.Tables(0).Rows(0)("StageIsActive"))
+            chkStageActive.Checked = CBool(qdsStage.Tables(0).Rows(0)("StageIsActive"))
         End If
 
     End Sub
@@ -65,9 +65,9 @@ Public Class frmStageAddEdit
         Try
             If ValidateForm() = True Then
                 If ApplicationVariables.g_lngStageID = 0 Then
-                    clsDatabaseFunctions.StageInsert(txtStageDescription.Text, chkStageInactive.Checked)
+                    clsDatabaseFunctions.StageInsert(txtStageDescription.Text, chkStageActive.Checked)
                 Else
-                    clsDatabaseFunctions.StageUpdate(ApplicationVariables.g_lngStageID, txtStageDescription.Text, chkStageInactive.Checked)
+                    clsDatabaseFunctions.StageUpdate(ApplicationVariables.g_lngStageID, txtStageDescription.Text, chkStageActive.Checked)
                 End If
                 ' Setting DialogResult closes the modal dialog. After a failed validation or an
                 ' exception, it stays open for correction.

@@ -27,7 +27,7 @@ Partial Class frmWarrantyAddEdit
         Me.btnSaveExit = New Infragistics.Win.Misc.UltraButton
         Me.txtWarrantyDescription = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.UltraLabel2 = New Infragistics.Win.Misc.UltraLabel
-        Me.chkWarrantyInactive = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
+        Me.chkWarrantyActive = New Infragistics.Win.UltraWinEditors.UltraCheckEditor
         Me.UltraGroupBox1 = New Infragistics.Win.Misc.UltraGroupBox
         Me.UltraTextEditor1 = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         CType(Me.txtWarrantyDescription, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -72,18 +72,18 @@ Partial Class frmWarrantyAddEdit
         Me.UltraLabel2.TabIndex = 7
         Me.UltraLabel2.Text = "Warranty :"
         '
-        'chkWarrantyInactive
+        'chkWarrantyActive
         '
-        Me.chkWarrantyInactive.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.chkWarrantyActive.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.chkWarrantyInactive.Checked = True
-        Me.chkWarrantyInactive.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.chkWarrantyInactive.Location = New System.Drawing.Point(85, 46)
-        Me.chkWarrantyInactive.Name = "chkWarrantyInactive"
-        Me.chkWarrantyInactive.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.chkWarrantyInactive.Size = New System.Drawing.Size(265, 20)
-        Me.chkWarrantyInactive.TabIndex = 8
-        Me.chkWarrantyInactive.Text = "Is Active"
+        Me.chkWarrantyActive.Checked = True
+        Me.chkWarrantyActive.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkWarrantyActive.Location = New System.Drawing.Point(85, 46)
+        Me.chkWarrantyActive.Name = "chkWarrantyActive"
+        Me.chkWarrantyActive.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.chkWarrantyActive.Size = New System.Drawing.Size(265, 20)
+        Me.chkWarrantyActive.TabIndex = 8
+        Me.chkWarrantyActive.Text = "Is Active"
         '
         'UltraGroupBox1
         '
@@ -91,7 +91,7 @@ Partial Class frmWarrantyAddEdit
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.UltraGroupBox1.Controls.Add(Me.UltraTextEditor1)
-        Me.UltraGroupBox1.Controls.Add(Me.chkWarrantyInactive)
+        Me.UltraGroupBox1.Controls.Add(Me.chkWarrantyActive)
         Me.UltraGroupBox1.Controls.Add(Me.txtWarrantyDescription)
         Me.UltraGroupBox1.Controls.Add(Me.UltraLabel2)
         Me.UltraGroupBox1.Location = New System.Drawing.Point(12, 12)
@@ -137,7 +137,7 @@ Partial Class frmWarrantyAddEdit
     Friend WithEvents btnSaveExit As Infragistics.Win.Misc.UltraButton
     Friend WithEvents txtWarrantyDescription As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents chkWarrantyInactive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkWarrantyActive As Infragistics.Win.UltraWinEditors.UltraCheckEditor
     Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
     Friend WithEvents UltraTextEditor1 As Infragistics.Win.UltraWinEditors.UltraTextEditor
 End Class

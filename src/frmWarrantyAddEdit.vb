@@ -16,7 +16,7 @@ Public Class frmWarrantyAddEdit
          qWarrantyDataAdapter.Fill(objWarrantyDataset, lngWarrantyID)
 
          txtWarrantyDescription.Text = objWarrantyDataset.Tables(0).Rows(0).Item("WarrantyDescription")
-         chkWarrantyInactive.Checked = objWarrantyDataset.Tables(0).Rows(0).Item("WarrantyIsActive")
+         chkWarrantyActive.Checked = objWarrantyDataset.Tables(0).Rows(0).Item("WarrantyIsActive")
 
       End If
 
@@ -62,9 +62,9 @@ Public Class frmWarrantyAddEdit
          If ValidateForm() = True Then
 
             If g_lngWarrantyID = 0 Then
-               clsDatabaseFunctions.WarrantyInsert(txtWarrantyDescription.Text, chkWarrantyInactive.Checked)
+               clsDatabaseFunctions.WarrantyInsert(txtWarrantyDescription.Text, chkWarrantyActive.Checked)
             Else
-               clsDatabaseFunctions.WarrantyUpdate(g_lngWarrantyID, txtWarrantyDescription.Text, chkWarrantyInactive.Checked)
+               clsDatabaseFunctions.WarrantyUpdate(g_lngWarrantyID, txtWarrantyDescription.Text, chkWarrantyActive.Checked)
             End If
             DialogResult = Windows.Forms.DialogResult.OK
          End If
