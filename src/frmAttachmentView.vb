@@ -44,12 +44,12 @@ Public Class frmAttachmentView
         Select Case ourItem
             Case "Insert"
                 ApplicationVariables.g_lngAttachmentTypeID = Nothing
-                Dim fromOpen As frmAttachmentEdit
-                fromOpen = New frmAttachmentEdit
+                Dim frmAttachEdit As frmAttachmentEdit
+                frmAttachEdit = New frmAttachmentEdit
                 ' ShowDialog blocks, so the refresh at the end of this handler sees the edit's
                 ' changes.
-                fromOpen.ShowDialog()
-                fromOpen.Dispose()
+                frmAttachEdit.ShowDialog()
+                frmAttachEdit.Dispose()
             Case "Update"
                 If dg.ActiveRow Is Nothing Then Exit Sub
                 Dim id As Object
@@ -63,10 +63,10 @@ Public Class frmAttachmentView
                     ApplicationVariables.g_lngAttachmentTypeID = Nothing
                 End Try
 
-                Dim fromOpen As frmAttachmentEdit
-                fromOpen = New frmAttachmentEdit
-                fromOpen.ShowDialog()
-                fromOpen.Dispose()
+                Dim frmAttachEdit As frmAttachmentEdit
+                frmAttachEdit = New frmAttachmentEdit
+                frmAttachEdit.ShowDialog()
+                frmAttachEdit.Dispose()
             Case "Delete"
                 If dg.ActiveRow Is Nothing Then Exit Sub
                 Dim result As Object

@@ -75,9 +75,9 @@ Public Class frmCompanyView
                 ' Set to 0 before opening the dialog so an ID left over from an earlier Update is
                 ' not carried into Insert.
                 g_lngCompanyID = 0
-                Dim locationin As New frmQuoteCompanyEdit
-                locationin.ShowDialog()
-                locationin.Dispose()
+                Dim frmCompany As New frmQuoteCompanyEdit
+                frmCompany.ShowDialog()
+                frmCompany.Dispose()
                 If g_lngCompanyID > 0 Then
 
                 End If
@@ -90,9 +90,9 @@ Public Class frmCompanyView
                     Catch ex As Exception
                         g_lngCompanyID = 0
                     End Try
-                    Dim locationin As New frmQuoteCompanyEdit
-                    locationin.ShowDialog()
-                    locationin.Dispose()
+                    Dim frmCompany As New frmQuoteCompanyEdit
+                    frmCompany.ShowDialog()
+                    frmCompany.Dispose()
                 Else
                     MsgBox("Need to select record to update.", MsgBoxStyle.OkCancel, "No Record Selected")
                 End If

@@ -119,9 +119,9 @@ Public Class frmItemSelect
                         g_blnCopyItem = False
                         g_lngItemID = 0
 
-                        Dim objInvoice As New frmItemAddEdit
-                        objInvoice.ShowDialog()
-                        objInvoice.Dispose()
+                        Dim frmItem As New frmItemAddEdit
+                        frmItem.ShowDialog()
+                        frmItem.Dispose()
                         ' The grid reloads with the current filter values, whether or not the
                         ' dialog saved anything.
                         PopulateDG(Me.txtItemCode.Text, Me.txtItemDescription.Text, Me.cmbItemSupplier.Text)
@@ -130,18 +130,18 @@ Public Class frmItemSelect
                         If Me.dg.ActiveRow IsNot Nothing Then
                             g_blnCopyItem = True
                             g_lngItemID = CType(dg.ActiveRow.Cells(0).Value, Long)
-                            Dim objInvoice As New frmItemAddEdit
-                            objInvoice.ShowDialog()
-                            objInvoice.Dispose()
+                            Dim frmItem As New frmItemAddEdit
+                            frmItem.ShowDialog()
+                            frmItem.Dispose()
                             PopulateDG(Me.txtItemCode.Text, Me.txtItemDescription.Text, Me.cmbItemSupplier.Text)
                         End If
                     Case "Edit"
                         If Me.dg.ActiveRow IsNot Nothing Then
                             g_blnCopyItem = False
                             g_lngItemID = CType(dg.ActiveRow.Cells(0).Value, Long)
-                            Dim objInvoice As New frmItemAddEdit
-                            objInvoice.ShowDialog()
-                            objInvoice.Dispose()
+                            Dim frmItem As New frmItemAddEdit
+                            frmItem.ShowDialog()
+                            frmItem.Dispose()
                             PopulateDG(Me.txtItemCode.Text, Me.txtItemDescription.Text, Me.cmbItemSupplier.Text)
                         End If
                     Case "Exit"
