@@ -74,23 +74,23 @@ Public Class frmQuoteItemEdit
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
-        If Me.m_intMode = 0 Then
-            'adding a new item to the section
-            clsDatabaseFunctions.QuoteItemInsert(txtQuoteItemDescription.Text, _
-                                                 Convert.ToDecimal(txtQuoteItemPrice.Text), _
-                                                 Convert.ToInt32(txtQuoteItemQty.Text), _
-                                                 g_lngItemID, _
-                                                 g_lngQuoteID, _
-                                                 g_lngSectionID, _
-                                                 cmbQuoteItemLeadTime.Value.ToString)
-        Else
-            'editing an existing item
-            clsDatabaseFunctions.QuoteItemUpdate(g_lngQuoteItemID, _
-                                                 txtQuoteItemDescription.Text, _
-                                                 CType(txtQuoteItemPrice.Text, Decimal), _
-                                                 CType(txtQuoteItemQty.Text, Integer), _
-                                                 cmbQuoteItemLeadTime.Value.ToString)
-        End If
+            If Me.m_intMode = 0 Then
+                'adding a new item to the section
+                clsDatabaseFunctions.QuoteItemInsert(txtQuoteItemDescription.Text, _
+                                                     Convert.ToDecimal(txtQuoteItemPrice.Text), _
+                                                     Convert.ToInt32(txtQuoteItemQty.Text), _
+                                                     g_lngItemID, _
+                                                     g_lngQuoteID, _
+                                                     g_lngSectionID, _
+                                                     cmbQuoteItemLeadTime.Value.ToString)
+            Else
+                'editing an existing item
+                clsDatabaseFunctions.QuoteItemUpdate(g_lngQuoteItemID, _
+                                                     txtQuoteItemDescription.Text, _
+                                                     CType(txtQuoteItemPrice.Text, Decimal), _
+                                                     CType(txtQuoteItemQty.Text, Integer), _
+                                                     cmbQuoteItemLeadTime.Value.ToString)
+            End If
         Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
             MessageBox.Show("Please enter a valid numeric price and quantity.")
             Exit Sub
