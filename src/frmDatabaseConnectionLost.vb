@@ -15,7 +15,6 @@ Public Class frmDatabaseConnectionLost
     Private m_strText As String = ""
     Private m_blnFirstTimeRun As Boolean = False
     Private m_blnViewOnly As Boolean = False
-    Private Shared timerDatabaseLostAlert As System.Timers.Timer
     Private m_timerDatabaseLostAlert As System.Timers.Timer
     Private Shared windowDatabaseLostAlertInfo As UltraDesktopAlertWindowInfo
     Public Property IsConnectionOk() As Boolean
@@ -48,12 +47,10 @@ Public Class frmDatabaseConnectionLost
             Me.WindowState = FormWindowState.Normal
             notifyIcon.Visible = False
         Else
-            ' 1000 * 30 = 30,000 ms, so one check every 30 seconds. The timer is Shared, so
-            ' loading another instance replaces the reference.
-            timerDatabaseLostAlert = New System.Timers.Timer(1000 * 30)
-            m_timerDatabaseLostAlert = timerDatabaseLostAlert
-            AddHandler timerDatabaseLostAlert.Elapsed, AddressOf OnTimedDesktopAlert
-            timerDatabaseLostAlert.Start()
+            ' 1000 * 30 = 30,000 ms, so one check every 30 seconds. Each dialog has its own timer.
+            m_timerDatabaseLostAlert = New System.Timers.Timer(1000 * 30)
+            AddHandler m_timerDatabaseLostAlert.Elapsed, AddressOf OnTimedDesktopAlert
+            m_timerDatabaseLostAlert.Start()
             ' Otherwise the form starts minimized in the tray, and the timer keeps prompting.
             Me.WindowState = FormWindowState.Minimized
             notifyIcon.Visible = True
@@ -64,7 +61,6 @@ Public Class frmDatabaseConnectionLost
         If m_timerDatabaseLostAlert IsNot Nothing Then
             m_timerDatabaseLostAlert.Stop()
             m_timerDatabaseLostAlert.Dispose()
-            If timerDatabaseLostAlert Is m_timerDatabaseLostAlert Then timerDatabaseLostAlert = Nothing
             m_timerDatabaseLostAlert = Nothing
         End If
     End Sub
