@@ -142,31 +142,27 @@ Public Class frmItemAddEdit
 
         ' Both new items and copies are inserted. Only this path checks the code for duplicates;
         ' an update saves the code as typed.
-        If g_lngItemID = Nothing Or g_blnCopyItem Then
-            dsItem = clsDatabaseFunctions.ItemGetDatasetByItemCode(txtItemCode.Text)
+        Try
+            If g_lngItemID = Nothing Or g_blnCopyItem Then
+                dsItem = clsDatabaseFunctions.ItemGetDatasetByItemCode(txtItemCode.Text)
 
-            ' On a duplicate code the dialog stays open so the code can be changed.
-            If dsItem.Tables(0).Rows.Count > 0 Then 'EXISTS Item Number in DB
-                Const MyMessage As String = "Item Code has already in the database, please use a different Item Code."
-                MsgBox(MyMessage)
-            Else
-                ' An empty or non-numeric price makes Convert.ToDecimal throw before anything is
-                ' inserted.
-                Try
+                ' On a duplicate code the dialog stays open so the code can be changed.
+                If dsItem.Tables(0).Rows.Count > 0 Then 'EXISTS Item Number in DB
+                    Const MyMessage As String = "Item Code has already in the database, please use a different Item Code."
+                    MsgBox(MyMessage)
+                Else
+                    ' An empty or non-numeric price makes Convert.ToDecimal throw before anything is
+                    ' inserted.
                     clsDatabaseFunctions.ItemInsert(txtItemCode.Text, cmbItemType.Value, Convert.ToDecimal(txtItemPrice.Text), txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemActive.Checked)
                     Me.Close()
-                Catch ex As Exception
-                    ExceptionHandler(ex)
-                End Try
-            End If
-        Else
-            Try
+                End If
+            Else
                 clsDatabaseFunctions.ItemUpdate(g_lngItemID, txtItemCode.Text, cmbItemType.Value, txtItemPrice.Text, txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemActive.Checked)
                 Me.Close()
-            Catch ex As Exception
-                ExceptionHandler(ex)
-            End Try
-        End If
+            End If
+        Catch ex As Exception
+            ExceptionHandler(ex)
+        End Try
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
