@@ -139,7 +139,7 @@ Public Class clsSecurity
         Return Key
     End Function
 
-    Private Function GetRSA() As RSACryptoServiceProvider
+    Friend Shared Function GetRSA() As RSACryptoServiceProvider
         Dim cspParams As New CspParameters
         cspParams.KeyContainerName = "clsSecurity"
         Return New RSACryptoServiceProvider(cspParams)

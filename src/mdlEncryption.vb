@@ -87,7 +87,7 @@ Module mdlEncryption
          Dim RSAdata1 As Byte() = asciiConverter.GetBytes(strData)
          Dim RSAoutput1 As Byte()
          Dim RSAobj1 As System.Security.Cryptography.RSACryptoServiceProvider
-         RSAobj1 = GetRSA()
+         RSAobj1 = clsSecurity.GetRSA()
          RSAoutput1 = RSAobj1.Encrypt(RSAdata1, False)
 
          Return Convert.ToBase64String(RSAoutput1)
@@ -107,7 +107,7 @@ Module mdlEncryption
          Dim RSAdata1 As Byte() = Convert.FromBase64String(strData)
          Dim RSAoutput1 As Byte()
          Dim RSAobj1 As System.Security.Cryptography.RSACryptoServiceProvider
-         RSAobj1 = GetRSA()
+         RSAobj1 = clsSecurity.GetRSA()
          ' Decrypt:
          RSAoutput1 = RSAobj1.Decrypt(RSAdata1, False)
 
@@ -118,12 +118,6 @@ Module mdlEncryption
 
       Return strData
 
-   End Function
-
-   Private Function GetRSA() As RSACryptoServiceProvider
-      Dim cspParams As New CspParameters
-      cspParams.KeyContainerName = "mdlEncryption"
-      Return New RSACryptoServiceProvider(cspParams)
    End Function
 
 End Module
