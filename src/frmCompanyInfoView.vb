@@ -10,11 +10,12 @@ Public Class frmCompanyInfoView
         daVwCompanies.Fill(dsVwCompanies, "", "", daddresstype, True, False)
         If dsVwCompanies.Tables(0).Rows.Count = 1 Then
             ' The view's columns are read by position: 0 is the ID, 1 the code, 2 the name, 3 the
-            ' ABN and 6 the note. Reordering the view's columns breaks this mapping.
+            ' ABN, 6 the note and 8 the website. Reordering the view's columns breaks this mapping.
             txtCode.Text = dsVwCompanies.Tables(0).Rows(0).Item(1).ToString()
             txtName.Text = dsVwCompanies.Tables(0).Rows(0).Item(2).ToString()
             txtABN.Text = dsVwCompanies.Tables(0).Rows(0).Item(3).ToString()
             txtNote.Text = dsVwCompanies.Tables(0).Rows(0).Item(6).ToString()
+            txtWebsite.Text = dsVwCompanies.Tables(0).Rows(0).Item(8).ToString()
             ' Only exactly one company row counts. Zero or several rows leave the fields unchanged
             ' and return lngErrorCode, which is never assigned and so is 0.
             PopulateForm = dsVwCompanies.Tables(0).Rows(0).Item(0)

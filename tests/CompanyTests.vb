@@ -34,6 +34,18 @@ Public Class CompanyTests
         Return CLng(ds.Tables(0).Rows.Cast(Of DataRow)().Single(Function(dr) CStr(dr(strNameColumn)) = strName)(0))
     End Function
 
+    ''' <summary>Administration / Company Information shows the one company of the Default type (the
+    ''' seeded own company); its Save writes the shown fields back, the website included.</summary>
+    <Fact>
+    Public Sub CompanyInformationSaveKeepsTheStoredWebsite()
+        SQLHelper.ExecuteNonQuery(g_strConnectionString, CommandType.Text, "UPDATE xCompanies SET CompanyWebsite = 'www.example.com' WHERE CompanyCode = 'OWN'")
+        Using frmView As New frmCompanyInfoView
+            frmView.Show()
+            Assert.Equal({"Company Information Saved"}, RunAnsweringDialogs(Sub() CallHandler(frmView, "uebMainMenu_ItemClick", ItemClick(frmView.uebMainMenu, "Company Information", "Save"))))
+        End Using
+        Assert.Equal("www.example.com", CStr(clsDatabaseFunctions.CompanyGetDatasetByCompanyID(CInt(g_lngCompanyID)).Tables(0).Rows(0)("CompanyWebsite")))
+    End Sub
+
     <Fact>
     Public Sub ListFiltersByNameAndTypeAndDeleteDeactivatesTheCompany()
         NewCompany("Customer")
