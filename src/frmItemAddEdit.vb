@@ -139,16 +139,16 @@ Public Class frmItemAddEdit
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim dsItem As DataSet
+        Const MyMessage As String = "Item Code has already in the database, please use a different Item Code."
 
         ' Both new items and copies are inserted. Only this path checks the code for duplicates;
-        ' an update saves the code as typed.
+        ' an update checks it against every other item.
         Try
             If g_lngItemID = Nothing Or g_blnCopyItem Then
                 dsItem = clsDatabaseFunctions.ItemGetDatasetByItemCode(txtItemCode.Text)
 
                 ' On a duplicate code the dialog stays open so the code can be changed.
                 If dsItem.Tables(0).Rows.Count > 0 Then 'EXISTS Item Number in DB
-                    Const MyMessage As String = "Item Code has already in the database, please use a different Item Code."
                     MsgBox(MyMessage)
                 Else
                     ' An empty or non-numeric price makes Convert.ToDecimal throw before anything is
@@ -157,8 +157,13 @@ Public Class frmItemAddEdit
                     Me.Close()
                 End If
             Else
-                clsDatabaseFunctions.ItemUpdate(g_lngItemID, txtItemCode.Text, cmbItemType.Value, txtItemPrice.Text, txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemActive.Checked)
-                Me.Close()
+                dsItem = clsDatabaseFunctions.ItemGetDatasetByItemCode(txtItemCode.Text)
+                If dsItem.Tables(0).Select("ItemID <> " & g_lngItemID).Length > 0 Then
+                    MsgBox(MyMessage)
+                Else
+                    clsDatabaseFunctions.ItemUpdate(g_lngItemID, txtItemCode.Text, cmbItemType.Value, txtItemPrice.Text, txtItemDescription.Text, cmbItemLeadTime.Value, txtItemNote.Text, cmbItemWarranty.Value, cmbItemSupplier.Value, chkIsTaxable.Checked, chkItemActive.Checked)
+                    Me.Close()
+                End If
             End If
         Catch ex As Exception
             ExceptionHandler(ex)

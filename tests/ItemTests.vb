@@ -89,9 +89,16 @@ Public Class ItemTests
             Assert.Single(RunAnsweringDialogs(Sub() CallHandler(frmItem, "btnSave_Click", EventArgs.Empty)))
             Assert.False(frmItem.IsDisposed)
             frmItem.txtItemPrice.Text = "99.5"
+            ' Another item's code is refused; the item's own code is kept.
+            NewItem("F" & m_strTag, "Latch")
+            frmItem.txtItemCode.Text = "F" & m_strTag
+            Assert.Equal("Item Code has already in the database, please use a different Item Code.", RunAnsweringDialogs(Sub() CallHandler(frmItem, "btnSave_Click", EventArgs.Empty)).Single())
+            Assert.False(frmItem.IsDisposed)
+            frmItem.txtItemCode.Text = "E" & m_strTag
             CallHandler(frmItem, "btnSave_Click", EventArgs.Empty)
         End Using
         Assert.Equal(99.5D, CDec(clsDatabaseFunctions.ItemGetDatasetByItemID(lngItemID).Tables(0).Rows(0)("ItemPrice")))
+        Assert.Equal(1, clsDatabaseFunctions.ItemGetDatasetByItemCode("F" & m_strTag).Tables(0).Rows.Count)
     End Sub
 
     <Fact>
