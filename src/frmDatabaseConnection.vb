@@ -78,15 +78,17 @@ Public Class frmDatabaseConnection
                         strPass = SplittedStr(I)
                     End If
                 Next
-                SplittedStrData = Split(strServer, "=")
-                SplittedStrCat = Split(strDataBase, "=")
-                SplittedStrUSER = Split(strUser, "=")
-                SplittedStrPass = Split(strPass, "=")
+                ' Only the first "=" splits, so a value may hold more. A part the string lacks
+                ' splits to one empty text and shows empty.
+                SplittedStrData = Split(strServer, "=", 2)
+                SplittedStrCat = Split(strDataBase, "=", 2)
+                SplittedStrUSER = Split(strUser, "=", 2)
+                SplittedStrPass = Split(strPass, "=", 2)
 
-                cmbServerNames.Text = SplittedStrData(1)
-                cmbDatabaseNames.Text = SplittedStrCat(1)
-                txtLogin.Text = SplittedStrUSER(1)
-                txtPassword.Text = SplittedStrPass(1)
+                cmbServerNames.Text = SplittedStrData(UBound(SplittedStrData))
+                cmbDatabaseNames.Text = SplittedStrCat(UBound(SplittedStrCat))
+                txtLogin.Text = SplittedStrUSER(UBound(SplittedStrUSER))
+                txtPassword.Text = SplittedStrPass(UBound(SplittedStrPass))
             End If
             Dim oSrvDisc As New SQLDMO.Application
             Dim oSrvNames As SQLDMO.NameList

@@ -71,9 +71,16 @@ Public Class StartUpTests
         Dim strSavedBackup As String = If(File.Exists(strBackup), File.ReadAllText(strBackup), Nothing)
         Dim strSavedConnection As String = g_strConnectionString
         Try
+            ' The saved string is shown whole: a password may hold "=", and a string may hold no login.
+            g_strConnectionString = "Data Source=.;Initial Catalog=Q;User ID=sa;Password=a=b"
+            Using frmSettings As New frmDatabaseConnection("Single")
+                Assert.Empty(RunAnsweringDialogs(Sub() frmSettings.Show()))
+                Assert.Equal("a=b", frmSettings.txtPassword.Text)
+            End Using
+            g_strConnectionString = "Data Source=.;Initial Catalog=Q;Integrated Security=True"
             Using frmSettings As New frmDatabaseConnection("Single")
                 ' Its Load lists the servers that this machine's SQL Server Browser names.
-                frmSettings.Show()
+                Assert.Empty(RunAnsweringDialogs(Sub() frmSettings.Show()))
                 Assert.Equal({Environment.MachineName & "\CYROFEN"}, frmSettings.cmbServerNames.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToArray())
                 frmSettings.cmbServerNames.Text = Environment.MachineName & "\CYROFEN"
                 frmSettings.cmbDatabaseNames.Text = "CyrofenQuotationSystem"
