@@ -166,10 +166,11 @@ Module mdlStartUpCheckFirstTimeRun
                     If Path.GetFileName(Files(f)).Contains("1") Then
                         scripts = GetFileContents(Files(f))
                         If scripts.Length > 0 Then
-                            ' Each GO becomes a line break and the file is sent as one command,
-                            ' because GO is a client batch separator, not T-SQL.
-                            scripts = scripts.Replace("GO", vbCrLf)
-                            SQLHelper.ExecuteNonQuery(connString, CommandType.Text, scripts)
+                            ' GO is a client batch separator, not T-SQL: each batch between GO
+                            ' lines is sent as a command of its own.
+                            For Each strBatch As String In Text.RegularExpressions.Regex.Split(scripts, "^\s*GO\s*$", Text.RegularExpressions.RegexOptions.Multiline Or Text.RegularExpressions.RegexOptions.IgnoreCase)
+                                If strBatch.Trim.Length > 0 Then SQLHelper.ExecuteNonQuery(connString, CommandType.Text, strBatch)
+                            Next
                         Else
                             CreateDatabaseForSingle = False
                         End If
@@ -205,10 +206,11 @@ Module mdlStartUpCheckFirstTimeRun
                     If Path.GetFileName(Files(f)).Contains("1") Then
                         scripts = GetFileContents(Files(f))
                         If scripts.Length > 0 Then
-                            scripts = scripts.Replace("GO", vbCrLf)
                             scripts = scripts.Replace(g_strPresetDBFilePath, g_strDBFilePath)
                             scripts = scripts.Replace(g_strPresetDBLogPath, g_strDBLogPath)
-                            SQLHelper.ExecuteNonQuery(connString, CommandType.Text, scripts)
+                            For Each strBatch As String In Text.RegularExpressions.Regex.Split(scripts, "^\s*GO\s*$", Text.RegularExpressions.RegexOptions.Multiline Or Text.RegularExpressions.RegexOptions.IgnoreCase)
+                                If strBatch.Trim.Length > 0 Then SQLHelper.ExecuteNonQuery(connString, CommandType.Text, strBatch)
+                            Next
                         Else
                             CreateDatabaseForEnterprise = False
                         End If
@@ -244,8 +246,9 @@ Module mdlStartUpCheckFirstTimeRun
                 For f As Integer = 0 To Files.Count - 1
                     scripts = GetFileContents(Files(f))
                     If scripts.Length > 0 Then
-                        scripts = scripts.Replace("GO", vbCrLf)
-                        SQLHelper.ExecuteNonQuery(connString, CommandType.Text, scripts)
+                        For Each strBatch As String In Text.RegularExpressions.Regex.Split(scripts, "^\s*GO\s*$", Text.RegularExpressions.RegexOptions.Multiline Or Text.RegularExpressions.RegexOptions.IgnoreCase)
+                            If strBatch.Trim.Length > 0 Then SQLHelper.ExecuteNonQuery(connString, CommandType.Text, strBatch)
+                        Next
                         ConnectionString = connString
                     Else
                         RunCreateScriptsForSingleEnterprise = False

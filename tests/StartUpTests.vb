@@ -19,6 +19,16 @@ Public Class StartUpTests
         Assert.True(ConnectToDatabase(m_objServer.SetupConnectionString))
         Dim dsUsers As DataSet = clsDatabaseFunctions.UsersGetDataset("admin", "", True)
         Assert.Equal(1, dsUsers.Tables(0).Rows.Count)
+
+        ' A script's batches run as written: an upper-case word holding the separator's letters stays whole.
+        Dim strScript As String = Path.Combine(clsTestServer.AppPath(), "SQL Scripts", "Add Country.sql")
+        File.WriteAllText(strScript, "IF NOT EXISTS (SELECT 1 FROM xCountries WHERE CountryName = 'MONGOLIA')" & vbLf & "INSERT INTO xCountries (CountryName) VALUES ('MONGOLIA')" & vbLf & "GO" & vbLf)
+        Try
+            Assert.True(RunCreateScriptsForSingleEnterprise("", ""))
+        Finally
+            File.Delete(strScript)
+        End Try
+        Assert.Equal(1, CInt(SQLHelper.ExecuteDataSet(g_strConnectionString, CommandType.Text, "SELECT COUNT(*) FROM xCountries WHERE CountryName = 'MONGOLIA'").Tables(0).Rows(0)(0)))
     End Sub
 
     <Fact>

@@ -1,12 +1,11 @@
 -- Tables, keys and seed rows of the CyrofenQuotationSystem database.
 --
 -- The first-run setup runs every file in this folder against the application database, in
--- whatever order the folder listing returns, and sends each file as one batch (the separator
--- lines are removed first). So this file holds every table and every seed row in dependency
--- order, and each statement checks before it acts: the file can run any number of times.
--- Keep the two letters of the batch separator out of every word, name and text in upper case
--- (the setup removes that pair wherever it appears), and keep any digit one out of this file
--- name (the setup treats the first file whose path has that digit as the create-database file).
+-- whatever order the folder listing returns, and sends each batch between separator lines on
+-- its own. So this file holds every table and every seed row in dependency order, and each
+-- statement checks before it acts: the file can run any number of times.
+-- Keep any digit one out of this file name (the setup treats the first file whose name has
+-- that digit as the create-database file).
 --
 -- Text columns that forms read into text boxes are NOT NULL with an empty-string default.
 -- Foreign keys are left out where the program can pass 0 from an empty combo box
