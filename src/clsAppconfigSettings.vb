@@ -41,12 +41,11 @@ Public Class clsAppconfigSettings
                 nodeAppSettings.AppendChild(selectedElement)
             End If
 
-            ' Any exception here is caught and discarded below, so a failed save leaves the file
-            ' unchanged and the caller is not told.
+            ' A failed save leaves the file unchanged and is passed on to the caller.
             xdoc.Save(getConfigFilePath())
 
         Catch e As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -59,11 +58,11 @@ Public Class clsAppconfigSettings
                 Throw New InvalidOperationException("appSettings section not found in config file.")
             End If
             ' When the key is absent, RemoveChild receives Nothing and throws. The catch below
-            ' ignores this, so removing a missing key does nothing.
+            ' passes this on, as it does a failed save.
             nodeAppSettings.RemoveChild(nodeAppSettings.SelectSingleNode(String.Format("//add[@key='{0}']", key)))
             xdoc.Save(getConfigFilePath())
         Catch e As Exception
-
+            Throw
         End Try
     End Sub
     Private Shared Function loadConfigDocument() As XmlDocument
