@@ -60,7 +60,8 @@ Public Class clsGeneralMethods
         ' Nothing is returned.
         Try
             msMemoryStream = New MemoryStream(bytePicture)
-            imgToReturn = Image.FromStream(msMemoryStream)
+            ' The stream is closed below, so the image is copied off it.
+            imgToReturn = New Bitmap(Image.FromStream(msMemoryStream))
 
         Catch ex As Exception
             ExceptionHandler(ex)
