@@ -82,19 +82,19 @@ Module mdlStartUp
         Dim dstData As DataSet
 
         'Validate Data
-        dstData = StateGetDataset("Current")
+        dstData = StageGetDataset("Current")
         If dstData.Tables(0).Rows.Count < 1 Then
             StageInsert("Current", True)
         End If
-        dstData = StateGetDataset("Pending")
+        dstData = StageGetDataset("Pending")
         If dstData.Tables(0).Rows.Count < 1 Then
             StageInsert("Pending", True)
         End If
-        dstData = StateGetDataset("Lost")
+        dstData = StageGetDataset("Lost")
         If dstData.Tables(0).Rows.Count < 1 Then
             StageInsert("Lost", True)
         End If
-        dstData = StateGetDataset("Won")
+        dstData = StageGetDataset("Won")
         If dstData.Tables(0).Rows.Count < 1 Then
             StageInsert("Won", True)
         End If
