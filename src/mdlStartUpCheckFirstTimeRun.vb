@@ -166,11 +166,7 @@ Module mdlStartUpCheckFirstTimeRun
                     If Path.GetFileName(Files(f)).Contains("1") Then
                         scripts = GetFileContents(Files(f))
                         If scripts.Length > 0 Then
-                            ' GO is a client batch separator, not T-SQL: each batch between GO
-                            ' lines is sent as a command of its own.
-                            For Each strBatch As String In Text.RegularExpressions.Regex.Split(scripts, "^\s*GO\s*$", Text.RegularExpressions.RegexOptions.Multiline Or Text.RegularExpressions.RegexOptions.IgnoreCase)
-                                If strBatch.Trim.Length > 0 Then SQLHelper.ExecuteNonQuery(connString, CommandType.Text, strBatch)
-                            Next
+                            ExecuteScriptBatches(connString, scripts)
                         Else
                             CreateDatabaseForSingle = False
                         End If
@@ -208,9 +204,7 @@ Module mdlStartUpCheckFirstTimeRun
                         If scripts.Length > 0 Then
                             scripts = scripts.Replace(g_strPresetDBFilePath, g_strDBFilePath)
                             scripts = scripts.Replace(g_strPresetDBLogPath, g_strDBLogPath)
-                            For Each strBatch As String In Text.RegularExpressions.Regex.Split(scripts, "^\s*GO\s*$", Text.RegularExpressions.RegexOptions.Multiline Or Text.RegularExpressions.RegexOptions.IgnoreCase)
-                                If strBatch.Trim.Length > 0 Then SQLHelper.ExecuteNonQuery(connString, CommandType.Text, strBatch)
-                            Next
+                            ExecuteScriptBatches(connString, scripts)
                         Else
                             CreateDatabaseForEnterprise = False
                         End If
@@ -246,9 +240,7 @@ Module mdlStartUpCheckFirstTimeRun
                 For f As Integer = 0 To Files.Count - 1
                     scripts = GetFileContents(Files(f))
                     If scripts.Length > 0 Then
-                        For Each strBatch As String In Text.RegularExpressions.Regex.Split(scripts, "^\s*GO\s*$", Text.RegularExpressions.RegexOptions.Multiline Or Text.RegularExpressions.RegexOptions.IgnoreCase)
-                            If strBatch.Trim.Length > 0 Then SQLHelper.ExecuteNonQuery(connString, CommandType.Text, strBatch)
-                        Next
+                        ExecuteScriptBatches(connString, scripts)
                         ConnectionString = connString
                     Else
                         RunCreateScriptsForSingleEnterprise = False
@@ -263,6 +255,16 @@ Module mdlStartUpCheckFirstTimeRun
             ErrorMessage = ex.Message
         End Try
     End Function
+
+    ''' <summary>
+    ''' GO is a client batch separator, not T-SQL: each batch between GO lines is sent as a command
+    ''' of its own. An error stops the remaining batches and reaches the caller.
+    ''' </summary>
+    Private Sub ExecuteScriptBatches(ByVal connString As String, ByVal scripts As String)
+        For Each strBatch As String In Text.RegularExpressions.Regex.Split(scripts, "^\s*GO\s*$", Text.RegularExpressions.RegexOptions.Multiline Or Text.RegularExpressions.RegexOptions.IgnoreCase)
+            If strBatch.Trim.Length > 0 Then SQLHelper.ExecuteNonQuery(connString, CommandType.Text, strBatch)
+        Next
+    End Sub
 
     ''' <summary>
     ''' A read failure is reported through ExceptionHandler and returns an empty string, which
